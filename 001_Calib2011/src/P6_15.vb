@@ -1,0 +1,356 @@
+Partial Public Class P6_15
+
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' These are the bounds of the plotted points. LoadForm resets them before each scan.
+    ''' </summary>
+    Dim min_x As Single
+    Dim min_y As Single
+    Dim max_x As Single
+    Dim max_y As Single
+    ''' <summary>
+    ''' Column 0 holds observed values and column 1 predicted ones, read from row 1 upward. Row 0 is
+    ''' not used here.
+    ''' </summary>
+    Dim norm_data(,) As Single
+
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents btnReturnMain As System.Windows.Forms.Button
+    Friend WithEvents btnBack As System.Windows.Forms.Button
+    Friend WithEvents btnNext As System.Windows.Forms.Button
+    Friend WithEvents btnOK As System.Windows.Forms.Button
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
+    ''' <summary>
+    ''' The suffix matches the report position filled in LoadForm, not the order declared here.
+    ''' </summary>
+    Public WithEvents _txtReport_50 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_49 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_48 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_47 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_46 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_45 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_44 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_43 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_42 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_41 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_40 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_39 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_38 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_37 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_36 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_35 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_34 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_33 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_32 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_31 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_30 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_29 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_28 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_27 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_26 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_25 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_24 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_23 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_22 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_21 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_0 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_20 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_1 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_19 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_2 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_18 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_3 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_17 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_4 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_16 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_5 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_15 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_6 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_14 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_7 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_13 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_8 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_12 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_9 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_11 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_10 As System.Windows.Forms.TextBox
+    Friend WithEvents Chart1 As System.Windows.Forms.DataVisualization.Charting.Chart
+
+    Private Sub LoadForm()
+
+        ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+        'Purpose*:  Fill out form fields and prepare chart for user review.
+        'Inputs*:   nothing passed to sub but uses data from several modules
+        'Outputs:   nothing passed back from sub
+        'NOTES:     * (required field)
+        '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+
+        'Fill out form with regression report fields:
+        load_mapit_and_lancon_files.load_lancon_industrial()
+        load_regress.load_regressreport_ind()
+
+        'intercept
+        _txtReport_0.Text = Math.Round(bas_regress_val2, 3)
+        'E-squared
+        _txtReport_1.Text = Math.Round(bas_regress_val3, 3)
+        'R-squared
+        _txtReport_2.Text = Math.Round(bas_regress_val4, 3)
+        'f score
+        _txtReport_3.Text = Math.Round(bas_regress_val5, 3)
+        'p_level
+        _txtReport_4.Text = Math.Round(bas_regress_val6, 3)
+
+        'model significance
+        _txtReport_5.Text = Math.Round(bas_regress_value1(1), 3)
+        _txtReport_6.Text = Math.Round(bas_regress_value1(2), 3)
+        _txtReport_7.Text = Math.Round(bas_regress_value1(3), 3)
+        _txtReport_8.Text = Math.Round(bas_regress_value1(4), 3)
+        ' Element 4 of this group, and of each later group, goes in without rounding, unlike its
+        ' neighbours.
+        _txtReport_9.Text = bas_regress_value1(5)
+
+        'avg lnm lower confidence interval
+        _txtReport_10.Text = Math.Round(bas_regress_value2(1), 3)
+        _txtReport_11.Text = Math.Round(bas_regress_value2(2), 3)
+        _txtReport_12.Text = Math.Round(bas_regress_value2(3), 3)
+
+        'explanatory variable: minimum value
+        _txtReport_13.Text = Math.Round(bas_regress_value3(1), 3)
+        _txtReport_14.Text = Math.Round(bas_regress_value3(2), 3)
+
+        'explanatory variable: median value
+        _txtReport_15.Text = Math.Round(bas_regress_value4(1), 3)
+        _txtReport_16.Text = Math.Round(bas_regress_value4(2), 3)
+        _txtReport_17.Text = Math.Round(bas_regress_value4(3), 3)
+        _txtReport_18.Text = bas_regress_value4(4)
+        _txtReport_19.Text = Math.Round(bas_regress_value4(5), 3)
+        _txtReport_20.Text = Math.Round(bas_regress_value4(6), 3)
+
+        'explanatory variable: most value
+        _txtReport_21.Text = Math.Round(bas_regress_value5(1), 3)
+        _txtReport_22.Text = Math.Round(bas_regress_value5(2), 3)
+        _txtReport_23.Text = Math.Round(bas_regress_value5(3), 3)
+        _txtReport_24.Text = bas_regress_value5(4)
+        _txtReport_25.Text = Math.Round(bas_regress_value5(5), 3)
+        _txtReport_26.Text = Math.Round(bas_regress_value5(6), 3)
+
+        'explanatory variable: maximum value
+        _txtReport_27.Text = Math.Round(bas_regress_value6(1), 3)
+        _txtReport_28.Text = Math.Round(bas_regress_value6(2), 3)
+        _txtReport_29.Text = Math.Round(bas_regress_value6(3), 3)
+        _txtReport_30.Text = bas_regress_value6(4)
+        _txtReport_31.Text = Math.Round(bas_regress_value6(5), 3)
+        _txtReport_32.Text = Math.Round(bas_regress_value6(6), 3)
+
+        'xbar avg ln(m) lower confidence interval
+        _txtReport_33.Text = Math.Round(bas_regress_value7(1), 3)
+        _txtReport_34.Text = Math.Round(bas_regress_value7(2), 3)
+        _txtReport_35.Text = Math.Round(bas_regress_value7(3), 3)
+        _txtReport_36.Text = bas_regress_value7(4)
+        _txtReport_37.Text = Math.Round(bas_regress_value7(5), 3)
+        _txtReport_38.Text = Math.Round(bas_regress_value7(6), 3)
+
+        'xbar avg ln(m) upper confidence interval
+        _txtReport_39.Text = Math.Round(bas_regress_value8(1), 3)
+        _txtReport_40.Text = Math.Round(bas_regress_value8(2), 3)
+        _txtReport_41.Text = Math.Round(bas_regress_value8(3), 3)
+        _txtReport_42.Text = bas_regress_value8(4)
+        _txtReport_43.Text = Math.Round(bas_regress_value8(5), 3)
+        _txtReport_44.Text = Math.Round(bas_regress_value8(6), 3)
+
+        'Y_x best fit (lnm)
+        _txtReport_45.Text = Math.Round(bas_regress_value9(1), 3)
+        _txtReport_46.Text = Math.Round(bas_regress_value9(2), 3)
+        _txtReport_47.Text = Math.Round(bas_regress_value9(3), 3)
+        _txtReport_48.Text = bas_regress_value9(4)
+        _txtReport_49.Text = Math.Round(bas_regress_value9(5), 3)
+        _txtReport_50.Text = Math.Round(bas_regress_value9(6), 3)
+
+        'Normality Test
+
+        Dim xbar_x As Single
+        Dim xbar_y As Single
+        Dim std_dev_x As Single
+        Dim std_dev_y As Single
+        Dim sum_x As Single
+        Dim sum_y As Single
+        Dim total_x As Single
+        Dim total_y As Single
+        Dim i, o As Integer
+
+        Dim x_normdist() As Single
+        Dim y_normdist() As Single
+        ' Indexes run from 0 to 801 and zones are read from 1, so zone_number can be at most 801.
+        ReDim x_normdist(801)
+        ReDim y_normdist(801)
+        Dim xObj As Microsoft.Office.Interop.Excel.Application = UpgradeSupport.ExcelGlobal_definst.Application
+
+        ' Excel stays hidden with events off, so no workbook event code runs while the worksheet
+        ' functions are called.
+        xObj.Visible = False
+        xObj.EnableEvents = False
+
+        sum_x = 0
+        sum_y = 0
+
+        ' Val reads the leading number in zone_number, so text such as "12 zones" gives 12 and
+        ' non-numeric text gives 0.
+        For i = 1 To Val(zone_number)
+            sum_x = sum_x + industrial(i, 2)
+            sum_y = sum_y + industrial(i, 3)
+        Next
+
+        ' When zone_number parses to 0, the loops above are skipped and this divides 0 by 0,
+        ' leaving a NaN mean.
+        xbar_x = sum_x / Val(zone_number)
+
+        total_x = 0
+        For i = 1 To Val(zone_number)
+            total_x = total_x + ((xbar_x - industrial(i, 2)) * (xbar_x - industrial(i, 2)))
+        Next
+
+        ' This is the square root of the summed squared deviations. For two zones holding 1 and 3,
+        ' the mean is 2, total_x is 2 and std_dev_x is about 1.414.
+        std_dev_x = Math.Sqrt(total_x)
+
+        For i = 1 To Val(zone_number)
+            ' With True, NormDist returns the cumulative probability of a value at or below the
+            ' zone's figure, so every result lies between 0 and 1. Excel rejects a standard
+            ' deviation of zero or less, so if every zone shares one value this call throws.
+            x_normdist(i) = xObj.WorksheetFunction.NormDist(industrial(i, 2), xbar_x, std_dev_x, True)
+        Next
+
+        xbar_y = sum_y / Val(zone_number)
+
+        total_y = 0
+        For i = 1 To Val(zone_number)
+            total_y = total_y + ((xbar_y - industrial(i, 3)) * (xbar_y - industrial(i, 3)))
+        Next
+
+        std_dev_y = Math.Sqrt(total_y)
+
+        For i = 1 To Val(zone_number)
+            y_normdist(i) = xObj.WorksheetFunction.NormDist(industrial(i, 3), xbar_y, std_dev_y, True)
+        Next
+
+        For i = 1 To Val(zone_number)
+            ' Raising 10 to each value undoes a base-10 log, so the chart shows plain land per
+            ' employee. A stored 0.5 plots as about 3.162.
+            norm_data(i, 0) = Math.Pow(10, industrial(i, 2))
+            norm_data(i, 1) = Math.Pow(10, industrial(i, 3))
+        Next
+
+        ' Excel is shut and released here because nothing after this point uses it. The chart work
+        ' below needs only norm_data.
+        xObj.Workbooks.Close()
+        xObj.Quit()
+        xObj = Nothing
+
+        ' These starting values hold only while every back-transformed value is under 100000.
+        ' Powers of 10 are always positive, so 0 works as the starting value for the maxima.
+        min_x = 100000
+        min_y = 100000
+        max_x = 0
+        max_y = 0
+        For i = 1 To Val(zone_number)
+            min_x = Minimum(min_x, norm_data(i, 0))
+            min_y = Minimum(min_y, norm_data(i, 1))
+            max_x = Maximum(max_x, norm_data(i, 0))
+            max_y = Maximum(max_y, norm_data(i, 1))
+        Next i
+
+        ''Plot the results on a chart.
+        '' set the min/max for the chart x/y axis
+        Dim range_x As Single = max_x - min_x
+        Dim range_y As Single = max_y - min_y
+
+        With Chart1
+            ' Set transparency. The alpha value is defined as
+            ' the first parameter and ranges from 0 thru 255.
+            .BackColor = System.Drawing.Color.FromArgb(100, 192, 192, 255)
+
+            .Series(0).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Point
+            .Series(0).IsVisibleInLegend = False  'Hide legend
+            .Series(0).Color = Color.Red
+            .ChartAreas(0).BackColor = Color.Transparent
+
+            ' X Axis
+            .ChartAreas(0).AxisX.Title = "Observed Industrial Land Per Employee"
+            .ChartAreas(0).AxisX.TitleFont = New System.Drawing.Font("Arial", 8, FontStyle.Bold)
+            ' Four decimals always show, so 0.5 reads 0.5000.
+            .ChartAreas(0).AxisX.LabelStyle.Format = "#0.0000"
+            .ChartAreas(0).AxisX.Minimum = min_x
+            .ChartAreas(0).AxisX.Maximum = max_x
+            ' This gives five steps on X, and the Y axis uses ten. A range of 0.01 to 0.51 gives
+            ' an X interval of 0.1.
+            .ChartAreas(0).AxisX.Interval = range_x / 5
+
+            ' Y Axis
+            .ChartAreas(0).AxisY.Title = "Predicted Industrial Land Per Employee"
+            .ChartAreas(0).AxisY.TitleFont = New System.Drawing.Font("Arial", 8, FontStyle.Bold)
+            .ChartAreas(0).AxisY.LabelStyle.Format = "#0.0000"
+            .ChartAreas(0).AxisY.Minimum = min_y
+            .ChartAreas(0).AxisY.Maximum = max_y
+            .ChartAreas(0).AxisY.Interval = range_y / 10
+
+            For o = 1 To 801
+                .Series(0).Points.AddXY(norm_data(o, 0), norm_data(o, 1))
+            Next
+        End With
+
+    End Sub
+
+    ''' <summary>
+    ''' Each button has an on and an off picture. A new button needs both an enter and a leave
+    ''' handler to swap them.
+    ''' </summary>
+    Private Sub btnOK_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.btnOK.BackgroundImage = My.Resources.ok_on
+    End Sub
+
+    Private Sub btnOK_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.btnOK.BackgroundImage = My.Resources.ok_off
+    End Sub
+
+    Private Sub btnNext_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.btnNext.BackgroundImage = My.Resources.next_on
+    End Sub
+
+    Private Sub btnNext_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.btnNext.BackgroundImage = My.Resources.next_off
+    End Sub
+
+    Private Sub btnBack_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.btnBack.BackgroundImage = My.Resources.back_on
+    End Sub
+
+    Private Sub btnBack_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.btnBack.BackgroundImage = My.Resources.back_off
+    End Sub
+
+    Private Sub btnReturnMain_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.btnReturnMain.BackgroundImage = My.Resources.main_menu_on
+    End Sub
+
+    Private Sub btnReturnMain_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.btnReturnMain.BackgroundImage = My.Resources.main_menu_off
+    End Sub
+
+    Private Sub btnPrint_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.btnPrint.BackgroundImage = My.Resources.print_screen_on
+    End Sub
+
+    Private Sub btnPrint_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.btnPrint.BackgroundImage = My.Resources.print_screen_off
+    End Sub
+
+    Private Sub btnExit_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.btnExit.BackgroundImage = My.Resources.exit_on
+    End Sub
+
+    Private Sub btnExit_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.btnExit.BackgroundImage = My.Resources.exit_off
+    End Sub
+
+End Class

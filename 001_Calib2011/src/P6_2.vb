@@ -1,0 +1,153 @@
+Public Class P6_2
+
+    Private Sub P6_2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        Me.Location = New Point(formLocationX, formLocationY)
+        Me.BackColor = formBackColor
+        Me.BackgroundImage = formBackground
+        Me.BackgroundImageLayout = ImageLayout.Center
+        Me.picTitle.Image = formTitle
+        Me.lblProjectName.Text = region_name
+
+        ' Alpha 100 of 255 makes the panel about 39% opaque, so the form background shows through
+        ' it.
+        pnlBackground.BackColor = Color.FromArgb(100, 34, 69, 138)
+
+        ButtonVisible()
+    End Sub
+    Private Sub P6_2_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        ' Disposing on close makes the next use of My.Forms.P6_2 build a fresh form and run Load
+        ' again.
+        Me.Dispose()
+    End Sub
+
+
+    Private Sub lblEmpHH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblEmpHH.Click
+
+        ' Show is not modal, so this screen stays open behind the calibration form.
+        My.Forms.P6_2B.Show()
+
+    End Sub
+    Private Sub lblLancon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblLancon.Click
+
+        My.Forms.P6_4.Show()
+
+    End Sub
+
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Me.Close()
+    End Sub
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+
+        My.Forms.P6_6.Show()
+        Me.Close()
+
+    End Sub
+    Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.Click
+
+        My.Forms.P6_1.Show()
+        Me.Close()
+
+    End Sub
+    Private Sub btnReturnMain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReturnMain.Click
+        Me.Close()
+    End Sub
+    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
+
+        ' Margins are in hundredths of an inch, so 20 is 0.2 inch on the left and 40 is 0.4 inch
+        ' at the top.
+        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
+        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
+        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
+        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
+        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
+
+        ' The print button is hidden while the form is captured so it does not appear on the page.
+        ' It is shown again afterwards whether the user printed or cancelled.
+        btnPrint.Visible = False
+
+        Dim PD As New PrintDialog()
+        Dim result As DialogResult = PD.ShowDialog()
+
+        If result = Windows.Forms.DialogResult.OK Then
+            ' Only the printer name is taken from the dialog. Other choices made there are not
+            ' applied, so the margins and landscape set above are what gets used.
+            PrintForm.PrinterSettings.PrinterName = PD.PrinterSettings.PrinterName
+            PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
+        End If
+
+        btnPrint.Visible = True
+
+    End Sub
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+        ' These are set before P6_E is shown so they already hold this screen's values when it
+        ' opens.
+        f_back = "P6_2"
+        f_exit = "P6_1"
+
+        My.Forms.P6_E.Show()
+        Me.Close()
+    End Sub
+    Private Sub lblAbout_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblAbout.LinkClicked
+        ' ShowDialog blocks this screen until About is closed.
+        My.Forms.frmAbout.ShowDialog()
+    End Sub
+    Private Sub lblHelp_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblHelp.LinkClicked
+        Help.ShowHelp(Me, "TelumHelp.chm", HelpNavigator.KeywordIndex, "TELUM")
+    End Sub
+
+    ''' <summary>
+    ''' Only Exit, Back and Next are shown, even though OK, Print and Main have handlers.
+    ''' </summary>
+    Private Sub ButtonVisible()
+        btnExit.Visible = True
+        btnPrint.Visible = False
+        btnReturnMain.Visible = False
+        btnBack.Visible = True
+        btnNext.Visible = True
+        btnOK.Visible = False
+    End Sub
+
+    Private Sub btnOK_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.MouseEnter
+        btnOK.BackgroundImage = My.Resources.ok_on
+    End Sub
+    Private Sub btnOK_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.MouseLeave
+        btnOK.BackgroundImage = My.Resources.ok_off
+    End Sub
+
+    Private Sub btnNext_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNext.MouseEnter
+        btnNext.BackgroundImage = My.Resources.next_on
+    End Sub
+    Private Sub btnNext_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNext.MouseLeave
+        btnNext.BackgroundImage = My.Resources.next_off
+    End Sub
+
+    Private Sub btnBack_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBack.MouseEnter
+        btnBack.BackgroundImage = My.Resources.back_on
+    End Sub
+    Private Sub btnBack_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBack.MouseLeave
+        btnBack.BackgroundImage = My.Resources.back_off
+    End Sub
+
+    Private Sub btnReturnMain_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReturnMain.MouseEnter
+        btnReturnMain.BackgroundImage = My.Resources.main_menu_on
+    End Sub
+    Private Sub btnReturnMain_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReturnMain.MouseLeave
+        btnReturnMain.BackgroundImage = My.Resources.main_menu_off
+    End Sub
+
+    Private Sub btnPrint_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.MouseEnter
+        btnPrint.BackgroundImage = My.Resources.print_screen_on
+    End Sub
+    Private Sub btnPrint_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.MouseLeave
+        btnPrint.BackgroundImage = My.Resources.print_screen_off
+    End Sub
+
+    Private Sub btnExit_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.MouseEnter
+        btnExit.BackgroundImage = My.Resources.exit_on
+    End Sub
+    Private Sub btnExit_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.MouseLeave
+        btnExit.BackgroundImage = My.Resources.exit_off
+    End Sub
+
+End Class
