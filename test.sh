@@ -1,0 +1,17 @@
+#!/bin/sh
+# Builds the stand-ins, the programs and the tests, then runs the tests under Mono inside Xvfb.
+# Ends with the line 'N passed, N failed'; exits non-zero when the build or a test fails.
+set -e
+cd "$(dirname "$0")"
+dotnet build Telum2011.sln -nologo -v q -clp:ErrorsOnly
+app="$PWD/app"
+packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
+runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+mkdir -p testresults
+rc=0
+PATH="$app/stubs:$PATH" MONO_IOMAP=all MONO_HELP_VIEWER="$app/stubs/helpviewer" \
+  xvfb-run -a mono "$runner" tests/bin/Debug/Telum.Tests.dll -parallel none -noshadow -xml testresults/results.xml "$@" || rc=$?
+passed=$(grep -o 'passed="[0-9]*"' testresults/results.xml | head -1 | tr -dc 0-9)
+failed=$(grep -o 'failed="[0-9]*"' testresults/results.xml | head -1 | tr -dc 0-9)
+echo "${passed:-0} passed, ${failed:-0} failed"
+exit $rc
