@@ -5,6 +5,12 @@ set -e
 cd "$(dirname "$0")"
 dotnet build Telum2011.sln -nologo -v q -clp:ErrorsOnly
 app="$PWD/app"
+# Printing: the CUPS scheduler, with cups-pdf's printer PDF as the default (each page goes to ~/PDF).
+if command -v cupsd >/dev/null; then
+  lpstat -r | grep -q "is running" || { cupsd; sleep 1; }
+  lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd
+  lpadmin -d PDF
+fi
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 mkdir -p testresults

@@ -45,7 +45,7 @@ Module ConvertPrnFilesAndDBs
         Select Case sPart
 
             Case "CheckData", "CheckZones", "MappingOptions"
-                sDataDataDir = My.Application.Info.DirectoryPath & "\TELUM_SYS\GIS_EMP"
+                sDataDataDir = app_path & "\TELUM_SYS\GIS_emp"
                 sbaseFilename = sDataDataDir
                 sextension = "prn"
                 sOutputTableName = "GIS_EMP"
@@ -56,7 +56,7 @@ Module ConvertPrnFilesAndDBs
                     cmdConvertTelumFilesToCSV = False
                     Exit Function
                 End If
-                sDataDataDir = My.Application.Info.DirectoryPath & "\TELUM_SYS\GIS_HH"
+                sDataDataDir = app_path & "\TELUM_SYS\GIS_hh"
                 sbaseFilename = sDataDataDir
                 sextension = "prn"
                 sOutputTableName = "GIS_HH"
@@ -65,7 +65,7 @@ Module ConvertPrnFilesAndDBs
                     cmdConvertTelumFilesToCSV = False
                     Exit Function
                 End If
-                sDataDataDir = My.Application.Info.DirectoryPath & "\TELUM_SYS\GIS_LU"
+                sDataDataDir = app_path & "\TELUM_SYS\GIS_lu"
                 sbaseFilename = sDataDataDir
                 sextension = "prn"
                 sOutputTableName = "GIS_LU"
@@ -83,7 +83,7 @@ Module ConvertPrnFilesAndDBs
                     cmdConvertTelumFilesToCSV = False
                     Exit Function
                 End If
-                sDataDataDir = My.Application.Info.DirectoryPath & "\TELUM_SYS\CALIB\emprese"
+                sDataDataDir = app_path & "\TELUM_SYS\CALIB\emprese"
                 ' Files and tables are numbered from 1, while the code arrays are indexed from 0.
                 ' I = 0 reads CALIB\emprese1.txt, writes emprese1.csv and table emprese1, and puts
                 ' mEmploymentCategoryCodes(0) in the fifth header column. A count of 0 converts no
@@ -98,7 +98,7 @@ Module ConvertPrnFilesAndDBs
                         Exit Function
                     End If
                 Next
-                sDataDataDir = My.Application.Info.DirectoryPath & "\TELUM_SYS\CALIB\drmresh"
+                sDataDataDir = app_path & "\TELUM_SYS\CALIB\drmresh"
 
                 ' Household residuals use the same numbering: I = 0 gives drmresh1 with
                 ' mHouseholdCategoryCodes(0).
@@ -468,9 +468,9 @@ L0:
         ' The existing table is deleted first so TableToTable can write the new one under the same
         ' name. For GIS_EMP the path is the application folder plus
         ' \TELUM_SYS\TELUM2011.gdb\GIS_EMP.
-        DelProcess = New Delete(My.Application.Info.DirectoryPath & "\TELUM_SYS\TELUM2011.gdb\" & strOutputTable)
+        DelProcess = New Delete(app_path & "\TELUM_SYS\TELUM2011.gdb\" & strOutputTable)
         Dim bExists As Boolean
-        bExists = gp.Exists(My.Application.Info.DirectoryPath & "\TELUM_SYS\TELUM2011.gdb\" & strOutputTable, message)
+        bExists = gp.Exists(app_path & "\TELUM_SYS\TELUM2011.gdb\" & strOutputTable, message)
         If (bExists = True) Then
             Try
                 gp.Execute(DelProcess, Nothing)
@@ -479,7 +479,7 @@ L0:
             End Try
         End If
         ' Set up and run the Table To Table conversion tool.
-        Dim ttaProcess As New TableToTable(objInput, My.Application.Info.DirectoryPath & "\TELUM_SYS\TELUM2011.gdb", strOutputTable)
+        Dim ttaProcess As New TableToTable(objInput, app_path & "\TELUM_SYS\TELUM2011.gdb", strOutputTable)
         ' A failure here only shows the geoprocessor messages. The caller is not told, and the old
         ' table has already been deleted.
         Try

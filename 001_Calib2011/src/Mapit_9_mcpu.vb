@@ -109,8 +109,8 @@ Public Class Mapit_9_mcpu
 
         P6_E.Show()
         ' Set after P6_E.Show, so P6_E's first Load runs before these values change.
-        f_back = "mapit_9_mcpu"
-        f_exit = "mapit_8_mcpu"
+        f_back = "mapit_9"
+        f_exit = "mapit_8"
 
         Me.Close()
     End Sub

@@ -21,7 +21,7 @@ Partial Public Class P6_10C
         ButtonVisible()
 
         Dim flag_file, result_file As String
-        flag_file = app_path & "\TELUM_SYS\calib_flag.txt"
+        flag_file = app_path & "\TELUM_SYS\CALIB_FLAG.TXT"
         result_file = app_path & "\TELUM_SYS\regressreport.txt"
         ' The flag file is tested before the report file. If both exist, the flag wins and the
         ' regression must be run again. Next is offered only when the report exists and the flag

@@ -113,63 +113,63 @@ Partial Public Class P6_13
 
         ' Most statistics are rounded to three decimals; the entries assigned without Math.Round
         ' are shown exactly as stored.
-        _txtReport_0.Text = Math.Round(res_regress_val2, 3)
-        _txtReport_1.Text = Math.Round(res_regress_val3, 3)
-        _txtReport_2.Text = Math.Round(res_regress_val4, 3)
-        _txtReport_3.Text = Math.Round(res_regress_val5, 3)
-        _txtReport_4.Text = Math.Round(res_regress_val6, 3)
-        _txtReport_5.Text = Math.Round(res_regress_value1(1), 3)
-        _txtReport_6.Text = Math.Round(res_regress_value1(2), 3)
-        _txtReport_7.Text = Math.Round(res_regress_value1(3), 3)
-        _txtReport_8.Text = Math.Round(res_regress_value1(4), 3)
+        _txtReport_0.Text = Math.Round(CDbl(res_regress_val2), 3)
+        _txtReport_1.Text = Math.Round(CDbl(res_regress_val3), 3)
+        _txtReport_2.Text = Math.Round(CDbl(res_regress_val4), 3)
+        _txtReport_3.Text = Math.Round(CDbl(res_regress_val5), 3)
+        _txtReport_4.Text = Math.Round(CDbl(res_regress_val6), 3)
+        _txtReport_5.Text = Math.Round(CDbl(res_regress_value1(1)), 3)
+        _txtReport_6.Text = Math.Round(CDbl(res_regress_value1(2)), 3)
+        _txtReport_7.Text = Math.Round(CDbl(res_regress_value1(3)), 3)
+        _txtReport_8.Text = Math.Round(CDbl(res_regress_value1(4)), 3)
         _txtReport_9.Text = res_regress_value1(5)
-        _txtReport_10.Text = Math.Round(res_regress_value2(1), 3)
-        _txtReport_11.Text = Math.Round(res_regress_value2(2), 3)
-        _txtReport_12.Text = Math.Round(res_regress_value2(3), 3)
-        _txtReport_13.Text = Math.Round(res_regress_value3(1), 3)
-        _txtReport_14.Text = Math.Round(res_regress_value3(2), 3)
-        _txtReport_15.Text = Math.Round(res_regress_value4(1), 3)
-        _txtReport_16.Text = Math.Round(res_regress_value4(2), 3)
-        _txtReport_17.Text = Math.Round(res_regress_value4(3), 3)
+        _txtReport_10.Text = Math.Round(CDbl(res_regress_value2(1)), 3)
+        _txtReport_11.Text = Math.Round(CDbl(res_regress_value2(2)), 3)
+        _txtReport_12.Text = Math.Round(CDbl(res_regress_value2(3)), 3)
+        _txtReport_13.Text = Math.Round(CDbl(res_regress_value3(1)), 3)
+        _txtReport_14.Text = Math.Round(CDbl(res_regress_value3(2)), 3)
+        _txtReport_15.Text = Math.Round(CDbl(res_regress_value4(1)), 3)
+        _txtReport_16.Text = Math.Round(CDbl(res_regress_value4(2)), 3)
+        _txtReport_17.Text = Math.Round(CDbl(res_regress_value4(3)), 3)
         _txtReport_18.Text = res_regress_value4(4)
-        _txtReport_19.Text = Math.Round(res_regress_value4(5), 3)
-        _txtReport_20.Text = Math.Round(res_regress_value4(6), 3)
-        _txtReport_21.Text = Math.Round(res_regress_value5(1), 3)
-        _txtReport_22.Text = Math.Round(res_regress_value5(2), 3)
-        _txtReport_23.Text = Math.Round(res_regress_value5(3), 3)
+        _txtReport_19.Text = Math.Round(CDbl(res_regress_value4(5)), 3)
+        _txtReport_20.Text = Math.Round(CDbl(res_regress_value4(6)), 3)
+        _txtReport_21.Text = Math.Round(CDbl(res_regress_value5(1)), 3)
+        _txtReport_22.Text = Math.Round(CDbl(res_regress_value5(2)), 3)
+        _txtReport_23.Text = Math.Round(CDbl(res_regress_value5(3)), 3)
         _txtReport_24.Text = res_regress_value5(4)
-        _txtReport_25.Text = Math.Round(res_regress_value5(5), 3)
-        _txtReport_26.Text = Math.Round(res_regress_value5(6), 3)
-        _txtReport_27.Text = Math.Round(res_regress_value6(1), 3)
-        _txtReport_28.Text = Math.Round(res_regress_value6(2), 3)
-        _txtReport_29.Text = Math.Round(res_regress_value6(3), 3)
+        _txtReport_25.Text = Math.Round(CDbl(res_regress_value5(5)), 3)
+        _txtReport_26.Text = Math.Round(CDbl(res_regress_value5(6)), 3)
+        _txtReport_27.Text = Math.Round(CDbl(res_regress_value6(1)), 3)
+        _txtReport_28.Text = Math.Round(CDbl(res_regress_value6(2)), 3)
+        _txtReport_29.Text = Math.Round(CDbl(res_regress_value6(3)), 3)
         _txtReport_30.Text = res_regress_value6(4)
-        _txtReport_31.Text = Math.Round(res_regress_value6(5), 3)
-        _txtReport_32.Text = Math.Round(res_regress_value6(6), 3)
-        _txtReport_33.Text = Math.Round(res_regress_value7(1), 3)
-        _txtReport_34.Text = Math.Round(res_regress_value7(2), 3)
-        _txtReport_35.Text = Math.Round(res_regress_value7(3), 3)
+        _txtReport_31.Text = Math.Round(CDbl(res_regress_value6(5)), 3)
+        _txtReport_32.Text = Math.Round(CDbl(res_regress_value6(6)), 3)
+        _txtReport_33.Text = Math.Round(CDbl(res_regress_value7(1)), 3)
+        _txtReport_34.Text = Math.Round(CDbl(res_regress_value7(2)), 3)
+        _txtReport_35.Text = Math.Round(CDbl(res_regress_value7(3)), 3)
         _txtReport_36.Text = res_regress_value7(4)
-        _txtReport_37.Text = Math.Round(res_regress_value7(5), 3)
-        _txtReport_38.Text = Math.Round(res_regress_value7(6), 3)
-        _txtReport_39.Text = Math.Round(res_regress_value8(1), 3)
-        _txtReport_40.Text = Math.Round(res_regress_value8(2), 3)
-        _txtReport_41.Text = Math.Round(res_regress_value8(3), 3)
+        _txtReport_37.Text = Math.Round(CDbl(res_regress_value7(5)), 3)
+        _txtReport_38.Text = Math.Round(CDbl(res_regress_value7(6)), 3)
+        _txtReport_39.Text = Math.Round(CDbl(res_regress_value8(1)), 3)
+        _txtReport_40.Text = Math.Round(CDbl(res_regress_value8(2)), 3)
+        _txtReport_41.Text = Math.Round(CDbl(res_regress_value8(3)), 3)
         _txtReport_42.Text = res_regress_value8(4)
-        _txtReport_43.Text = Math.Round(res_regress_value8(5), 3)
-        _txtReport_44.Text = Math.Round(res_regress_value8(6), 3)
-        _txtReport_45.Text = Math.Round(res_regress_value9(1), 3)
-        _txtReport_46.Text = Math.Round(res_regress_value9(2), 3)
-        _txtReport_47.Text = Math.Round(res_regress_value9(3), 3)
+        _txtReport_43.Text = Math.Round(CDbl(res_regress_value8(5)), 3)
+        _txtReport_44.Text = Math.Round(CDbl(res_regress_value8(6)), 3)
+        _txtReport_45.Text = Math.Round(CDbl(res_regress_value9(1)), 3)
+        _txtReport_46.Text = Math.Round(CDbl(res_regress_value9(2)), 3)
+        _txtReport_47.Text = Math.Round(CDbl(res_regress_value9(3)), 3)
         _txtReport_48.Text = res_regress_value9(4)
-        _txtReport_49.Text = Math.Round(res_regress_value9(5), 3)
-        _txtReport_50.Text = Math.Round(res_regress_value9(6), 3)
-        _txtReport_51.Text = Math.Round(res_regress_value10(1), 3)
-        _txtReport_52.Text = Math.Round(res_regress_value10(2), 3)
-        _txtReport_53.Text = Math.Round(res_regress_value10(3), 3)
+        _txtReport_49.Text = Math.Round(CDbl(res_regress_value9(5)), 3)
+        _txtReport_50.Text = Math.Round(CDbl(res_regress_value9(6)), 3)
+        _txtReport_51.Text = Math.Round(CDbl(res_regress_value10(1)), 3)
+        _txtReport_52.Text = Math.Round(CDbl(res_regress_value10(2)), 3)
+        _txtReport_53.Text = Math.Round(CDbl(res_regress_value10(3)), 3)
         _txtReport_54.Text = res_regress_value10(4)
-        _txtReport_55.Text = Math.Round(res_regress_value10(5), 3)
-        _txtReport_56.Text = Math.Round(res_regress_value10(6), 3)
+        _txtReport_55.Text = Math.Round(CDbl(res_regress_value10(5)), 3)
+        _txtReport_56.Text = Math.Round(CDbl(res_regress_value10(6)), 3)
 
         'Use Excel to compute the normal distributions.
         '**Normality Charts**
@@ -295,48 +295,122 @@ ERROR_HANDLER:
     End Sub
 
 
+    Private Sub P6_13_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Location = New Point(formLocationX, formLocationY)
+        Me.BackColor = formBackColor
+        Me.BackgroundImage = formBackground
+        Me.BackgroundImageLayout = ImageLayout.Center
+        picTitle.Image = formTitle
+        lblProjectName.Text = region_name
+        pnlBackground.BackColor = Color.FromArgb(100, 34, 69, 138)
+        ButtonVisible()
+        ReDim norm_data(801, 1)
+        LoadForm()
+    End Sub
+
+    Private Sub P6_13_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Me.Dispose()
+    End Sub
+
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Me.Close()
+    End Sub
+
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+        P6_12B.Show()
+        Me.Close()
+    End Sub
+
+    Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.Click
+        P6_12.Show()
+        Me.Close()
+    End Sub
+
+    Private Sub btnReturnMain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReturnMain.Click
+        Me.Close()
+    End Sub
+
+    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
+        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
+        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
+        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
+        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
+        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
+        btnPrint.Visible = False
+        Dim pdi As New PrintDialog
+        If pdi.ShowDialog() = DialogResult.OK Then
+            PrintForm.PrinterSettings.PrinterName = pdi.PrinterSettings.PrinterName
+            PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
+        End If
+        btnPrint.Visible = True
+    End Sub
+
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+        P6_E.Show()
+        f_back = "P6_13"
+        f_exit = "P6_11"
+        Me.Close()
+    End Sub
+
+    Private Sub lblAbout_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblAbout.LinkClicked
+        frmAbout.ShowDialog()
+    End Sub
+
+    Private Sub lblHelp_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblHelp.LinkClicked
+        Help.ShowHelp(Me, "TelumHelp.chm", HelpNavigator.KeywordIndex, "TELUM")
+    End Sub
+
+    Private Sub ButtonVisible()
+        btnExit.Visible = True
+        btnPrint.Visible = True
+        btnReturnMain.Visible = False
+        btnBack.Visible = True
+        btnNext.Visible = True
+        btnOK.Visible = False
+    End Sub
+
     ''' <summary>
     ''' Each button swaps to its "on" image when the pointer enters and back to its "off" image when
     ''' it leaves.
     ''' </summary>
-    Private Sub btnOK_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnOK_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.MouseEnter
         btnOK.BackgroundImage = My.Resources.ok_on
     End Sub
 
-    Private Sub btnOK_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnOK_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.MouseLeave
         btnOK.BackgroundImage = My.Resources.ok_off
     End Sub
-    Private Sub btnNext_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnNext_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNext.MouseEnter
         btnNext.BackgroundImage = My.Resources.next_on
     End Sub
-    Private Sub btnNext_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnNext_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNext.MouseLeave
         btnNext.BackgroundImage = My.Resources.next_off
     End Sub
 
-    Private Sub btnBack_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnBack_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBack.MouseEnter
         btnBack.BackgroundImage = My.Resources.back_on
     End Sub
 
-    Private Sub btnBack_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnBack_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBack.MouseLeave
         btnBack.BackgroundImage = My.Resources.back_off
     End Sub
-    Private Sub btnReturnMain_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnReturnMain_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReturnMain.MouseEnter
         btnReturnMain.BackgroundImage = My.Resources.main_menu_on
     End Sub
-    Private Sub btnReturnMain_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnReturnMain_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReturnMain.MouseLeave
         btnReturnMain.BackgroundImage = My.Resources.main_menu_off
     End Sub
-    Private Sub btnPrint_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPrint_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.MouseEnter
         btnPrint.BackgroundImage = My.Resources.print_screen_on
     End Sub
-    Private Sub btnPrint_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPrint_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.MouseLeave
         btnPrint.BackgroundImage = My.Resources.print_screen_off
     End Sub
 
-    Private Sub btnExit_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnExit_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.MouseEnter
         btnExit.BackgroundImage = My.Resources.exit_on
     End Sub
-    Private Sub btnExit_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnExit_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.MouseLeave
         btnExit.BackgroundImage = My.Resources.exit_off
     End Sub
 

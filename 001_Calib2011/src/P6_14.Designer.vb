@@ -1783,4 +1783,120 @@ Partial Class P6_14
         Me.PerformLayout()
 
     End Sub
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents pnlBackground As System.Windows.Forms.Panel
+    Friend WithEvents Chart1 As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents _txtReport_50 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_0 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_49 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_1 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_48 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_2 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_47 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_3 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_46 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_4 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_45 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_5 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_44 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_6 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_43 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_7 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_42 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_8 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_41 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_9 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_40 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_10 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_39 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_11 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_38 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_12 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_37 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_13 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_36 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_14 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_35 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_15 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_34 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_16 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_33 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_18 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_32 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_19 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_31 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_20 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_30 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_21 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_29 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_22 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_28 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_23 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_27 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_25 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_26 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_26 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_25 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_27 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_24 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_28 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_23 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_29 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_22 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_30 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_21 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_0 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_20 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_1 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_19 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_2 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_18 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_3 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_17 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_4 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_16 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_5 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_15 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_6 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_14 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_7 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_13 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_8 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_12 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_9 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_11 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_10 As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents btnNext As System.Windows.Forms.Button
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
+    Friend WithEvents btnReturnMain As System.Windows.Forms.Button
+    Friend WithEvents btnOK As System.Windows.Forms.Button
+    Friend WithEvents btnBack As System.Windows.Forms.Button
+    Friend WithEvents lblProjectName As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lblAbout As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblHelp As System.Windows.Forms.LinkLabel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents picTitle As System.Windows.Forms.PictureBox
+    Friend WithEvents PrintForm1 As Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
 End Class

@@ -1844,4 +1844,64 @@ Partial Class P6_15
         Me.PerformLayout()
 
     End Sub
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents pnlBackground As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents _Label3_0 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_1 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_2 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_3 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_4 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_5 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_6 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_7 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_8 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_9 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_10 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_11 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_12 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_13 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_14 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_15 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_16 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_18 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_19 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_20 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_21 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_22 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_23 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_25 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_26 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_27 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_28 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_29 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_30 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents PrintForm As Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
+    Friend WithEvents ToolTipTelum As System.Windows.Forms.ToolTip
+    Friend WithEvents lblProjectName As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lblAbout As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblHelp As System.Windows.Forms.LinkLabel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents picTitle As System.Windows.Forms.PictureBox
+    Friend WithEvents txtReport As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
 End Class

@@ -154,7 +154,7 @@ Public Class P6_18
             'copy ecalib.out to ecalibn.out in the calib directory
             'copy empres.txt to empresen.txt in the calib directory, replacing an older copy
             'copy empresen.txt to the GIS directory
-            temp = app_path & "\TELUM_SYS\CALIB\CLBE" & empl & ".out"
+            temp = app_path & "\TELUM_SYS\CALIB\clbe" & empl & ".out"
             ' CALIBTEL reads binclb.crd from the CALIB working directory, so the category's card
             ' must be in place before calibexe runs.
             call copycard(temp)
@@ -169,14 +169,14 @@ Public Class P6_18
                 ExitToMainMenu()
                 Exit Sub
             End If
-            temp = app_path & "\TELUM_SYS\calib\ecalib" & empl & ".out"
+            temp = app_path & "\TELUM_SYS\CALIB\ecalib" & empl & ".out"
             temp2 = app_path & "\TELUM_SYS\CALIB\ecalib.out"
             If Dir(temp) <> "" Then Kill(temp)
             ' ecalib.out is rewritten by every run, so it must be copied to its numbered name
             ' before the next category runs.
             FileCopy(temp2, temp)
 
-            temp = app_path & "\TELUM_SYS\calib\emprese" & empl & ".txt"
+            temp = app_path & "\TELUM_SYS\CALIB\emprese" & empl & ".txt"
             temp2 = app_path & "\TELUM_SYS\CALIB\empres.txt"
             If Dir(temp) <> "" Then Kill(temp)
             FileCopy(temp2, temp)
@@ -241,7 +241,7 @@ Public Class P6_18
             'copy drmres.txt to drmreshn.txt in the calib directory, replacing an older copy
             'copy drmreshn.txt to the GIS directory
 
-            temp = app_path & "\TELUM_SYS\CALIB\CLBH" & hhog & ".out"
+            temp = app_path & "\TELUM_SYS\CALIB\clbh" & hhog & ".out"
             call copycard(temp)
 
             temp = app_path & "\TELUM_SYS\CALIB\PARMSH" & hhog & ".txt"
@@ -254,9 +254,9 @@ Public Class P6_18
 
 
             temp = app_path & "\TELUM_SYS\CALIB\dcalib.out"
-            FileCopy(temp, app_path & "\TELUM_SYS\calib\dcalib" & hhog & ".out")
+            FileCopy(temp, app_path & "\TELUM_SYS\CALIB\dcalib" & hhog & ".out")
 
-            temp = app_path & "\TELUM_SYS\calib\drmresh" & hhog & ".txt"
+            temp = app_path & "\TELUM_SYS\CALIB\drmresh" & hhog & ".txt"
             temp1 = app_path & "\TELUM_SYS\CALIB\drmres.txt"
             If Dir(temp) <> "" Then Kill(temp)
             FileCopy(temp1, temp)
@@ -312,7 +312,7 @@ Public Class P6_18
         parmsh_temp.Close()
 
         'Delete RegressReport file before exit
-        If Dir(app_path & "\TELUM_SYS\regressreport.TXT", FileAttribute.Normal) <> "" Then Kill(app_path & "\TELUM_SYS\regressreport.TXT")
+        If Dir(app_path & "\TELUM_SYS\regressreport.txt", FileAttribute.Normal) <> "" Then Kill(app_path & "\TELUM_SYS\regressreport.txt")
 
         'Delete ERROR_CALIB file at the end of running----ALL SUCCESSFUL
         If Dir(app_path & "\TELUM_SYS\ERR_CALIB.txt") <> "" Then Kill(app_path & "\TELUM_SYS\ERR_CALIB.txt")
@@ -413,7 +413,7 @@ L0:
         'Search through ecalibn.out (n = 1 through empl_cat_count)
 
         For DUSTempl = 1 To empl_cat_count
-            recalc_DUST_EC = app_path & "\TELUM_SYS\calib\ecalib" & DUSTempl & ".out"
+            recalc_DUST_EC = app_path & "\TELUM_SYS\CALIB\ecalib" & DUSTempl & ".out"
             If My.Computer.FileSystem.FileExists(recalc_DUST_EC) Then
                 lbl_active_button.Text = "Calibration has been run previously, if you want to re-run calibration check the checkbox below"
                 lbl_active_button.Visible = True
@@ -438,7 +438,7 @@ L0:
         'Check for calibration status for HOUSEHOLD CATEGORIES
         'Search through dcalibn.out (n = 1 through hh_cat_count)
         For DUSThh = 1 To hh_cat_count
-            recalc_DUST_DC = app_path & "\TELUM_SYS\calib\dcalib" & DUSThh & ".out"
+            recalc_DUST_DC = app_path & "\TELUM_SYS\CALIB\dcalib" & DUSThh & ".out"
             If My.Computer.FileSystem.FileExists(recalc_DUST_DC) Then
                 btnNext.Enabled = True
                 cmdGO.Enabled = False
@@ -477,7 +477,7 @@ L0:
         'Compile HOUSEHOLD CATEGORIES TICK MARKS
         'Search through dcalibn.out (n = 1 through hh_cat_count)
         For DUSTempl = 1 To hh_cat_count
-            recalc_DUST_DC = app_path & "\TELUM_SYS\calib\dcalib" & DUSTempl & ".out"
+            recalc_DUST_DC = app_path & "\TELUM_SYS\CALIB\dcalib" & DUSTempl & ".out"
             If Not My.Computer.FileSystem.FileExists(recalc_DUST_DC) Then
 
                 Exit For
@@ -490,9 +490,9 @@ L0:
         On Error GoTo L1
 
         'Copy the impedance file
-        impdfile = app_path & "\DATA\impd.bin"
+        impdfile = app_path & "\DATA\IMPD.BIN"
         ' impd.bin is copied into CALIB on every load, replacing any earlier copy there.
-        FileCopy(impdfile, app_path & "\TELUM_SYS\calib\impd.bin")
+        FileCopy(impdfile, app_path & "\TELUM_SYS\CALIB\IMPD.BIN")
 
 
         ' Clears the designer's "NULL" text so unused slots show blank.
@@ -582,7 +582,7 @@ L1:
     Private Sub copycard(ByRef temp As String)
         Dim temp1 As String
 
-        temp1 = app_path & "\TELUM_SYS\calib\binclb.crd"
+        temp1 = app_path & "\TELUM_SYS\CALIB\binclb.crd"
 
         If Dir(temp1, FileAttribute.Normal) <> "" Then Kill(temp1)
 
@@ -606,7 +606,7 @@ L1:
                 ' the process's current directory, where CALIBTEL finds binclb.crd.
                 .UseShellExecute = True
                 .RedirectStandardError = False 'Don't let program send output to parent process
-                .WorkingDirectory = app_path & "\TELUM_SYS\CALIB\"
+                .WorkingDirectory = app_path & "\TELUM_SYS\CALIB"
                 .FileName = "CMD.EXE"
                 ' cmd /c returns the exit code of CALIBTEL.EXE, which is what ExitCode reads
                 ' below.
@@ -677,6 +677,14 @@ L1:
         End Try
 
     End Function
+    ''' <summary>
+    ''' After a failed calibration run: closes Processing and leaves for the main menu as the Main
+    ''' Menu button of P6_E does.
+    ''' </summary>
+    Private Sub ExitToMainMenu()
+        Processing.Close()
+        P6_E.btnReturnMain_Click(Me, EventArgs.Empty)
+    End Sub
     Private Sub cmdGO_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles cmdGO.MouseEnter
         cmdGO.BackgroundImage = My.Resources.go_on
     End Sub

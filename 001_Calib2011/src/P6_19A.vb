@@ -78,11 +78,11 @@ Public Class P6_19A
             FileClose(fn)
 
             ' Set after the progress file is written. From here on, an error such as a missing
-            ' telum2011.exe jumps to L0.
+            ' Telum2011.exe jumps to L0.
             On Error GoTo L0
             ' Shell returns once the process has started, so this form closes while the new
             ' instance runs.
-            Shell(app_path & "\telum2011.exe SESSION=3663346211476290")
+            Shell(app_path & "\Telum2011.exe SESSION=3663346211476290")
 
         ElseIf _optResults_1.Checked = True Then
 

@@ -53,13 +53,14 @@ Public Class P6_1_1B
             FileClose(FF)
             ' The session argument is passed through unchanged, and the started program's window
             ' is hidden.
-            Shell(app_path & "\TELUM2011.exe SESSION=3663346211476290", AppWinStyle.Hide)
+            Shell(app_path & "\Telum2011.exe SESSION=3663346211476290", AppWinStyle.Hide)
+            Application.Exit()
         ElseIf _optCalib_1.Checked = True Then
             P6_1_1.Show()
         Else
             MsgBox("You have not checked an option. Please fix this.", , "TELUM")
+            Exit Sub
         End If
-        Application.Exit()
         Me.Close()
         Exit Sub
 

@@ -2349,4 +2349,136 @@ Partial Class P6_42
 
     End Sub
 #End Region
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents pnlBackground As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Frame2 As System.Windows.Forms.Panel
+    Friend WithEvents _Label3_1 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_18 As System.Windows.Forms.Label
+    Friend WithEvents _txtReport_0 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_1 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_2 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_3 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_4 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_5 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_6 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_7 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_8 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_9 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_10 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_11 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_12 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_13 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_14 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_15 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_16 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_17 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_18 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_19 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_20 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_21 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_22 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_23 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_24 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_25 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_26 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_27 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_28 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_29 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_30 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_31 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_32 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_33 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_34 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_35 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_36 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_37 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_38 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_39 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_40 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_41 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_42 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_43 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_44 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_45 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_46 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_47 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_48 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_49 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_50 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_51 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_52 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_53 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_54 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_55 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_56 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_57 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_58 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_59 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_60 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_61 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_62 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_63 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_64 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_65 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_66 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_67 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_68 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_69 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_70 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_71 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_72 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_73 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_74 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_75 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_76 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_77 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_78 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_79 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_80 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_81 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_82 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_83 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_84 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_85 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_86 As System.Windows.Forms.TextBox
+    Friend WithEvents _txtReport_87 As System.Windows.Forms.TextBox
+    Friend WithEvents _Label3_4 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_2 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_3 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_5 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_7 As System.Windows.Forms.Label
+    Friend WithEvents lblTval As System.Windows.Forms.Label
+    Friend WithEvents lblComment As System.Windows.Forms.Label
+    Friend WithEvents _Label3_6 As System.Windows.Forms.Label
+    Friend WithEvents lblEmp As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents PrintForm As Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
+    Friend WithEvents ToolTipTelum As System.Windows.Forms.ToolTip
+    Friend WithEvents lblProjectName As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lblAbout As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblHelp As System.Windows.Forms.LinkLabel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents picTitle As System.Windows.Forms.PictureBox
+    Friend WithEvents lblTValue As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Friend WithEvents txtReport As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Friend WithEvents LabelArray1 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
 End Class

@@ -58,18 +58,6 @@ Public Class P6_51
         create_chart()
     End Sub
 
-    Private Function Minimum(ByVal a As Single, ByVal b As Single) As Single
-        Dim c As Single
-        c = a
-        If b < c Then c = b
-        Minimum = c
-    End Function
-    Private Function Maximum(ByVal a As Single, ByVal b As Single) As Single
-        Dim c As Single
-        c = a
-        If b > c Then c = b
-        Maximum = c
-    End Function
     Private Sub P6_51_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         Me.Dispose()
     End Sub

@@ -57,7 +57,7 @@ Partial Public Class P6_53
     Friend WithEvents Label1 As System.Windows.Forms.Label
 
 #Region "Form Load"
-    Private Sub P6_53_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub P6_53_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Shared location, colours and images give every step screen the same position and look.
         Me.Location = New Point(formLocationX, formLocationY)
@@ -78,7 +78,7 @@ Partial Public Class P6_53
 
     End Sub
 
-    Private Sub P6_53_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub P6_53_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
         P6_42 = Nothing
         Me.Dispose()

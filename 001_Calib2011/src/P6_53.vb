@@ -20,7 +20,7 @@ Partial Public Class P6_53
     ''' exactly what the user sees.
     ''' </summary>
     Friend WithEvents PrintForm As Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
-    Friend WithEvents ToolTipTellalio As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTipTelum As System.Windows.Forms.ToolTip
     Friend WithEvents lblProjectName As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel

@@ -244,12 +244,12 @@ Public Class P6_6
             FileCopy(app_path + "\TELUM_SYS\GIS_emp.prn", app_path + "\TELUM_SYS\CALIB\DATA\GIS_emp.prn")
         End If
         'Copy GIS_lu.prn
-        If Dir(app_path + "\TELUM_SYS\gis_lu.prn") <> "" Then
+        If Dir(app_path + "\TELUM_SYS\GIS_lu.prn") <> "" Then
             If FileLen(app_path + "\TELUM_SYS\GIS_lu.prn") = 0 Then GoTo error_nopermission
             FileCopy(app_path + "\TELUM_SYS\GIS_lu.prn", app_path + "\TELUM_SYS\CALIB\DATA\GIS_lu.prn")
         End If
         'Copy GIS_hh.prn
-        If Dir(app_path + "\TELUM_SYS\gis_hh.prn") <> "" Then
+        If Dir(app_path + "\TELUM_SYS\GIS_hh.prn") <> "" Then
             If FileLen(app_path + "\TELUM_SYS\GIS_hh.prn") = 0 Then GoTo error_nopermission
             FileCopy(app_path + "\TELUM_SYS\GIS_hh.prn", app_path + "\TELUM_SYS\CALIB\DATA\GIS_hh.prn")
         End If

@@ -9,7 +9,7 @@ Partial Class P6_61
     Friend WithEvents btnOK As System.Windows.Forms.Button
     Friend WithEvents btnPrint As System.Windows.Forms.Button
     Friend WithEvents PrintForm As Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
-    Friend WithEvents ToolTipTellalio As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTipTelum As System.Windows.Forms.ToolTip
     Friend WithEvents lblProjectName As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel

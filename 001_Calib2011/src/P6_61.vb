@@ -47,7 +47,7 @@ Partial Public Class P6_61
     Public WithEvents _Label3_4 As System.Windows.Forms.Label
     Public WithEvents _Label3_1 As System.Windows.Forms.Label
 
-    Private Sub P6_61_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub P6_61_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The position and look come from shared values, so every step opens in the same place and
         ' style.
@@ -69,7 +69,7 @@ Partial Public Class P6_61
     End Sub
 
 
-    Private Sub P6_61_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub P6_61_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Disposing here makes My.Forms create a fresh instance the next time this step is shown.
         Dispose()
     End Sub

@@ -38,7 +38,7 @@ Public Class P6_E
     ''' Resets saved progress to the login screen, starts Telum2011.exe hidden and ends this
     ''' application.
     ''' </summary>
-    Private Sub btnReturnMain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReturnMain.Click
+    Friend Sub btnReturnMain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReturnMain.Click
         Dim filename As String
         Dim FileNum As Integer
 

@@ -11,7 +11,7 @@ Public Class TelumDAForecastIns
 
     Public Sub New()
         ' app_path must be set before construction, or the database path will be wrong.
-        MyBase.New(app_path & "\Telum_Sys\BL_FORCST_IN2.mdb")
+        MyBase.New(app_path & "\TELUM_SYS\BL_FORCST_IN2.mdb")
     End Sub
 
     Public Overloads Sub Dispose()

@@ -9,7 +9,7 @@ Public Class TelumDAParameters
     Inherits TelumDABase
 
     Public Sub New()
-        MyBase.New(app_path & "\Telum_Sys\parameters.mdb")
+        MyBase.New(app_path & "\TELUM_SYS\parameters.mdb")
     End Sub
 
     Public Overloads Sub Dispose()

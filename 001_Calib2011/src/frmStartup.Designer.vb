@@ -54,6 +54,8 @@ Partial Class frmStartup
         Me.ClientSize = New System.Drawing.Size(337, 116)
         Me.Controls.Add(Me.lblMarquee)
         Me.Name = "frmStartup"
+        ' Set here rather than in Load: on Mono a change in Load recreates the window and leaves the first one on screen.
+        Me.ShowInTaskbar = False 'Because in the hideStartupForm subroutine we hide the load form. Then the app icon comes into taskbar
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Starting Calib ......"
         Me.ResumeLayout(False)

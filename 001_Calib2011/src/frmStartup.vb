@@ -10,7 +10,6 @@ Public Class frmStartup
         ' Interval is left at the default 100 ms, so Tick fires shortly after Load and hides the
         ' form once.
         Me.Timer1.Enabled = True
-        Me.ShowInTaskbar = False 'Because in the hideStartupForm subroutine we hide the load form. Then the app icon comes into taskbar
         Exit Sub
     End Sub
 

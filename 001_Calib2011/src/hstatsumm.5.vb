@@ -8,7 +8,6 @@ Imports ESRI.ArcGIS.Display
 Imports ESRI.ArcGIS.Carto
 Imports ESRI.ArcGIS.Output
 Imports ESRI.ArcGIS.SpatialAnalyst
-Imports System.String
 Imports ESRI.ArcGIS.DataSourcesGDB
 Imports System.Data.OleDb
 Imports System.Math

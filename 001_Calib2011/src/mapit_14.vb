@@ -103,6 +103,29 @@ L0:
 
     End Sub
 
+    ''' <summary>
+    ''' Converts the files that sPart names into the tables of TELUM2011.gdb, then starts the map
+    ''' application and offers Shutdown. A failed conversion has already shown its message, so it
+    ''' raises error 514.
+    ''' </summary>
+    Public Sub StartTelum(ByVal sPart As String)
+        If Not cmdConvertTelumFilesToCSV(sPart) Then Err.Raise(514)
+        m_application = New ESRI.ArcGIS.ArcMap.ApplicationClass
+        m_appROTEvent = New ESRI.ArcGIS.Framework.AppROT
+        AddHandler m_appROTEvent.AppRemoved, AddressOf AppRemovedResetUI
+        btnShutdown.Visible = True
+        btnShutdown.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Ends the map session; its AppRemoved event resets this screen through AppRemovedResetUI.
+    ''' </summary>
+    Private Sub btnShutdown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        m_application.Shutdown()
+        RemoveHandler m_appROTEvent.AppRemoved, AddressOf AppRemovedResetUI
+        m_application = Nothing
+    End Sub
+
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Me.Close()
     End Sub

@@ -219,6 +219,11 @@ Public Const WAIT_TIMEOUT = &H102&
 ''' </summary>
 Public Const MAXZONES = 801
 
+''' <summary>
+''' VB6's red as an OLE colour, for the t-values that P6_53 marks.
+''' </summary>
+Public Const vbRed As Integer = &HFF
+
 Public Const IGNORE = 0&
 Public Const INFINITE = -1&
 
@@ -814,7 +819,7 @@ Error_handler:
 End Sub
 
 ''' <summary>
-''' If ERR_CALIB.TXT exists in TELUM_SYS, P6_18A opens whatever name was passed. Otherwise the name
+''' If ERR_CALIB.txt exists in TELUM_SYS, P6_18A opens whatever name was passed. Otherwise the name
 ''' is matched against the keys below, and an unknown or empty name opens P6_1.
 ''' </summary>
 Public Function find_screen_name(ByRef screen_name As String) As Object
@@ -830,7 +835,7 @@ Dim stat As Long
 
 'open file like error checking file and see if we have an error
 
-If Dir(app_path & "\TELUM_SYS\ERR_CALIB.TXT", vbNormal) <> "" Then
+If Dir(app_path & "\TELUM_SYS\ERR_CALIB.txt", vbNormal) <> "" Then
     P6_18A.Show()
     Exit Function
 End If
@@ -840,10 +845,16 @@ Select Case screen_name
         P6_1.Show()
     Case "P6_1_1"
         P6_1_1.Show()
-    Case "P6_1_1A"
+    Case "P6_1_1a"
         P6_1_1A.Show()
+    Case "P6_1_1a1"
+        P6_1_1A1.Show()
     Case "P6_1_1B"
         P6_1_1B.Show()
+    Case "P6_1_1b1"
+        P6_1_1B_1.Show()
+    Case "P6_1_1c1"
+        P6_1_1C1.Show()
     Case ("P6_2")
         P6_2.Show()
     Case ("P6_2b")
@@ -900,6 +911,8 @@ Select Case screen_name
         P6_17.Show()
     Case ("P6_18")
         P6_18.Show()
+    Case ("P6_18a")
+        P6_18A.Show()
     Case ("P6_19")
         P6_19.Show()
     Case ("P6_20")
@@ -967,11 +980,11 @@ Select Case screen_name
         Mapit_8_mcpu.Show()
     Case ("mapit_9")
         Mapit_9_mcpu.Show()
-    Case ("mapit_10_mcpu")
+    Case ("mapit_10")
         mapit_10_mcpu.Show()
-    Case ("mapit_11_mcpu")
+    Case ("mapit_11")
         mapit_11_mcpu.Show()
-    Case ("mapit_12_mcpu")
+    Case ("mapit_12")
         mapit_12_mcpu.Show()
     Case ("mapit_13")
         mapit_13.Show()
@@ -1423,5 +1436,18 @@ Public Sub CleanDatabase()
     ecalib_switches.Close()
     eparm_values.Close()
 End Sub
+
+    Public Function Minimum(ByVal a As Single, ByVal b As Single) As Single
+        Dim c As Single
+        c = a
+        If b < c Then c = b
+        Minimum = c
+    End Function
+    Public Function Maximum(ByVal a As Single, ByVal b As Single) As Single
+        Dim c As Single
+        c = a
+        If b > c Then c = b
+        Maximum = c
+    End Function
 
 End Module

@@ -27,15 +27,15 @@ Module ConvertPrnFilesAndDBs
                 'In the zone data file GIS_Emp.prn, convert the employment array to csv delimited file
                 '  This just moves the database info from the TELUM.MDB to a nice format so ARC can see it.
 
-                prnPath = My.Application.Info.DirectoryPath & "\TELUM_SYS\GIS_EMP"
+                prnPath = app_path & "\TELUM_SYS\GIS_emp"
                 If False = convertFileToCSV(prnPath, "prn", "GIS_EMP") Then Return False
 
                 'Do the same thing for GIS_HH.prn
-                prnPath = My.Application.Info.DirectoryPath & "\TELUM_SYS\GIS_HH"
+                prnPath = app_path & "\TELUM_SYS\GIS_hh"
                 If False = convertFileToCSV(prnPath, "prn", "GIS_HH") Then Return False
 
                 'Do the same thing for GIS_LU.prn
-                prnPath = My.Application.Info.DirectoryPath & "\TELUM_SYS\GIS_LU"
+                prnPath = app_path & "\TELUM_SYS\GIS_lu"
                 If False = convertFileToCSV(prnPath, "prn", "GIS_LU") Then Return False
 
             Case "ShowResiduals"
@@ -48,7 +48,7 @@ Module ConvertPrnFilesAndDBs
                 If False = LoadSettingsVars() Then Return False
 
                 'Process Employment residuals:
-                residualFilenamePrefix = My.Application.Info.DirectoryPath & "\TELUM_SYS\CALIB\emprese"
+                residualFilenamePrefix = app_path & "\TELUM_SYS\CALIB\emprese"
                 ' Arrays are 0-based but files are numbered from 1: category 0 reads emprese1.txt
                 ' and writes table emprese1 under the header Zone,Observed,Estimated,Diff plus its
                 ' code.
@@ -60,7 +60,7 @@ Module ConvertPrnFilesAndDBs
                 Next
 
                 'Process Household residuals:
-                residualFilenamePrefix = My.Application.Info.DirectoryPath & "\TELUM_SYS\CALIB\drmresh"
+                residualFilenamePrefix = app_path & "\TELUM_SYS\CALIB\drmresh"
                 For categoryNumber = 0 To mHHCategoryCount - 1
                     header = mHouseholdCategoryCodes(categoryNumber)
                     csvFilename = "Zone,Observed,Estimated,Diff," & header
@@ -367,10 +367,10 @@ ERROR_HANDLER:
         Dim gp As Geoprocessor = New Geoprocessor
 
         ' Delete output file if it already exists
-        Dim DelOut As ESRI.ArcGIS.DataManagementTools.Delete = New ESRI.ArcGIS.DataManagementTools.Delete(My.Application.Info.DirectoryPath & "\TELUM_SYS\TELUM2011.gdb\" & strOutputTable)
+        Dim DelOut As ESRI.ArcGIS.DataManagementTools.Delete = New ESRI.ArcGIS.DataManagementTools.Delete(app_path & "\TELUM_SYS\TELUM2011.gdb\" & strOutputTable)
         ' An existing table of the same name is deleted first so each run replaces it instead of
         ' adding to it.
-        If gp.Exists(My.Application.Info.DirectoryPath & "\TELUM_SYS\TELUM2011.gdb\" & strOutputTable, msgs) Then
+        If gp.Exists(app_path & "\TELUM_SYS\TELUM2011.gdb\" & strOutputTable, msgs) Then
             Try
                 gp.Execute(DelOut, Nothing)
             Catch ex As Exception
@@ -380,7 +380,7 @@ ERROR_HANDLER:
 
         'Create a new table
         Dim TableToTable As ESRI.ArcGIS.ConversionTools.TableToTable = New ESRI.ArcGIS.ConversionTools.TableToTable( _
-            objInput, My.Application.Info.DirectoryPath & "\TELUM_SYS\TELUM2011.gdb", strOutputTable)
+            objInput, app_path & "\TELUM_SYS\TELUM2011.gdb", strOutputTable)
 
         ' Execute the Table to Table tool
         Try

@@ -50,4 +50,52 @@ PROC_ERR:
         Return False
     End Function
 
+    ''' <summary>
+    ''' Loads the EMP_ and HH_ tables of every forecast year of one run type from its output database
+    ''' into the variable container. Year 0 of the run type is the base year, which the GIS files give.
+    ''' </summary>
+    Function LoadDB(ByRef strPolicy As String) As Boolean
+        On Error GoTo PROC_ERR
+
+        Dim DB As DAO.Database
+        Dim aYears() As Short
+        Dim i As Short
+
+        DB = DBDE.OpenDatabase(app_path & "\TELUM_SYS\" & strPolicy & "_FORCST_OUT.mdb")
+        aYears = mPolicyYears.Item(strPolicy)
+        For i = 1 To UBound(aYears)
+            If Not ReadTable(DB, "EMP", aYears(i), strPolicy) Then Return False
+            If Not ReadTable(DB, "HH", aYears(i), strPolicy) Then Return False
+        Next i
+        DB.Close()
+
+        Return True
+
+PROC_ERR:
+        ' ReadTable raises error 514 after showing its own message.
+        If Not Err.Number = 514 Then
+            Dim mymessage As String = "Load DB: Error " & Str$(Err.Number) & " - " & Err.Description
+            MsgBox(mymessage, vbOKOnly, "Error")
+        End If
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Keeps the value of one variable in one zone: mVariables holds for each variable name a
+    ''' dictionary of its values by zone. A second value for the same zone replaces the first.
+    ''' </summary>
+    Function AddVariableToContainer(ByVal intZone As Integer, ByVal strName As String, ByVal dblValue As Double) As Boolean
+        On Error GoTo PROC_ERR
+
+        If Not mVariables.Exists(strName) Then mVariables.Add(strName, CreateObject("Scripting.Dictionary"))
+        mVariables.Item(strName).Item(intZone) = dblValue
+
+        Return True
+
+PROC_ERR:
+        Dim mymessage As String = "Add Variable To Container: Error " & Str$(Err.Number) & " - " & Err.Description
+        MsgBox(mymessage, vbOKOnly, "Error")
+        Return False
+    End Function
+
 End Module

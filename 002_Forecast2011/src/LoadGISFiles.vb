@@ -22,13 +22,13 @@ Module LoadGISFiles
         Dim astrCats() As String
         Select Case str_EMP_HH_LU_Type
             Case "Employment"
-                strGISfile = strGISfile & "GIS_EMP.csv"
+                strGISfile = strGISfile & "GIS_emp.csv"
                 astrCats = VB6.CopyArray(mEmploymentCategoryCodes)
             Case "Households"
-                strGISfile = strGISfile & "GIS_HH.csv"
+                strGISfile = strGISfile & "GIS_hh.csv"
                 astrCats = VB6.CopyArray(mHouseholdCategoryCodes)
             Case "Land Use"
-                strGISfile = strGISfile & "GIS_LU.csv"
+                strGISfile = strGISfile & "GIS_lu.csv"
                 astrCats = VB6.CopyArray(mLandUseCategoryNames)
             Case Else
                 MsgBox("Error in Read GIS File: Unknown Employment/Household/Land Use type " & str_EMP_HH_LU_Type & ".")
@@ -46,19 +46,23 @@ Module LoadGISFiles
 
         Dim var_value, astrSplit() As String
         Dim var_name As String
+        Dim astrHeader() As String
+        Dim iColumn As Integer
 
-        ' The first line is a header and is skipped. An empty file raises a read error here, which
-        ' is handled at PROC_ERR.
+        ' The first line is the header. An empty file raises a read error here, which is handled at
+        ' PROC_ERR.
         strRecord = LineInput(hFile)
+        astrHeader = Split(Trim(strRecord), ",")
         Do While Not (EOF(hFile))
             strRecord = LineInput(hFile)
             strRecord = Trim(strRecord)
 
             astrSplit = Split(strRecord, ",")
 
-            ' Column 0 is the zone and column iCat+1 holds category iCat. For example, with 3
-            ' categories the row "12,5,0,7.5" gives zone 12 the values 5, 0 and 7.5. A shorter row
-            ' raises an index error.
+            ' Column 0 is the zone. A category named in the header is read from that column (Usable is
+            ' the last land use column); any other category iCat from column iCat+1. For example,
+            ' with 3 categories the row "12,5,0,7.5" gives zone 12 the values 5, 0 and 7.5. A shorter
+            ' row raises an index error.
             For iCat = LBound(astrCats) To UBound(astrCats)
                 var_value = astrCats(iCat)
                 ' Base-year names use mCurrentDataYear and "BL". An empty name ends the whole
@@ -69,7 +73,9 @@ Module LoadGISFiles
                 Else
                     ' The zone must be numeric and fit in a Short.
                     intZone = CShort(astrSplit(0))
-                    dblValue = CDbl(astrSplit(iCat + 1))
+                    iColumn = Array.IndexOf(astrHeader, astrCats(iCat))
+                    If iColumn < 1 Then iColumn = iCat + 1
+                    dblValue = CDbl(astrSplit(iColumn))
                     If Not (AddVariableToContainer(intZone, var_name, dblValue)) Then Return False
                 End If
 

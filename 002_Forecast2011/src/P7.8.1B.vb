@@ -130,11 +130,11 @@ Public Class P7_8_1B
 
         ' A missing source file is skipped silently. A zero-length one jumps to the error message,
         ' leaving the database rows and any files already copied in place.
-        If Dir(app_path & "\TELUM_SYS\calib\DATA\DRMEMP.BIN") <> "" Then
-            If FileLen(app_path & "\TELUM_SYS\calib\DATA\DRMEMP.BIN") = 0 Then
+        If Dir(app_path & "\TELUM_SYS\CALIB\DATA\DRMEMP.BIN") <> "" Then
+            If FileLen(app_path & "\TELUM_SYS\CALIB\DATA\DRMEMP.BIN") = 0 Then
                 GoTo label_p7_8_1b
             Else
-                FileCopy(app_path & "\TELUM_SYS\Calib\DATA\DRMEMP.BIN", app_path & "\TELUM_SYS\FORECASTING\DRMEMP.BIN")
+                FileCopy(app_path & "\TELUM_SYS\CALIB\DATA\DRMEMP.BIN", app_path & "\TELUM_SYS\FORECASTING\DRMEMP.BIN")
 
                 'Copy file and rename
                 For i = 1 To NumYears
@@ -145,7 +145,7 @@ Public Class P7_8_1B
                     If Dir(FileName) <> "" Then
                         Kill(FileName)
                     End If
-                    FileCopy(app_path & "\TELUM_SYS\Calib\DATA\DRMEMP.BIN", FileName)
+                    FileCopy(app_path & "\TELUM_SYS\CALIB\DATA\DRMEMP.BIN", FileName)
                 Next i
 
             End If
@@ -179,10 +179,10 @@ Public Class P7_8_1B
             ' later missing year is filled. For example, with three years and only year 2's file
             ' present, year 1 is copied, year 2 is kept, and year 3 stays missing. Unlike the
             ' other blocks, existing files here are never overwritten.
-            If Dir(app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, i), 3, 2) & run_type(iFcst_run) & ".BIN") = "" Then
+            If Dir(app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, i), 3, 2) & run_type(iFcst_run) & ".bin") = "" Then
                 If numberoffiles = 0 Then
                     If Dir(app_path & "\DATA\IMPD_ORIG.BIN") <> "" Then
-                        FileCopy(app_path & "\DATA\IMPD_ORIG.BIN", app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, i), 3, 2) & run_type(iFcst_run) & ".BIN")
+                        FileCopy(app_path & "\DATA\IMPD_ORIG.BIN", app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, i), 3, 2) & run_type(iFcst_run) & ".bin")
                     End If
                 End If
             Else

@@ -23,6 +23,7 @@ Public Class P7_15
         Exit Sub
     End Sub
     Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+        Dim i As Integer
 
         ' An empty count is rejected before the clearing loop, so the stored years stay as they
         ' were.
@@ -130,6 +131,7 @@ Public Class P7_15
     End Sub
 
     Private Sub LoadForm()
+        Dim i As Integer
         ' A zero count leaves the box blank instead of showing 0. Zero years are likewise left
         ' blank.
         If new_impds <> 0 Then

@@ -248,6 +248,21 @@ Public Class P7_19
     ''' <summary>
     ''' Print, main menu and OK stay hidden on this screen. Only Exit, Back and Next are offered.
     ''' </summary>
+    ''' <summary>
+    ''' Shows the forecast year being checked and any values already entered for it.
+    ''' </summary>
+    Private Sub LoadForm()
+        Dim i As Integer
+        lblYear.Text = CStr(new_array_Forecast_Years(iFcst_run, loop_num))
+        txtImp(0).Text = avg_imped_FY(loop_num - 1)
+        txtImp(1).Text = small_imped_FY(loop_num - 1)
+        txtImp(2).Text = large_imped_FY(loop_num - 1)
+        For i = 0 To 15
+            txtTopImp(i).Text = top4x4_imped_FY(loop_num - 1, i)
+            txtBottomImp(i).Text = bottom4x4_imped_FY(loop_num - 1, i)
+        Next i
+    End Sub
+
     Private Sub ButtonVisible()
         'button visibility
         btnExit.Visible = True

@@ -73,7 +73,7 @@ Public Class P7_21
         ' does not reset found and does not navigate.
         On Error GoTo L2
 
-        tofile = app_path & "\DATA\IMPD" & Mid(new_array_Forecast_Years(iFcst_run, loop_num), 3, 2) & ".txt"
+        tofile = app_path & "\DATA\IMPD" & Mid(new_array_Forecast_Years(iFcst_run, loop_num), 3, 2) & ".TXT"
         fromfile = app_path & "\DATA\IMPD.TXT"
         ' The existing IMPD.TXT is deleted before the copy. If the year file is missing, IMPD.TXT
         ' has already been removed when FileCopy fails.

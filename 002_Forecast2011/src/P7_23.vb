@@ -96,7 +96,7 @@ Public Class P7_23
         Dim imp_tmp(15) As String
 
         'If exist file "impsetout.txt", kill it! Otherwise, you'll get mixed up results.
-        If Dir$(app_path & "\data\impsetout.txt") <> "" Then Kill(app_path & "\data\impsetout.txt")
+        If Dir$(app_path & "\DATA\impsetout.txt") <> "" Then Kill(app_path & "\DATA\impsetout.txt")
 
         ' Errors while creating the process go to NoImd.
         On Error GoTo NoImd '07/15/10
@@ -110,7 +110,7 @@ Public Class P7_23
             .RedirectStandardError = False
             ' IMPD.EXE is run in the Data folder, which is also where impsetout.txt is read from
             ' afterwards.
-            .WorkingDirectory = app_path & "\Data" ' This is the executable's directory, it is up to you..
+            .WorkingDirectory = app_path & "\DATA" ' This is the executable's directory, it is up to you..
             .FileName = "CMD.EXE"
             .Arguments = "/c IMPD.EXE"
             .CreateNoWindow = True
@@ -125,8 +125,8 @@ Public Class P7_23
 
         ' A non-zero exit code or an empty impsetout.txt is treated as a failed run of IMPD.EXE.
         If int_ret <> 0 _
-            OrElse (Dir$(app_path & "\data\impsetout.txt") <> "" AndAlso Dir$(app_path & "\data\impsetout.txt") <> "" AndAlso _
-                     FileLen(app_path & "\data\impsetout.txt") = 0) Then
+            OrElse (Dir$(app_path & "\DATA\impsetout.txt") <> "" AndAlso Dir$(app_path & "\DATA\impsetout.txt") <> "" AndAlso _
+                     FileLen(app_path & "\DATA\impsetout.txt") = 0) Then
             'the file empty, of course? so make sure it is
             GoTo FileProcessEnd 'end3 & "impsetout.txt"
         End If
@@ -136,7 +136,7 @@ Public Class P7_23
 
         ' Errors while reading impsetout.txt go to ExitSub.
         On Error GoTo ExitSub
-        FileOpen(2, app_path & "\data\impsetout.txt" _
+        FileOpen(2, app_path & "\DATA\impsetout.txt" _
                       , OpenMode.Input)
 
         ' Lines are stored from index 1 of buffer(0 To 100). A 101st line goes past the array, and

@@ -336,11 +336,11 @@ Public Class P7_24
 
             ' copy IMPD file to forecast output folder
 
-            m2 = app_path & "\TELUM_SYS\Forecasting\IMPD" + Mid(new_array_Forecast_Years(iFcst_run, loop_num), 3, 2) + run_type(iFcst_run) + ".bin"
-            If Dir$(app_path & "\TELUM_SYS\Forecasting\IMPD" + Mid(new_array_Forecast_Years(iFcst_run, loop_num), 3, 2) + run_type(iFcst_run) + ".bin") <> "" Then
-                Kill(app_path & "\TELUM_SYS\Forecasting\IMPD" + Mid(new_array_Forecast_Years(iFcst_run, loop_num), 3, 2) + run_type(iFcst_run) + ".bin")
+            m2 = app_path & "\TELUM_SYS\FORECASTING\IMPD" + Mid(new_array_Forecast_Years(iFcst_run, loop_num), 3, 2) + run_type(iFcst_run) + ".bin"
+            If Dir$(app_path & "\TELUM_SYS\FORECASTING\IMPD" + Mid(new_array_Forecast_Years(iFcst_run, loop_num), 3, 2) + run_type(iFcst_run) + ".bin") <> "" Then
+                Kill(app_path & "\TELUM_SYS\FORECASTING\IMPD" + Mid(new_array_Forecast_Years(iFcst_run, loop_num), 3, 2) + run_type(iFcst_run) + ".bin")
             End If
-            FileCopy(app_path & "\DATA\IMPD.BIN", app_path & "\TELUM_SYS\Forecasting\IMPD" + Mid(new_array_Forecast_Years(iFcst_run, loop_num), 3, 2) + run_type(iFcst_run) + ".bin")
+            FileCopy(app_path & "\DATA\IMPD.BIN", app_path & "\TELUM_SYS\FORECASTING\IMPD" + Mid(new_array_Forecast_Years(iFcst_run, loop_num), 3, 2) + run_type(iFcst_run) + ".bin")
         End If
 
         Exit Sub

@@ -100,16 +100,16 @@ Public Class P7_3
         Next j1
 
         ' Windows paths ignore case, so calib and Calib name the same folder.
-        If (Dir(app_path & "\TELUM_SYS\calib\DATA\DRMEMP.BIN")) <> "" Then
-            If FileLen(app_path & "\TELUM_SYS\calib\DATA\DRMEMP.BIN") = 0 Then
+        If (Dir(app_path & "\TELUM_SYS\CALIB\DATA\DRMEMP.BIN")) <> "" Then
+            If FileLen(app_path & "\TELUM_SYS\CALIB\DATA\DRMEMP.BIN") = 0 Then
                 GoTo No_Imp_File
             Else
-                FileCopy(app_path & "\TELUM_SYS\Calib\DATA\DRMEMP.BIN", app_path & "\TELUM_SYS\FORECASTING\DRMEMP.BIN")
+                FileCopy(app_path & "\TELUM_SYS\CALIB\DATA\DRMEMP.BIN", app_path & "\TELUM_SYS\FORECASTING\DRMEMP.BIN")
                 For j1 = 1 To run_type_fy(iFcst_run)
                     ' Mid takes characters 3 and 4 of the year, so 2025 gives DRMEMP25 followed by
                     ' run_type and .bin. The unsuffixed copy above is made even when run_type_fy
                     ' is 0.
-                    FileCopy(app_path & "\TELUM_SYS\Calib\DATA\DRMEMP.BIN", app_path & "\TELUM_SYS\FORECASTING\DRMEMP" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".bin")
+                    FileCopy(app_path & "\TELUM_SYS\CALIB\DATA\DRMEMP.BIN", app_path & "\TELUM_SYS\FORECASTING\DRMEMP" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".bin")
                 Next j1
             End If
         End If
@@ -152,25 +152,25 @@ Public Class P7_3
             ' is non-empty, 2025 is missing and IMPD_ORIG.BIN exists. 2015 gets IMPD_ORIG.BIN,
             ' 2020 its own file, and 2025 the 2020 file.
             For j1 = 1 To run_type_fy(iFcst_run)
-                If (Dir(app_path & "\DATA\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".BIN")) <> "" Then
-                    If FileLen(app_path & "\DATA\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".BIN") = 0 Then
+                If (Dir(app_path & "\DATA\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".bin")) <> "" Then
+                    If FileLen(app_path & "\DATA\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".bin") = 0 Then
                         ' The empty-file branch does not check that IMPD_ORIG.BIN exists. A failed
                         ' copy raises an error that jumps to No_Files_Create.
                         If null_file = 0 Then
-                            FileCopy(app_path & "\DATA\IMPD_ORIG.BIN", app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".BIN")
+                            FileCopy(app_path & "\DATA\IMPD_ORIG.BIN", app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".bin")
                         Else
-                            FileCopy(app_path & "\DATA\IMPD" & Mid(array_Forecast_Years(iFcst_run, null_file), 3, 2) & run_type(iFcst_run) & ".BIN", app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".BIN")
+                            FileCopy(app_path & "\DATA\IMPD" & Mid(array_Forecast_Years(iFcst_run, null_file), 3, 2) & run_type(iFcst_run) & ".bin", app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".bin")
                         End If
                     Else
-                        FileCopy(app_path & "\DATA\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".BIN", app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".BIN")
+                        FileCopy(app_path & "\DATA\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".bin", app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".bin")
                         null_file = j1
                     End If
                 ElseIf Not (Dir(app_path & "\DATA\IMPD_ORIG.BIN")) = "" And null_file = 0 Then
-                    FileCopy(app_path & "\DATA\IMPD_ORIG.BIN", app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".BIN")
+                    FileCopy(app_path & "\DATA\IMPD_ORIG.BIN", app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".bin")
                 ElseIf Not (Dir(app_path & "\DATA\IMPD_ORIG.BIN")) = "" And null_file > 0 Then
-                    FileCopy(app_path & "\DATA\IMPD" & Mid(array_Forecast_Years(iFcst_run, null_file), 3, 2) & run_type(iFcst_run) & ".BIN", app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".BIN")
+                    FileCopy(app_path & "\DATA\IMPD" & Mid(array_Forecast_Years(iFcst_run, null_file), 3, 2) & run_type(iFcst_run) & ".bin", app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".bin")
                 Else
-                    FileCopy(app_path & "\DATA\IMPD.BIN", app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".BIN")
+                    FileCopy(app_path & "\DATA\IMPD.BIN", app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, j1), 3, 2) & run_type(iFcst_run) & ".bin")
                 End If
             Next j1
         End If

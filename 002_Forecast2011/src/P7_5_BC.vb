@@ -81,6 +81,37 @@ Public Class P7_5_BC
         ' form.
         Me.Dispose()
     End Sub
+    ''' <summary>
+    ''' Row j1 is forecast period j1 + 1. The ticked boxes set the flags of this constraint type, then
+    ''' each ticked box opens the constraint editor for its year; Back there returns to this form.
+    ''' </summary>
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim j1 As Short
+        Dim rows As Short = Int(CDbl(forecast_time_pds))
+        Dim ConstraintType As Short = CShort(lblConstraintType.Text)
+        Dim fyear As Short
+        Dim result As Short
+
+        If rows < 1 Then rows = 1
+        For j1 = 0 To rows - 1
+            ifConstraint(ConstraintType, j1 + 1, 1) = chkEmployment(j1).Checked
+            ifConstraint(ConstraintType, j1 + 1, 2) = chkHousehold(j1).Checked
+        Next
+        For j1 = 0 To rows - 1
+            fyear = CShort(Mid(lblYear(j1).Text, 6))
+            result = TELUMNext
+            If chkEmployment(j1).Checked Then result = TELUM_FORM(ConstraintType, "Employee", fyear, 0)
+            If result = TELUMNext And chkHousehold(j1).Checked Then result = TELUM_FORM(ConstraintType, "Household", fyear, 0)
+            If result = TELUMExit Then
+                Call Me.Close()
+                Exit Sub
+            ElseIf result = TELUMBack Then
+                Exit Sub
+            End If
+        Next
+        TELUMFORMReturnValue = TELUMNext
+        Call Me.Close()
+    End Sub
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Call Me.Close()
     End Sub

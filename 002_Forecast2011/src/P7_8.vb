@@ -133,8 +133,8 @@ Public Class P7_8
 
         ' The previous run's outputs are deleted first. Any EMPFCST.BIN or DRMFCST.BIN found later
         ' in the loop was then written by this click.
-        drm_memory = app_path & "\TELUM_SYS\forecasting\empfcst.BIN"
-        drm_memory_bin = app_path & "\TELUM_SYS\forecasting\drmfcst.BIN"
+        drm_memory = app_path & "\TELUM_SYS\FORECASTING\EMPFCST.BIN"
+        drm_memory_bin = app_path & "\TELUM_SYS\FORECASTING\DRMFCST.BIN"
 
         If Dir(drm_memory, FileAttribute.Normal) <> "" Then
             Kill(drm_memory)
@@ -148,8 +148,8 @@ Public Class P7_8
         ' and DRMEMP.BIN from the previous period's output, copied at the end of the loop.
         ' Mid(year, 3, 2) takes the third and fourth characters, so a year of "2015" gives
         ' "DRMDAT15" followed by the policy name and ".bin".
-        drm_memory = app_path & "\TELUM_SYS\forecasting\DRMDAT" & Mid(array_Forecast_Years(iFcst_run, 1), 3, 2) & run_type(iFcst_run) & ".bin"
-        drm_memory_ver1 = app_path & "\TELUM_SYS\forecasting\DRMDAT.BIN"
+        drm_memory = app_path & "\TELUM_SYS\FORECASTING\DRMDAT" & Mid(array_Forecast_Years(iFcst_run, 1), 3, 2) & run_type(iFcst_run) & ".bin"
+        drm_memory_ver1 = app_path & "\TELUM_SYS\FORECASTING\DRMDAT.BIN"
 
         If Dir(drm_memory_ver1, FileAttribute.Normal) <> "" Then
             Kill(drm_memory_ver1)
@@ -157,8 +157,8 @@ Public Class P7_8
 
         FileCopy(drm_memory, drm_memory_ver1)
 
-        drm_memory = app_path & "\TELUM_SYS\forecasting\DRMEMP" & Mid(array_Forecast_Years(iFcst_run, 1), 3, 2) & run_type(iFcst_run) & ".bin"
-        drm_memory_ver1 = app_path & "\TELUM_SYS\forecasting\DRMEMP.BIN"
+        drm_memory = app_path & "\TELUM_SYS\FORECASTING\DRMEMP" & Mid(array_Forecast_Years(iFcst_run, 1), 3, 2) & run_type(iFcst_run) & ".bin"
+        drm_memory_ver1 = app_path & "\TELUM_SYS\FORECASTING\DRMEMP.BIN"
 
         If Dir(drm_memory_ver1, FileAttribute.Normal) <> "" Then
             Kill(drm_memory_ver1)
@@ -178,8 +178,8 @@ Public Class P7_8
 
             ' The external programs read fixed names in their working folder. Each period's IMPD,
             ' DKFAC, EKFAC and card files are copied to those names before the programs start.
-            drm_memory = app_path & "\TELUM_SYS\forecasting\IMPD" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".bin"
-            drm_memory_ver1 = app_path & "\TELUM_SYS\forecasting\IMPD.BIN"
+            drm_memory = app_path & "\TELUM_SYS\FORECASTING\IMPD" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".bin"
+            drm_memory_ver1 = app_path & "\TELUM_SYS\FORECASTING\IMPD.BIN"
 
             If Dir(drm_memory_ver1, FileAttribute.Normal) <> "" Then
                 Kill(drm_memory_ver1)
@@ -188,19 +188,9 @@ Public Class P7_8
             FileCopy(drm_memory, drm_memory_ver1)
 
             'Copy files so that if run SPD can still use
-            drm_memory = app_path & "\TELUM_SYS\forecasting\DKFAC" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".bin"
+            drm_memory = app_path & "\TELUM_SYS\FORECASTING\DKFAC" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".bin"
 
-            drm_memory_ver1 = app_path & "\TELUM_SYS\forecasting\DKFAC.BIN"
-
-            If Dir(drm_memory_ver1, FileAttribute.Normal) <> "" Then
-                Kill(drm_memory_ver1)
-            End If
-
-            FileCopy(drm_memory, drm_memory_ver1)
-
-            drm_memory = app_path & "\TELUM_SYS\forecasting\EKFAC" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".bin"
-
-            drm_memory_ver1 = app_path & "\TELUM_SYS\forecasting\EKFAC.BIN"
+            drm_memory_ver1 = app_path & "\TELUM_SYS\FORECASTING\DKFAC.BIN"
 
             If Dir(drm_memory_ver1, FileAttribute.Normal) <> "" Then
                 Kill(drm_memory_ver1)
@@ -208,8 +198,18 @@ Public Class P7_8
 
             FileCopy(drm_memory, drm_memory_ver1)
 
-            empal_eco_crd = app_path & "\TELUM_SYS\forecasting\EMPAL" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".CRD"
-            drm_memory_ver1 = app_path & "\TELUM_SYS\forecasting\EMPAL.CRD"
+            drm_memory = app_path & "\TELUM_SYS\FORECASTING\EKFAC" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".bin"
+
+            drm_memory_ver1 = app_path & "\TELUM_SYS\FORECASTING\EKFAC.BIN"
+
+            If Dir(drm_memory_ver1, FileAttribute.Normal) <> "" Then
+                Kill(drm_memory_ver1)
+            End If
+
+            FileCopy(drm_memory, drm_memory_ver1)
+
+            empal_eco_crd = app_path & "\TELUM_SYS\FORECASTING\EMPAL" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".CRD"
+            drm_memory_ver1 = app_path & "\TELUM_SYS\FORECASTING\EMPAL.CRD"
 
             If Dir(drm_memory_ver1, FileAttribute.Normal) <> "" Then
                 Kill(drm_memory_ver1)
@@ -217,8 +217,8 @@ Public Class P7_8
 
             FileCopy(empal_eco_crd, drm_memory_ver1)
 
-            empal_eco_crd = app_path & "\TELUM_SYS\forecasting\DRAM" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".CRD"
-            drm_memory_ver1 = app_path & "\TELUM_SYS\forecasting\DRAM.CRD"
+            empal_eco_crd = app_path & "\TELUM_SYS\FORECASTING\DRAM" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".CRD"
+            drm_memory_ver1 = app_path & "\TELUM_SYS\FORECASTING\DRAM.CRD"
 
             If Dir(drm_memory_ver1, FileAttribute.Normal) <> "" Then
                 Kill(drm_memory_ver1)
@@ -237,8 +237,8 @@ Public Class P7_8
                 Y = Y - 1
             Else
 
-                empfcst_bin = app_path & "\TELUM_SYS\forecasting\EMPFCST" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".bin"
-                empfcst_bin_drm = app_path & "\TELUM_SYS\forecasting\EMPFCST.BIN"
+                empfcst_bin = app_path & "\TELUM_SYS\FORECASTING\EMPFCST" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".bin"
+                empfcst_bin_drm = app_path & "\TELUM_SYS\FORECASTING\EMPFCST.BIN"
 
                 ' A zero-length EMPFCST.BIN means the run did not produce a result. The
                 ' period-named copy is only replaced after this length check passes.
@@ -259,8 +259,8 @@ Public Class P7_8
                     FileCopy(empfcst_bin_drm, empfcst_bin)
                 End If
 
-                empal_eco_crd = app_path & "\TELUM_SYS\forecasting\EMPAL" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".out"
-                empfcst_bin_drm = app_path & "\TELUM_SYS\forecasting\EMPAL.OUT"
+                empal_eco_crd = app_path & "\TELUM_SYS\FORECASTING\EMPAL" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".out"
+                empfcst_bin_drm = app_path & "\TELUM_SYS\FORECASTING\EMPAL.OUT"
 
                 ' This test looks at the period-named .out rather than EMPAL.OUT. An existing but
                 ' empty EMPAL<yy><policy>.out ends the whole run at eco_failed.
@@ -289,8 +289,8 @@ Public Class P7_8
                 Y = Y - 1
             Else
 
-                drmfcst_bin = app_path & "\TELUM_SYS\forecasting\DRMFCST" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".bin"
-                drm_memory_bin = app_path & "\TELUM_SYS\forecasting\DRMFCST.BIN"
+                drmfcst_bin = app_path & "\TELUM_SYS\FORECASTING\DRMFCST" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".bin"
+                drm_memory_bin = app_path & "\TELUM_SYS\FORECASTING\DRMFCST.BIN"
 
                 If Dir(drm_memory_bin, FileAttribute.Normal) <> "" Then
 
@@ -307,8 +307,8 @@ Public Class P7_8
                     FileCopy(drm_memory_bin, drmfcst_bin)
                 End If
 
-                dram_eco_crd = app_path & "\TELUM_SYS\forecasting\DRAM" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".out"
-                drm_memory_bin = app_path & "\TELUM_SYS\forecasting\DRAM.OUT"
+                dram_eco_crd = app_path & "\TELUM_SYS\FORECASTING\DRAM" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".out"
+                drm_memory_bin = app_path & "\TELUM_SYS\FORECASTING\DRAM.OUT"
 
                 If Dir(dram_eco_crd, FileAttribute.Normal) <> "" Then
 
@@ -332,8 +332,8 @@ Public Class P7_8
             success = fcstcnvtexe(Y)
 
             'fcstcnvtexe
-            drmfcst_gis = app_path & "\TELUM_SYS\forecasting\DRMFCST" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".TXT"
-            drm_memory_ver1 = app_path & "\TELUM_SYS\forecasting\DRMFCST.TXT"
+            drmfcst_gis = app_path & "\TELUM_SYS\FORECASTING\DRMFCST" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".TXT"
+            drm_memory_ver1 = app_path & "\TELUM_SYS\FORECASTING\DRMFCST.TXT"
 
             If Dir(drmfcst_gis, FileAttribute.Normal) <> "" Then
                 Kill(drmfcst_gis)
@@ -343,8 +343,8 @@ Public Class P7_8
             drmfcst_bin = app_path & "\GIS\DRMFCST" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".TXT"
             FileCopy(drmfcst_gis, drmfcst_bin)
 
-            empfcst_gis = app_path & "\TELUM_SYS\forecasting\EMPFCST" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".TXT"
-            drm_memory_ver1 = app_path & "\TELUM_SYS\forecasting\EMPFCST.TXT"
+            empfcst_gis = app_path & "\TELUM_SYS\FORECASTING\EMPFCST" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".TXT"
+            drm_memory_ver1 = app_path & "\TELUM_SYS\FORECASTING\EMPFCST.TXT"
 
             If Dir(empfcst_gis, FileAttribute.Normal) <> "" Then
                 Kill(empfcst_gis)
@@ -359,16 +359,16 @@ Public Class P7_8
             Processing.Close()
 
             'Carry this period's forecast forward as the next period's base data
-            empfcst_bin_drm = app_path & "\TELUM_SYS\forecasting\EMPFCST.BIN"
-            drm_memory_ver1 = app_path & "\TELUM_SYS\forecasting\DRMEMP.BIN"
+            empfcst_bin_drm = app_path & "\TELUM_SYS\FORECASTING\EMPFCST.BIN"
+            drm_memory_ver1 = app_path & "\TELUM_SYS\FORECASTING\DRMEMP.BIN"
 
             If Dir(drm_memory_ver1, FileAttribute.Normal) <> "" Then
                 Kill(drm_memory_ver1)
             End If
             FileCopy(empfcst_bin_drm, drm_memory_ver1)
 
-            drm_memory_bin = app_path & "\TELUM_SYS\forecasting\DRMFCST.BIN"
-            drm_memory_ver1 = app_path & "\TELUM_SYS\forecasting\DRMDAT.BIN"
+            drm_memory_bin = app_path & "\TELUM_SYS\FORECASTING\DRMFCST.BIN"
+            drm_memory_ver1 = app_path & "\TELUM_SYS\FORECASTING\DRMDAT.BIN"
 
             If Dir(drm_memory_ver1, FileAttribute.Normal) <> "" Then
                 Kill(drm_memory_ver1)
@@ -509,7 +509,7 @@ done:
         time_pds = run_type_fy(iFcst_run)
 
         settingsBIN = app_path & "\TELUM_SYS\settings.txt"
-        settingsTXT = app_path & "\TELUM_SYS\forecasting\settings.txt"
+        settingsTXT = app_path & "\TELUM_SYS\FORECASTING\settings.txt"
 
         If Dir(settingsTXT, FileAttribute.Normal) <> "" Then
             Kill(settingsTXT)
@@ -520,9 +520,9 @@ done:
 
         For y = 1 To time_pds
 
-            empal_eco_out = app_path & "\TELUM_SYS\forecasting\EMPAL" & Mid(array_Forecast_Years(iFcst_run, y), 3, 2) & run_type(iFcst_run) & ".out"
+            empal_eco_out = app_path & "\TELUM_SYS\FORECASTING\EMPAL" & Mid(array_Forecast_Years(iFcst_run, y), 3, 2) & run_type(iFcst_run) & ".out"
 
-            dram_eco_out = app_path & "\TELUM_SYS\forecasting\DRAM" & Mid(array_Forecast_Years(iFcst_run, y), 3, 2) & run_type(iFcst_run) & ".out"
+            dram_eco_out = app_path & "\TELUM_SYS\FORECASTING\DRAM" & Mid(array_Forecast_Years(iFcst_run, y), 3, 2) & run_type(iFcst_run) & ".out"
 
             ' A period counts as finished only when both its EMPAL and DRAM .out files exist.
             ' Periods are checked in order, and each finished one gets its tick (period y uses
@@ -612,7 +612,7 @@ time_pds_error:
         iloop = 1
 
         Try
-            sWorkingDirectory = app_path & "\TELUM_SYS\FORECASTING\"
+            sWorkingDirectory = app_path & "\TELUM_SYS\FORECASTING"
             sProcessFileName = "CMD.EXE"
             sArguments = "/c EMPALT.EXE"
 
@@ -667,7 +667,7 @@ time_pds_error:
         'If zero then failed so run again
         'If blank then failed so run again
         '*********************************************************************************************
-        ls_file = app_path & "\TELUM_SYS\forecasting\EMPAL.OUT"
+        ls_file = app_path & "\TELUM_SYS\FORECASTING\EMPAL.OUT"
         ' The result comes from this check, not from the exit code or exception above. A missing
         ' or empty EMPAL.OUT returns False even after a clean exit. OrElse keeps FileLen from
         ' running on a missing file.
@@ -705,7 +705,7 @@ time_pds_error:
         iloop = 1
 
         Try
-            sWorkingDirectory = app_path & "\TELUM_SYS\FORECASTING\"
+            sWorkingDirectory = app_path & "\TELUM_SYS\FORECASTING"
             sProcessFileName = "CMD.EXE"
             sArguments = "/c DRAMT.EXE"
 
@@ -757,7 +757,7 @@ time_pds_error:
         'If zero then failed so run again
         'If blank then failed so run again
         '*********************************************************************************************
-        ls_file = app_path & "\TELUM_SYS\forecasting\DRAM.OUT"
+        ls_file = app_path & "\TELUM_SYS\FORECASTING\DRAM.OUT"
         ' The result comes from this check, not from the exit code above. Only a present,
         ' non-empty DRAM.OUT returns True.
         If Dir(ls_file, FileAttribute.Normal) = "" OrElse FileLen(ls_file) = 0 Then
@@ -795,7 +795,7 @@ time_pds_error:
         iloop = 1
 
         Try
-            sWorkingDirectory = app_path & "\TELUM_SYS\FORECASTING\"
+            sWorkingDirectory = app_path & "\TELUM_SYS\FORECASTING"
             sProcessFileName = "CMD.EXE"
             sArguments = "/c FCSTCNVT.EXE"
 

@@ -8,7 +8,9 @@ Imports ESRI.ArcGIS.Geodatabase
 Imports Microsoft.Office.Interop
 
 Public Class P7_8_1C
-    Private Declare Function SetCurrentDirectory Lib "kernel32" Alias "SetCurrentDirectoryA" (ByVal lpPathName As String) As Integer
+    Private Function SetCurrentDirectory(ByVal lpPathName As String) As Integer
+        ChDir(lpPathName)
+    End Function
     Private Declare Function GetCurrentDirectory Lib "kernel32" Alias "GetCurrentDirectoryA" (ByVal nBufferLength As Integer, ByVal lpBuffer As String) As Integer
 
     Private Sub P7_8_1C_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -6,7 +6,9 @@ Partial Public Class P7_8_3
     '            Forecast db
     'Comment:   Confirmation of user's selection
     '
-    Private Declare Function SetCurrentDirectory Lib "kernel32"  Alias "SetCurrentDirectoryA"(ByVal lpPathName As String) As Integer
+    Private Function SetCurrentDirectory(ByVal lpPathName As String) As Integer
+        ChDir(lpPathName)
+    End Function
     Private Declare Function GetCurrentDirectory Lib "kernel32"  Alias "GetCurrentDirectoryA"(ByVal nBufferLength As Integer, ByVal lpBuffer As String) As Integer
     Private Sub P7_8_3_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         'Setting the backcolor, background, title and positioning of the form
@@ -208,25 +210,25 @@ Err_TableExists:
                 For i = 1 To j
                     ' Output names use the 3rd and 4th characters of the forecast year, e.g. year
                     ' 2030 with run type "BL" gives EMPAL30BL.OUT and DRAM30BL.OUT.
-                    x = "EMPAL" & Mid(array_Forecast_Years(iFcst_run, i), 3, 2) & run_type(iFcst_run) & ".OUT"
-                    z = "DRAM" & Mid(array_Forecast_Years(iFcst_run, i), 3, 2) & run_type(iFcst_run) & ".OUT"
-                    If Dir(app_path & "\TELUM_SYS\Forecasting\" & x) <> "" Then
+                    x = "EMPAL" & Mid(array_Forecast_Years(iFcst_run, i), 3, 2) & run_type(iFcst_run) & ".out"
+                    z = "DRAM" & Mid(array_Forecast_Years(iFcst_run, i), 3, 2) & run_type(iFcst_run) & ".out"
+                    If Dir(app_path & "\TELUM_SYS\FORECASTING\" & x) <> "" Then
                         'object is copied
-                        FileCopy(app_path & "\TELUM_SYS\Forecasting\" & x, app_path & "\" & oldFcstDir & "\" & x)
+                        FileCopy(app_path & "\TELUM_SYS\FORECASTING\" & x, app_path & "\" & oldFcstDir & "\" & x)
                     End If
-                    If Dir(app_path & "\TELUM_SYS\Forecasting\" & z) <> "" Then
+                    If Dir(app_path & "\TELUM_SYS\FORECASTING\" & z) <> "" Then
                         'object is copied
-                        FileCopy(app_path & "\TELUM_SYS\Forecasting\" & z, app_path & "\" & oldFcstDir & "\" & z)
+                        FileCopy(app_path & "\TELUM_SYS\FORECASTING\" & z, app_path & "\" & oldFcstDir & "\" & z)
                     End If
                     ' The copy must come before the delete, or the previous outputs are lost. Dir
                     ' is checked again here, so a file that never existed is skipped.
-                    If Dir(app_path & "\TELUM_SYS\Forecasting\" & x) <> "" Then
+                    If Dir(app_path & "\TELUM_SYS\FORECASTING\" & x) <> "" Then
                         'object is deleted
-                        Kill(app_path & "\TELUM_SYS\Forecasting\" & x)
+                        Kill(app_path & "\TELUM_SYS\FORECASTING\" & x)
                     End If
-                    If Dir(app_path & "\TELUM_SYS\Forecasting\" & z) <> "" Then
+                    If Dir(app_path & "\TELUM_SYS\FORECASTING\" & z) <> "" Then
                         'object is deleted
-                        Kill(app_path & "\TELUM_SYS\Forecasting\" & z)
+                        Kill(app_path & "\TELUM_SYS\FORECASTING\" & z)
                     End If
                 Next i
             End If
@@ -269,15 +271,15 @@ Err_TableExists:
             If Check1(5).CheckState = System.Windows.Forms.CheckState.Checked Then
                 'delete the employment and dram files from the previous forecast
                 For i = 1 To j
-                    x = "EMPAL" & Mid(array_Forecast_Years(iFcst_run, i), 3, 2) & run_type(iFcst_run) & ".OUT"
-                    z = "DRAM" & Mid(array_Forecast_Years(iFcst_run, i), 3, 2) & run_type(iFcst_run) & ".OUT"
-                    If Dir(app_path & "\TELUM_SYS\Forecasting\" & x) <> "" Then
+                    x = "EMPAL" & Mid(array_Forecast_Years(iFcst_run, i), 3, 2) & run_type(iFcst_run) & ".out"
+                    z = "DRAM" & Mid(array_Forecast_Years(iFcst_run, i), 3, 2) & run_type(iFcst_run) & ".out"
+                    If Dir(app_path & "\TELUM_SYS\FORECASTING\" & x) <> "" Then
                         'file is deleted
-                        Kill(app_path & "\TELUM_SYS\Forecasting\" & x)
+                        Kill(app_path & "\TELUM_SYS\FORECASTING\" & x)
                     End If
-                    If Dir(app_path & "\TELUM_SYS\Forecasting\" & z) <> "" Then
+                    If Dir(app_path & "\TELUM_SYS\FORECASTING\" & z) <> "" Then
                         'file is deleted
-                        Kill(app_path & "\TELUM_SYS\Forecasting\" & z)
+                        Kill(app_path & "\TELUM_SYS\FORECASTING\" & z)
                     End If
                 Next i
                 P7_8_4.Show()
@@ -285,15 +287,15 @@ Err_TableExists:
             ElseIf Check1(3).CheckState = System.Windows.Forms.CheckState.Checked Then
                 'delete the employment and dram files from the previous forecast
                 For i = 1 To j
-                    x = "EMPAL" & Mid(array_Forecast_Years(iFcst_run, i), 3, 2) & run_type(iFcst_run) & ".OUT"
-                    z = "DRAM" & Mid(array_Forecast_Years(iFcst_run, i), 3, 2) & run_type(iFcst_run) & ".OUT"
-                    If Dir(app_path & "\TELUM_SYS\Forecasting\" & x) <> "" Then
+                    x = "EMPAL" & Mid(array_Forecast_Years(iFcst_run, i), 3, 2) & run_type(iFcst_run) & ".out"
+                    z = "DRAM" & Mid(array_Forecast_Years(iFcst_run, i), 3, 2) & run_type(iFcst_run) & ".out"
+                    If Dir(app_path & "\TELUM_SYS\FORECASTING\" & x) <> "" Then
                         'file is deleted
-                        Kill(app_path & "\TELUM_SYS\Forecasting\" & x)
+                        Kill(app_path & "\TELUM_SYS\FORECASTING\" & x)
                     End If
-                    If Dir(app_path & "\TELUM_SYS\Forecasting\" & z) <> "" Then
+                    If Dir(app_path & "\TELUM_SYS\FORECASTING\" & z) <> "" Then
                         'file is deleted
-                        Kill(app_path & "\TELUM_SYS\Forecasting\" & z)
+                        Kill(app_path & "\TELUM_SYS\FORECASTING\" & z)
                     End If
                 Next i
                 FileNum = FreeFile()
@@ -303,7 +305,7 @@ Err_TableExists:
                 PrintLine(FileNum, "p4_28")
                 FileClose(FileNum)
                 FileNum = FreeFile()
-                FileOpen(FileNum, app_path & "\TELUM_SYS\CALIB_FLAG.txt", OpenMode.Output)
+                FileOpen(FileNum, app_path & "\TELUM_SYS\CALIB_FLAG.TXT", OpenMode.Output)
                 PrintLine(FileNum, "Calib Flag: Rerun")
                 FileClose(FileNum)
 
@@ -326,17 +328,17 @@ Err_TableExists:
                 PrintLine(FileNum, "p5_29")
                 FileClose(FileNum)
                 FileNum = FreeFile()
-                FileOpen(FileNum, app_path & "\TELUM_SYS\CALIB_FLAG.txt", OpenMode.Output)
+                FileOpen(FileNum, app_path & "\TELUM_SYS\CALIB_FLAG.TXT", OpenMode.Output)
                 PrintLine(FileNum, "Calib Flag: Rerun")
                 FileClose(FileNum)
                 ' Removes calibration outputs numbered 1 to the category count, e.g. a count of 3
                 ' removes ecalib1.out to ecalib3.out.
                 For i = 1 To empl_cat_count
-                    x = app_path & "\TELUM_SYS\calib\ecalib" & i & ".out"
+                    x = app_path & "\TELUM_SYS\CALIB\ecalib" & i & ".out"
                     If Dir(x) <> "" Then Kill(x)
                 Next
                 For i = 1 To hh_cat_count
-                    z = app_path & "\TELUM_SYS\calib\dcalib" & i & ".out"
+                    z = app_path & "\TELUM_SYS\CALIB\dcalib" & i & ".out"
                     If Dir(z) <> "" Then Kill(z)
                 Next
                 d = app_path & "\DATA\impsetout.txt"

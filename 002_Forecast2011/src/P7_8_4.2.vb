@@ -160,51 +160,51 @@ Partial Public Class P7_8_4
     ''' Each button has an enter/leave pair that shows its _on image under the pointer and its _off
     ''' image otherwise. Keep both handlers of a pair together, or the highlight will not clear.
     ''' </summary>
-    Private Sub btnOK_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnOK_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.MouseEnter
         btnOK.BackgroundImage = My.Resources.ok_on
     End Sub
 
-    Private Sub btnOK_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnOK_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.MouseLeave
         btnOK.BackgroundImage = My.Resources.ok_off
     End Sub
 
-    Private Sub btnNext_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnNext_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNext.MouseEnter
         btnNext.BackgroundImage = My.Resources.next_on
     End Sub
 
-    Private Sub btnNext_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnNext_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNext.MouseLeave
         btnNext.BackgroundImage = My.Resources.next_off
     End Sub
 
-    Private Sub btnBack_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnBack_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBack.MouseEnter
         btnBack.BackgroundImage = My.Resources.back_on
     End Sub
 
-    Private Sub btnBack_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnBack_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBack.MouseLeave
         btnBack.BackgroundImage = My.Resources.back_off
     End Sub
 
-    Private Sub btnReturnMain_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnReturnMain_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReturnMain.MouseEnter
         btnReturnMain.BackgroundImage = My.Resources.main_menu_on
     End Sub
 
-    Private Sub btnReturnMain_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnReturnMain_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReturnMain.MouseLeave
         btnReturnMain.BackgroundImage = My.Resources.main_menu_off
     End Sub
 
-    Private Sub btnPrint_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPrint_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.MouseEnter
         btnPrint.BackgroundImage = My.Resources.print_screen_on
     End Sub
 
-    Private Sub btnPrint_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPrint_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.MouseLeave
         btnPrint.BackgroundImage = My.Resources.print_screen_off
     End Sub
 
-    Private Sub btnExit_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnExit_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.MouseEnter
         btnExit.BackgroundImage = My.Resources.exit_on
     End Sub
 
-    Private Sub btnExit_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnExit_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.MouseLeave
         btnExit.BackgroundImage = My.Resources.exit_off
     End Sub
 

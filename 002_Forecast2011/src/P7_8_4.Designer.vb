@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class P7_8_4
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
@@ -1985,4 +2001,95 @@ Partial Class P7_8_4
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents Frame2 As System.Windows.Forms.Panel
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents PrintForm As Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
+    Friend WithEvents ToolTipTelum As System.Windows.Forms.ToolTip
+    Public WithEvents _Label3_0 As System.Windows.Forms.Label
+    Public WithEvents _Label3_1 As System.Windows.Forms.Label
+    Public WithEvents _Label3_4 As System.Windows.Forms.Label
+    Public WithEvents _Label3_6 As System.Windows.Forms.Label
+    Public WithEvents _Label3_18 As System.Windows.Forms.Label
+    Public WithEvents _txtFcst_0 As System.Windows.Forms.TextBox
+    Public WithEvents _txtFcst_1 As System.Windows.Forms.TextBox
+    Public WithEvents _txtFcst_2 As System.Windows.Forms.TextBox
+    Public WithEvents _txtFcst_3 As System.Windows.Forms.TextBox
+    Public WithEvents _txtFcst_4 As System.Windows.Forms.TextBox
+    Public WithEvents _txtFcst_5 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_0 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_1 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_2 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_3 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_4 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_5 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_6 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_7 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_8 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_9 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_10 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_11 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_12 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_13 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_14 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_15 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_16 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_17 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_18 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_19 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_20 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_21 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_22 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_23 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_24 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_25 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_26 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_27 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_28 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_29 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_30 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_31 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_32 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_33 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_34 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_35 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_36 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_37 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_38 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_39 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_40 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_41 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_42 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_43 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_44 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_45 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_46 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_47 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_48 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_49 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_50 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_51 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_52 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_53 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_54 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_55 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_56 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_57 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_58 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_59 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_60 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_61 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_62 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_63 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_64 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_65 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_66 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_67 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_68 As System.Windows.Forms.TextBox
+    Public WithEvents _txtReport_69 As System.Windows.Forms.TextBox
+    Friend WithEvents lblAbout As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblHelp As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblProjectName As System.Windows.Forms.Label
+    Friend WithEvents picTitle As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlBackground As System.Windows.Forms.Panel
 End Class

@@ -325,4 +325,63 @@ Partial Public Class P7_8_4
 		Next i
 		
 	End Sub
+
+	Private Sub P7_8_4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+		Me.Location = New Point(formLocationX, formLocationY)
+		Me.BackColor = formBackColor
+		Me.BackgroundImage = formBackground
+		Me.BackgroundImageLayout = ImageLayout.Center
+		Me.picTitle.Image = formTitle
+		Me.lblProjectName.Text = region_name
+		Me.pnlBackground.BackColor = Color.FromArgb(100, 34, 69, 138)
+		Call ButtonVisible()
+		Call LoadForm()
+	End Sub
+
+	Private Sub P7_8_4_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+		Me.Dispose()
+	End Sub
+
+	Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+		Call CloseForm()
+		prior_screen = "P7_8_4"
+		P7_13.Show()
+		Me.Close()
+	End Sub
+
+	Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.Click
+		If prior_screen = "P7_8_3" Then
+			P7_8_3.Show()
+		Else
+			P7_26_1.Show()
+		End If
+		Me.Close()
+	End Sub
+
+	Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+		f_back = "P7_26_1"
+		f_exit = "P7_26_1"
+		P7_E.Show()
+		Me.Close()
+	End Sub
+
+	Private Sub lblAbout_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblAbout.LinkClicked
+		frmAbout.ShowDialog()
+	End Sub
+
+	Private Sub lblHelp_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblHelp.LinkClicked
+		Help.ShowHelp(Me, "TelumHelp.chm", HelpNavigator.AssociateIndex)
+	End Sub
+
+	''' <summary>
+	''' On this step only Exit, Back and Next are shown.
+	''' </summary>
+	Private Sub ButtonVisible()
+		btnExit.Visible = True
+		btnPrint.Visible = False
+		btnReturnMain.Visible = False
+		btnBack.Visible = True
+		btnNext.Visible = True
+		btnOK.Visible = False
+	End Sub
 End Class

@@ -146,7 +146,7 @@ DBError:
     ''' </summary>
     Function CreateDB()
         On Error GoTo DBError 'Check if there is Error and go to the DBError line level
-        Dim dbFileName As String = My.Application.Info.DirectoryPath & "\TELUM_SYS\" & run_type(iFcst_run) & "_FORCST_OUT.mdb"
+        Dim dbFileName As String = app_path & "\TELUM_SYS\" & run_type(iFcst_run) & "_FORCST_OUT.mdb"
 
         If My.Computer.FileSystem.FileExists(dbFileName) Then Exit Function
         ' This locale string matches DAO's general collating order.
@@ -276,7 +276,7 @@ DBError:
         Dim temp() As String
         Dim categories() As String
         Dim longs() As Integer
-        SettingsPath = My.Application.Info.DirectoryPath & "\TELUM_SYS\settings.txt"
+        SettingsPath = app_path & "\TELUM_SYS\settings.txt"
 
         If Not fso.FileExists(SettingsPath) Then
             MsgBox(SettingsPath & " does not exist.")

@@ -221,4 +221,91 @@ ErrorHandler:
         Return False
     End Function
 
+    ''' <summary>
+    ''' A density DB is out of date when it is missing or older than a file it is computed from: the
+    ''' GIS CSV files, the Zone shapefile or the output DB of a run type.
+    ''' </summary>
+    Private Function DBOutOfDate(ByRef strMappingOptionType As String) As Boolean
+        Dim strDBFileName As String = app_path & "\TELUM_SYS\" & strMappingOptionType & ".mdb"
+        Dim strPolicy As Object
+
+        If Not System.IO.File.Exists(strDBFileName) Then Return True
+        If fileOutOfDate(strDBFileName, app_path & "\TELUM_SYS\GIS_emp.csv") Then Return True
+        If fileOutOfDate(strDBFileName, app_path & "\TELUM_SYS\GIS_hh.csv") Then Return True
+        If fileOutOfDate(strDBFileName, app_path & "\TELUM_SYS\GIS_lu.csv") Then Return True
+        If fileOutOfDate(strDBFileName, app_path & "\Zone.shp") Then Return True
+        For Each strPolicy In mPolicyNames
+            If fileOutOfDate(strDBFileName, app_path & "\TELUM_SYS\" & strPolicy & "_FORCST_OUT.mdb") Then Return True
+        Next strPolicy
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Makes the DB anew, replacing an older file: one table named after the type, with Zone and a
+    ''' field for each variable whose densities were computed.
+    ''' </summary>
+    Private Function CreateDB(ByRef strDBFileName As String, ByRef strMappingOptionType As String) As Boolean
+        On Error GoTo ErrorHandler
+
+        Dim pDB As Database
+        Dim strFields() As String
+        Dim keys() As Object
+        Dim i As Integer
+
+        keys = computedDensities(strMappingOptionType).Keys
+        ReDim strFields(UBound(keys))
+        For i = 0 To UBound(keys)
+            strFields(i) = CStr(keys(i))
+        Next i
+
+        If System.IO.File.Exists(strDBFileName) Then Kill(strDBFileName)
+        pDB = DBDE.CreateDatabase(strDBFileName, ";LANGID=0x0409;CP=1252;COUNTRY=0")
+        CreateDB = CreateTable(pDB, strMappingOptionType, strFields)
+        pDB.Close()
+        Exit Function
+
+ErrorHandler:
+        MsgBox("Create DB: Error " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.OkOnly, "Error")
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Writes one row per zone: the zone and its computed density for every variable.
+    ''' </summary>
+    Private Function SaveComputedDensity(ByRef strDBFileName As String, ByRef strMappingOptionType As String) As Boolean
+        On Error GoTo ErrorHandler
+
+        Dim pDB As Database
+        Dim rs As Recordset
+        Dim densities As Scripting.Dictionary
+        Dim zone, strField As Object
+
+        densities = computedDensities(strMappingOptionType)
+        pDB = DBDE.OpenDatabase(strDBFileName)
+        rs = pDB.OpenRecordset(strMappingOptionType, RecordsetTypeEnum.dbOpenDynaset)
+        For Each zone In mAdjacenciesByZone.Keys
+            rs.AddNew()
+            rs.Fields("Zone").Value = zone
+            For Each strField In densities.Keys
+                rs.Fields(strField).Value = densities.Item(strField).Item(zone)
+            Next strField
+            rs.Update()
+        Next zone
+        rs.Close()
+        pDB.Close()
+        Return True
+
+ErrorHandler:
+        MsgBox("Save Computed Density: Error " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.OkOnly, "Error")
+        Return False
+    End Function
+
+    Private Function computedDensities(ByVal strMappingOptionType As String) As Scripting.Dictionary
+        Select Case strMappingOptionType
+            Case "EmploymentWeightedDensity" : Return mWeightedEmpDensities
+            Case "HouseholdsWeightedDensity" : Return mWeightedHHDensities
+            Case Else : Return mHHDensityGradients
+        End Select
+    End Function
+
 End Module

@@ -31,7 +31,7 @@ Module load_forecast_results
             iLine = FreeFile()
             ' The file name takes characters 3 and 4 of the year, so year 2030 reads empfcst30<run
             ' type>.TXT. Two years with the same last two digits would read the same file.
-            FileOpen(iLine, app_path & "\TELUM_SYS\forecasting\empfcst" & Mid$(array_Forecast_Years(iFcst_run, k), 3, 2) & run_type(iFcst_run) & ".TXT", OpenMode.Input)
+            FileOpen(iLine, app_path & "\TELUM_SYS\FORECASTING\EMPFCST" & Mid$(array_Forecast_Years(iFcst_run, k), 3, 2) & run_type(iFcst_run) & ".TXT", OpenMode.Input)
             'load data from file.
             Do While Not EOF(iLine)
                 ' fcst holds indexes 0 to 800, so a file with more than 800 lines raises an index
@@ -357,7 +357,7 @@ errload_empfcst:
             iLine = FreeFile()
             ' The file name uses characters 3 and 4 of the year, so year 2030 reads drmfcst30<run
             ' type>.TXT.
-            FileOpen(iLine, app_path & "\TELUM_SYS\forecasting\drmfcst" & Mid$(array_Forecast_Years(iFcst_run, k), 3, 2) & run_type(iFcst_run) & ".TXT", OpenMode.Input)
+            FileOpen(iLine, app_path & "\TELUM_SYS\FORECASTING\DRMFCST" & Mid$(array_Forecast_Years(iFcst_run, k), 3, 2) & run_type(iFcst_run) & ".TXT", OpenMode.Input)
             'load data from file.
             Do While Not EOF(iLine)
                 ' A file with more than 800 lines overflows fcst and ends in the handler.

@@ -1455,7 +1455,7 @@ ErrorHandler:
     ''' </summary>
     Public Sub create_atrmod_crd(ByRef runtype As String)
         Dim fileNum As Short = CShort(FreeFile())
-        FileOpen(fileNum, app_path & "\TELUM_SYS\forecasting\ATRMOD\ATRMOD.CRD", OpenMode.Output)
+        FileOpen(fileNum, app_path & "\TELUM_SYS\FORECASTING\ATRMOD\ATRMOD.CRD", OpenMode.Output)
         If runtype = "RES" Then
             PrintLine(fileNum, PadRightString(zone_number, 4) & PadRightString(r_atrmod_run, 4) & PadRightString(r_res_4_dram, 4) & PadRightString(CStr(hh_cat_count), 4) & PadRightString(r_res_source, 4) & PadRightString(r_mod_procedure, 4) & PadRightString(r_atten_factor, 7) & PadRightString(r_input_file1, 4) & PadRightString(r_input_file2, 4) & PadRightString(r_input_file3, 4) & PadRightString(r_input_file4, 4) & PadRightString(r_input_file5, 4) & PadRightString(r_input_file6, 4) & PadRightString(r_input_file7, 4) & PadRightString(r_input_file8, 5))
         ElseIf runtype = "EMP" Then

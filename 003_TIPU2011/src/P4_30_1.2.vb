@@ -80,6 +80,49 @@ Partial Public Class P4_30_1
     Private Sub LoadValue1()
 
     End Sub
+
+    ''' <summary>
+    ''' Fills the 8x8 grid (index = row * 8 + column) with the employment correlation rows of the
+    ''' data check: row r comes from corr_text_value(r + 1), whose token 0 names the row and tokens
+    ''' 1 to 8 hold the values. Both headers show the employment categories. As the screen says,
+    ''' only current to lag employment of the same type, the diagonal, is checked against the
+    ''' expected range 0.75 to 0.95; a value out of it turns red, is listed, and enables its link as
+    ''' on P4_30.
+    ''' </summary>
+    Private Sub P4_30_1_LoadValues()
+        Dim rows()() As String = {corr_text_value1, corr_text_value2, corr_text_value3, corr_text_value4, corr_text_value5, corr_text_value6, corr_text_value7, corr_text_value8}
+        Dim row, col As Integer
+        Dim cell As TextBox
+
+        For col = 0 To 7
+            lblCurrEmpCat(col).Text = curr_empl_cat(col + 1)
+            lblLagEmpCat(col).Text = curr_empl_cat(col + 1)
+        Next
+        For row = 0 To 7
+            For col = 0 To 7
+                txtCat(row * 8 + col).Text = rows(row)(col + 1)
+            Next
+            cell = txtCat(row * 9)
+            If IsNumeric(cell.Text) Then
+                If CDbl(cell.Text) <= 0.1 Then
+                    List1.Items.Add(curr_empl_cat(row + 1) & ": See No Correlation.")
+                    cell.ForeColor = ColorTranslator.FromOle(&HC0&)
+                    no_flag = True
+                ElseIf CDbl(cell.Text) < 0.75 Then
+                    List1.Items.Add(curr_empl_cat(row + 1) & ": See Low Correlation.")
+                    cell.ForeColor = ColorTranslator.FromOle(&HC0&)
+                    low_flag = True
+                ElseIf CDbl(cell.Text) > 0.95 Then
+                    List1.Items.Add(curr_empl_cat(row + 1) & ": See High Correlation.")
+                    cell.ForeColor = ColorTranslator.FromOle(&HC0&)
+                    high_flag = True
+                End If
+            End If
+        Next
+        lnkNoCorr.Enabled = no_flag
+        lnkLowCorr.Enabled = low_flag
+        lnkHiCorr.Enabled = high_flag
+    End Sub
     Private Sub lnkNoCorr_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lnkNoCorr.Click
         P4_31_A.Show()
         ' &H800080 has equal red and blue, so it is the same purple in OLE (BGR) order. It marks

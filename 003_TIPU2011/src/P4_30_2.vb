@@ -196,7 +196,7 @@ Public Class P4_30_2
             End If
         End If
 
-        If Dir(app_path & "\TELUM_SYS\gis_lu.prn") <> "" Then
+        If Dir(app_path & "\TELUM_SYS\GIS_lu.prn") <> "" Then
             If FileLen(app_path & "\TELUM_SYS\GIS_lu.prn") = 0 Then
                 Me.Close()
                 Exit Sub
@@ -205,7 +205,7 @@ Public Class P4_30_2
             End If
         End If
 
-        If Dir(app_path & "\TELUM_SYS\gis_hh.prn") <> "" Then
+        If Dir(app_path & "\TELUM_SYS\GIS_hh.prn") <> "" Then
             If FileLen(app_path & "\TELUM_SYS\GIS_hh.prn") = 0 Then
                 Me.Close()
                 Exit Sub

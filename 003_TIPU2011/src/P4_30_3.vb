@@ -157,7 +157,7 @@ Public Class P4_30_3
             ' Only the printer name is taken from the dialog. The margins and landscape setting
             ' made above stay in force.
             PrintForm.PrinterSettings.PrinterName = objPrintDialog.PrinterSettings.PrinterName
-            PrintForm.Print(Me)
+            PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
 
         btnPrint.Visible = True

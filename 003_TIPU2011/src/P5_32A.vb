@@ -66,7 +66,7 @@ Public Class P5_32A
 
         'open text file
         fileNumber = FreeFile()
-        strSession = Dir(app_path & "\data\impd.txt")
+        strSession = Dir(app_path & "\DATA\IMPD.TXT")
         ' Dir returns an empty string when impd.txt is missing. In that case P5_31_A is shown and
         ' this form still opens, but with an empty chart.
         If strSession = "" Then
@@ -74,9 +74,7 @@ Public Class P5_32A
             prior_screen = "p5_32a"
             P5_31_A.Show()
         Else
-            ' Windows paths ignore case, so "\DATA" opens the same file that "\data" was checked
-            ' against.
-            FileOpen(fileNumber, app_path & "\DATA\impd.txt", OpenMode.Input)
+            FileOpen(fileNumber, app_path & "\DATA\IMPD.TXT", OpenMode.Input)
 
             ' read the impedance lines into the array
             i = 1

@@ -222,7 +222,9 @@ Module ModTipu
 1:
 
         ' Any error while reading progress2.txt, including a missing file, lands here and falls
-        ' back to the older progress file.
+        ' back to the older progress file. GoTo -1 ends the first error, so that a second one
+        ' reaches label 2 instead of Main's handler.
+        On Error GoTo -1
         On Error GoTo 2
         FileOpen(4, app_path & "\TELUM_SYS\progress.txt", OpenMode.Input)
         i = 1
@@ -334,7 +336,7 @@ Module ModTipu
 
         ' Passes the zone count to the data folder for later use. The two leading spaces are part
         ' of the written line.
-        FileOpen(10, app_path & "\data\impsettings.txt", OpenMode.Output)
+        FileOpen(10, app_path & "\DATA\impsettings.txt", OpenMode.Output)
         PrintLine(10, "  " & total_zones)
         FileClose(10)
     End Sub

@@ -8,14 +8,16 @@ Public NotInheritable Class Dialogs
     Private Shared ReadOnly answers As New Queue(Of DialogResult)
     Private Shared ReadOnly formActions As New Dictionary(Of String, Action(Of Form))(StringComparer.OrdinalIgnoreCase)
     Private Shared WithEvents watch As Timer
+    Private Shared watchThread As System.Threading.Thread
 
     ' Clears the answers, actions and kept texts, and starts watching (call on the UI thread).
     Public Shared Sub Reset()
         Messages.Clear()
         answers.Clear()
         formActions.Clear()
-        If watch Is Nothing Then
+        If watch Is Nothing OrElse watchThread IsNot System.Threading.Thread.CurrentThread Then
             watch = New Timer With {.Interval = 50}
+            watchThread = System.Threading.Thread.CurrentThread
             watch.Start()
         End If
     End Sub

@@ -1,0 +1,79 @@
+Public Class P7_4
+
+    Private Sub P7_4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Location = New Point(formLocationX, formLocationY)
+        Me.BackColor = formBackColor
+        Me.BackgroundImage = formBackground
+        Me.BackgroundImageLayout = ImageLayout.Center
+        Me.picTitle.Image = formTitle
+        Me.lblProjectName.Text = region_name
+        Me.pnlBackground.BackColor = Color.FromArgb(100, 34, 69, 138)
+    End Sub
+
+    Private Sub P7_4_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Me.Dispose()
+    End Sub
+
+    Private Sub btnGO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGO.Click
+        Dim p As Short
+        Dim fyear As Short
+        On Error GoTo ErrorHandler
+
+        For p = 1 To run_type_fy(iFcst_run)
+            fyear = array_Forecast_Years(iFcst_run, p)
+            create_forecast_emp_crd(fyear, p)
+        Next p
+
+        P7_7.Show()
+        Me.Close()
+        Exit Sub
+
+        ErrorHandler:
+        MsgBox("Error! TELUM was unable to write the employment model input file for " & fyear & ".", MsgBoxStyle.OkOnly, "Troubleshoot")
+    End Sub
+
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+        f_back = "P7_4"
+        f_exit = "P7_4"
+        P7_E.Show()
+        Me.Close()
+    End Sub
+
+    Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.Click
+        P7_3.Show()
+        Me.Close()
+    End Sub
+
+    Private Sub lblAbout_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblAbout.LinkClicked
+        frmAbout.ShowDialog()
+    End Sub
+
+    Private Sub lblHelp_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblHelp.LinkClicked
+        Help.ShowHelp(Me, "TelumHelp.chm", HelpNavigator.AssociateIndex)
+    End Sub
+
+    Private Sub btnGO_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnGO.MouseEnter
+        btnGO.BackgroundImage = My.Resources.go_on
+    End Sub
+
+    Private Sub btnGO_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnGO.MouseLeave
+        btnGO.BackgroundImage = My.Resources.go_off
+    End Sub
+
+    Private Sub btnExit_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.MouseEnter
+        btnExit.BackgroundImage = My.Resources.exit_on
+    End Sub
+
+    Private Sub btnExit_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.MouseLeave
+        btnExit.BackgroundImage = My.Resources.exit_off
+    End Sub
+
+    Private Sub btnBack_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBack.MouseEnter
+        btnBack.BackgroundImage = My.Resources.back_on
+    End Sub
+
+    Private Sub btnBack_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBack.MouseLeave
+        btnBack.BackgroundImage = My.Resources.back_off
+    End Sub
+
+End Class

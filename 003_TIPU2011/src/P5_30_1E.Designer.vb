@@ -1,0 +1,29 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class P5_30_1E
+    Inherits TipuScreen
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.pnlBackground.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'lblHeading
+        '
+        Me.lblHeading.Text = "Preparing IMPD.TXT"
+        '
+        'lblMessage
+        '
+        Me.lblMessage.Text = "Save the table as a text file named IMPD.TXT in the DATA folder" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "of TELUM."
+        '
+        'P5_30_1E
+        '
+        Me.Name = "P5_30_1E"
+        Me.Text = "TELUM - P5.30.1E"
+        Me.pnlBackground.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

@@ -1,0 +1,29 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class P5_30_2
+    Inherits TipuScreen
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.pnlBackground.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'lblHeading
+        '
+        Me.lblHeading.Text = "Reading IMPD.TXT"
+        '
+        'lblMessage
+        '
+        Me.lblMessage.Text = "Find the smallest and the largest impedance of the table."
+        '
+        'P5_30_2
+        '
+        Me.Name = "P5_30_2"
+        Me.Text = "TELUM - P5.30.2"
+        Me.pnlBackground.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

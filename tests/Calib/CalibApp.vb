@@ -1,0 +1,70 @@
+Imports System.Reflection
+
+Namespace Calib
+    ' Starts Calib behind its licence check as its start does (frmStartup's Load runs modCalib.Main) in a
+    ' fresh copy of the app folder, and drives its screens. Call on the UI thread.
+    Friend NotInheritable Class CalibApp
+        ' Lays out a fresh app folder, lets the test change its data, then starts Calib in it.
+        Public Shared Function Start(Optional prepare As Action(Of String) = Nothing) As String
+            Dim folder = AppFolder.Fresh()
+            If prepare IsNot Nothing Then prepare(folder)
+            CloseAll()
+            Dialogs.Reset()
+            Calib2011.modCalib.app_path = folder
+            Dim startup As New Calib2011.frmStartup()
+            startup.Show()
+            Return folder
+        End Function
+
+        ' Writes the screen key that Calib resumes at.
+        Public Shared Function At(key As String) As Action(Of String)
+            Return Sub(f) File.WriteAllText(TelumSys(f, "progress3.txt"), key & vbCrLf)
+        End Function
+
+        Public Shared Function TelumSys(folder As String, ParamArray names() As String) As String
+            Return Path.Combine({folder, "TELUM_SYS"}.Concat(names).ToArray())
+        End Function
+
+        ' Closes every open screen, as the end of a process would.
+        Public Shared Sub CloseAll()
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                f.Close()
+                f.Dispose()
+            Next
+        End Sub
+
+        ' The one visible screen of that type.
+        Public Shared Function Screen(Of T As Form)() As T
+            Return Application.OpenForms.OfType(Of T)().Single(Function(f) f.Visible)
+        End Function
+
+        Public Shared Function IsOpen(Of T As Form)() As Boolean
+            Return Application.OpenForms.OfType(Of T)().Any(Function(f) f.Visible)
+        End Function
+
+        ' The names of the visible screens, the hidden start form aside.
+        Public Shared Function OpenScreens() As String()
+            Application.DoEvents()
+            Return Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso TypeOf f IsNot Calib2011.frmStartup).Select(Function(f) f.Name).ToArray()
+        End Function
+
+        ' Clicks a button or label of a screen as the user does.
+        Public Shared Sub Click(control As Control)
+            Dim m = GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+            m.Invoke(control, New Object() {EventArgs.Empty})
+        End Sub
+
+        ' Processes of the given exe started from the folder; the test ends them.
+        Public Shared Function Started(folder As String, exe As String) As Process()
+            Return Process.GetProcesses().Where(Function(p) CommandLine(p).Contains(exe) AndAlso CommandLine(p).Contains(folder)).ToArray()
+        End Function
+
+        Private Shared Function CommandLine(p As Process) As String
+            Try
+                Return File.ReadAllText("/proc/" & p.Id & "/cmdline").Replace(ChrW(0), " "c)
+            Catch ex As Exception
+                Return ""
+            End Try
+        End Function
+    End Class
+End Namespace

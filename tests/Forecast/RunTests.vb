@@ -1,0 +1,92 @@
+Imports Forecast2011
+
+Namespace Forecast
+    ' The forecast menu and the runs it makes: J11 new run, J12 re-run, J13 what to change, J14 fewer periods.
+    Public Class RunTests
+        ' J11, J13, J14: a new run "ALT" (a name over 3 characters is refused), then projections only,
+        ' then one forecast period fewer.
+        <Fact>
+        Public Sub NewRunThenFewerPeriods()
+            UiThread.Run(Sub()
+                             Dialogs.Reset()
+                             Dim dir = ForecastApp.Start("P7_8_1")
+                             Dim menu = CType(Shown("P7_8_1"), P7_8_1)
+                             menu.radNew.Checked = True
+                             menu.btnNext.PerformClick()
+                             Assert.True(modForecast.option_forecast_new_flag)
+
+                             Dim newRun = CType(Shown("P7_8_1B"), P7_8_1B)
+                             newRun.txtLabel.Text = "ALT1"
+                             newRun.txtDesc.Text = "Alternative"
+                             newRun.btnNext.PerformClick()
+                             Assert.Contains("too long", Dialogs.Messages.Last())
+                             newRun.txtLabel.Text = "ALT"
+                             newRun.btnNext.PerformClick()
+
+                             Dim runs = ForecastData.Table(dir, "BL_FORCST_IN2.mdb", "runtype")
+                             Assert.Equal(2, runs.Rows.Count)
+                             Assert.Equal("ALT", runs.Rows(1)("run_type"))
+                             Assert.True(CBool(runs.Rows(1)("yn_current_run")))
+                             Assert.False(CBool(runs.Rows(0)("yn_current_run")))
+                             Assert.Equal(2S, modForecast.iFcst_run)
+
+                             ' A new run other than BL may change neither the base impedance, the data nor the periods.
+                             Dim change = CType(Shown("P7_8_3"), P7_8_3)
+                             Assert.False(change.Check1(2).Enabled)
+                             Assert.False(change.Check1(5).Enabled)
+                             change.Check1(0).Checked = True
+                             change.Check1(4).Checked = True
+                             change.btnNext.PerformClick()
+                             Assert.Contains("'No Change' and another option", Dialogs.Messages.Last())
+                             change.Check1(4).Checked = False
+                             change.btnNext.PerformClick()
+                             CType(Shown("Confirmation"), Confirmation).cmdYES.PerformClick()
+                             Assert.Equal(4, ForecastData.Table(dir, "BL_FORCST_IN2.mdb", "Projections_ALT").Rows.Count)
+
+                             Dim periods = CType(Shown("P7_6"), P7_6)
+                             Assert.False(periods.btnBack.Visible)
+                             periods.radNo.Checked = True
+                             periods.btnNext.PerformClick()
+                             Dim fewer = CType(Shown("P7_6A"), P7_6A)
+                             fewer.txtTimePds.Text = "1"
+                             fewer.btnNext.PerformClick()
+                             Assert.Equal(1, CInt(ForecastData.Table(dir, "BL_FORCST_IN2.mdb", "runtype").Rows(1)("run_type_num_fcst_yrs")))
+                             Assert.Equal(3, ForecastData.Table(dir, "BL_FORCST_IN2.mdb", "Projections_ALT").Rows.Count)
+                             Assert.NotNull(Shown("P7_8_4"))
+                             CloseAll()
+                         End Sub)
+        End Sub
+
+        ' J12: re-running BL moves its old model outputs into the folder named on P7_8_1C.
+        <Fact>
+        Public Sub RerunArchivesOldOutputs()
+            UiThread.Run(Sub()
+                             Dialogs.Reset()
+                             Dim dir = ForecastApp.Start("P7_8_1")
+                             Dim forecasting = Path.Combine(dir, "TELUM_SYS", "FORECASTING")
+                             File.WriteAllText(Path.Combine(forecasting, "EMPAL15BL.out"), "old 2015")
+                             File.WriteAllText(Path.Combine(forecasting, "DRAM20BL.out"), "old 2020")
+                             Dim menu = CType(Shown("P7_8_1"), P7_8_1)
+                             menu.radRerun.Checked = True
+                             menu.btnNext.PerformClick()
+                             Dim pick = CType(Shown("P7_8_1A"), P7_8_1A)
+                             pick.Combo1.SelectedIndex = 0
+                             pick.btnNext.PerformClick()
+                             Dim folder = CType(Shown("P7_8_1C"), P7_8_1C)
+                             folder.txtDir.Text = "OLDBL"
+                             folder.btnNext.PerformClick()
+                             Assert.Equal("OLDBL", modForecast.oldFcstDir)
+
+                             Dim change = CType(Shown("P7_8_3"), P7_8_3)
+                             change.Check1(0).Checked = True
+                             change.btnNext.PerformClick()
+                             CType(Shown("Confirmation"), Confirmation).cmdYES.PerformClick()
+                             Assert.Equal("old 2015", File.ReadAllText(Path.Combine(dir, "OLDBL", "EMPAL15BL.out")))
+                             Assert.Equal("old 2020", File.ReadAllText(Path.Combine(dir, "OLDBL", "DRAM20BL.out")))
+                             Assert.False(File.Exists(Path.Combine(forecasting, "EMPAL15BL.out")))
+                             Assert.NotNull(Shown("P7_6"))
+                             CloseAll()
+                         End Sub)
+        End Sub
+    End Class
+End Namespace

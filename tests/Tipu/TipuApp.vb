@@ -1,0 +1,90 @@
+Imports System.Reflection
+
+Namespace Tipu
+    ' Starts TIPU as its start does (frmStartup's Load runs ModTipu.Main) in a fresh copy of the app
+    ' folder, and drives its screens. Call on the UI thread.
+    Friend NotInheritable Class TipuApp
+        ' Lays out a fresh app folder, lets the test change its data, then starts TIPU in it.
+        Public Shared Function Start(Optional change As Action(Of String) = Nothing) As String
+            Dim folder = Prepare(change)
+            Dim startup As New TIPU2011.frmStartup()
+            startup.Show()
+            Return folder
+        End Function
+
+        ' The fresh folder and state, without starting. The change may also queue the answers of
+        ' message boxes: on Mono the watcher cannot press a box's first button by itself.
+        Public Shared Function Prepare(change As Action(Of String)) As String
+            Dim folder = AppFolder.Fresh()
+            CloseAll()
+            Dialogs.Reset()
+            If change IsNot Nothing Then change(folder)
+            TIPU2011.ModTipu.app_path = folder
+            ' A new process starts with these empty; datacheck_read appends to them.
+            For Each values In {TIPU2011.ModTipu.corr_text_value1, TIPU2011.ModTipu.corr_text_value2, TIPU2011.ModTipu.corr_text_value3,
+                                TIPU2011.ModTipu.corr_text_value4, TIPU2011.ModTipu.corr_text_value5, TIPU2011.ModTipu.corr_text_value6,
+                                TIPU2011.ModTipu.corr_text_value7, TIPU2011.ModTipu.corr_text_value8, TIPU2011.ModTipu.curr_empl_cat}
+                Array.Clear(values, 0, values.Length)
+            Next
+            Return folder
+        End Function
+
+        ' Closes every open screen, as the end of a process would.
+        Public Shared Sub CloseAll()
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                f.Close()
+                f.Dispose()
+            Next
+        End Sub
+
+        ' The one open screen of that type.
+        Public Shared Function Screen(Of T As Form)() As T
+            Return Application.OpenForms.OfType(Of T)().Single()
+        End Function
+
+        Public Shared Function IsOpen(Of T As Form)() As Boolean
+            Return Application.OpenForms.OfType(Of T)().Any(Function(f) f.Visible)
+        End Function
+
+        ' Processes whose command line holds both texts (an exe the program started, and its folder or file).
+        ' Reads /proc directly: the launcher stand-in lives for a moment only.
+        Public Shared Function Started(text As String, exe As String) As Integer()
+            Return Directory.GetDirectories("/proc").Select(Function(d) Path.GetFileName(d)).Where(Function(id) id.All(AddressOf Char.IsDigit)).
+                Where(Function(id) CommandLine(id).Contains(exe) AndAlso CommandLine(id).Contains(text)).Select(Function(id) CInt(id)).ToArray()
+        End Function
+
+        ' Ends a process the program started, if it still runs.
+        Public Shared Sub EndProcess(id As Integer)
+            Try
+                Process.GetProcessById(id).Kill()
+            Catch ex As ArgumentException
+            Catch ex As InvalidOperationException
+            End Try
+        End Sub
+
+        Private Shared Function CommandLine(id As String) As String
+            Try
+                Return File.ReadAllText("/proc/" & id & "/cmdline").Replace(ChrW(0), " "c)
+            Catch ex As Exception
+                Return ""
+            End Try
+        End Function
+
+        ' Raises a control's event as a user's click or focus change would.
+        Public Shared Sub Raise(control As Control, method As String, Optional args As EventArgs = Nothing)
+            Dim m = control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {If(args, EventArgs.Empty).GetType()}, Nothing)
+            m.Invoke(control, New Object() {If(args, EventArgs.Empty)})
+        End Sub
+
+        ' Replaces the value (after the first ';') of the given 1-based lines of Data Check.prn.
+        Public Shared Sub SetDataCheck(folder As String, ParamArray lineValues() As Object)
+            Dim file = Path.Combine(folder, "TELUM_SYS", "Data Check.prn")
+            Dim lines = System.IO.File.ReadAllLines(file)
+            For i = 0 To lineValues.Length - 1 Step 2
+                Dim n = CInt(lineValues(i)) - 1
+                lines(n) = lines(n).Substring(0, lines(n).IndexOf(";"c) + 1) & CStr(lineValues(i + 1))
+            Next
+            System.IO.File.WriteAllLines(file, lines)
+        End Sub
+    End Class
+End Namespace
