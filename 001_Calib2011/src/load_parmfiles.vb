@@ -99,6 +99,7 @@ Partial Module load_parmfiles
                 ' must sit on its first record before the loop starts.
                 emprese_temp.MoveFirst()
             End If
+            emprese_temp.MoveFirst()
             ' The row count is read once, so the loop copies exactly as many rows as emprese_temp
             ' holds.
             For i = 1 To emprese_temp.RecordCount
@@ -122,6 +123,7 @@ Partial Module load_parmfiles
                 Next
                 emprese_temp.MoveFirst()
             End If
+            emprese_temp.MoveFirst()
             For i = 1 To emprese_temp.RecordCount
                 emprese2.AddNew()
                 emprese2.Fields("ID").Value = emprese_temp.Fields("ID").Value
@@ -143,6 +145,7 @@ Partial Module load_parmfiles
                 Next
                 emprese_temp.MoveFirst()
             End If
+            emprese_temp.MoveFirst()
             For i = 1 To emprese_temp.RecordCount
                 emprese3.AddNew()
                 emprese3.Fields("ID").Value = emprese_temp.Fields("ID").Value
@@ -164,6 +167,7 @@ Partial Module load_parmfiles
                 Next
                 emprese_temp.MoveFirst()
             End If
+            emprese_temp.MoveFirst()
             For i = 1 To emprese_temp.RecordCount
                 emprese4.AddNew()
                 emprese4.Fields("ID").Value = emprese_temp.Fields("ID").Value
@@ -185,6 +189,7 @@ Partial Module load_parmfiles
                 Next
                 emprese_temp.MoveFirst()
             End If
+            emprese_temp.MoveFirst()
             For i = 1 To emprese_temp.RecordCount
                 emprese5.AddNew()
                 emprese5.Fields("ID").Value = emprese_temp.Fields("ID").Value
@@ -206,6 +211,7 @@ Partial Module load_parmfiles
                 Next
                 emprese_temp.MoveFirst()
             End If
+            emprese_temp.MoveFirst()
             For i = 1 To emprese_temp.RecordCount
                 emprese6.AddNew()
                 emprese6.Fields("ID").Value = emprese_temp.Fields("ID").Value
@@ -227,6 +233,7 @@ Partial Module load_parmfiles
                 Next
                 emprese_temp.MoveFirst()
             End If
+            emprese_temp.MoveFirst()
             For i = 1 To emprese_temp.RecordCount
                 emprese7.AddNew()
                 emprese7.Fields("ID").Value = emprese_temp.Fields("ID").Value
@@ -248,6 +255,7 @@ Partial Module load_parmfiles
                 Next
                 emprese_temp.MoveFirst()
             End If
+            emprese_temp.MoveFirst()
             For i = 1 To emprese_temp.RecordCount
                 emprese8.AddNew()
                 emprese8.Fields("ID").Value = emprese_temp.Fields("ID").Value

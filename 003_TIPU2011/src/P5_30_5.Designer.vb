@@ -28,7 +28,7 @@ Partial Class P5_30_5
         Me.lblAverage.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblAverage.ForeColor = System.Drawing.Color.White
         Me.lblAverage.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.lblAverage.Location = New System.Drawing.Point(180, 250)
+        Me.lblAverage.Location = New System.Drawing.Point(180, 380)
         Me.lblAverage.Name = "lblAverage"
         Me.lblAverage.Size = New System.Drawing.Size(400, 26)
         Me.lblAverage.TabIndex = 20
@@ -37,7 +37,7 @@ Partial Class P5_30_5
         'txtAverage
         '
         Me.txtAverage.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtAverage.Location = New System.Drawing.Point(600, 250)
+        Me.txtAverage.Location = New System.Drawing.Point(600, 380)
         Me.txtAverage.Name = "txtAverage"
         Me.txtAverage.Size = New System.Drawing.Size(120, 26)
         Me.txtAverage.TabIndex = 21
@@ -48,7 +48,7 @@ Partial Class P5_30_5
         Me.lblSmallest.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblSmallest.ForeColor = System.Drawing.Color.White
         Me.lblSmallest.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.lblSmallest.Location = New System.Drawing.Point(180, 295)
+        Me.lblSmallest.Location = New System.Drawing.Point(180, 425)
         Me.lblSmallest.Name = "lblSmallest"
         Me.lblSmallest.Size = New System.Drawing.Size(400, 26)
         Me.lblSmallest.TabIndex = 22
@@ -57,7 +57,7 @@ Partial Class P5_30_5
         'txtSmallest
         '
         Me.txtSmallest.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtSmallest.Location = New System.Drawing.Point(600, 295)
+        Me.txtSmallest.Location = New System.Drawing.Point(600, 425)
         Me.txtSmallest.Name = "txtSmallest"
         Me.txtSmallest.Size = New System.Drawing.Size(120, 26)
         Me.txtSmallest.TabIndex = 23
@@ -68,7 +68,7 @@ Partial Class P5_30_5
         Me.lblLargest.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblLargest.ForeColor = System.Drawing.Color.White
         Me.lblLargest.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.lblLargest.Location = New System.Drawing.Point(180, 340)
+        Me.lblLargest.Location = New System.Drawing.Point(180, 470)
         Me.lblLargest.Name = "lblLargest"
         Me.lblLargest.Size = New System.Drawing.Size(400, 26)
         Me.lblLargest.TabIndex = 24
@@ -77,7 +77,7 @@ Partial Class P5_30_5
         'txtLargest
         '
         Me.txtLargest.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtLargest.Location = New System.Drawing.Point(600, 340)
+        Me.txtLargest.Location = New System.Drawing.Point(600, 470)
         Me.txtLargest.Name = "txtLargest"
         Me.txtLargest.Size = New System.Drawing.Size(120, 26)
         Me.txtLargest.TabIndex = 25

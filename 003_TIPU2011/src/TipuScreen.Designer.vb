@@ -77,7 +77,7 @@ Partial Class TipuScreen
         Me.lblMessage.ForeColor = System.Drawing.Color.Gainsboro
         Me.lblMessage.Location = New System.Drawing.Point(60, 110)
         Me.lblMessage.Name = "lblMessage"
-        Me.lblMessage.Size = New System.Drawing.Size(868, 250)
+        Me.lblMessage.Size = New System.Drawing.Size(868, 220)
         Me.lblMessage.TabIndex = 5
         Me.lblMessage.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '

@@ -54,6 +54,57 @@ Namespace Calib
             m.Invoke(control, New Object() {EventArgs.Empty})
         End Sub
 
+        ' Opens P6_18 as the program does and runs the calibration (after the file check).
+        Public Shared Sub Calibrate(Optional beforeGo As Action = Nothing)
+            Calib2011.modCalib.find_screen_name("P6_18")
+            If beforeGo IsNot Nothing Then beforeGo()
+            Click(Screen(Of Calib2011.P6_18)().cmdGO)
+        End Sub
+
+        ' Starts at the file check and runs it and the calibration; P6_18 stays open.
+        Public Shared Function Calibrated(Optional prepare As Action(Of String) = Nothing) As String
+            Dim folder = Start(Sub(f)
+                                   At("P6_6")(f)
+                                   If prepare IsNot Nothing Then prepare(f)
+                               End Sub)
+            Click(Screen(Of Calib2011.P6_6)().cmdGO)
+            Calibrate()
+            Assert.Empty(Dialogs.Messages)
+            Return folder
+        End Function
+
+        ' Opens a screen by its key, as Back and the resume do.
+        Public Shared Function Show(Of T As Form)(key As String) As T
+            CloseAll()
+            Calib2011.modCalib.find_screen_name(key)
+            Return Screen(Of T)()
+        End Function
+
+        ' Sets a field of the one row of a result table, through the program's open recordset.
+        Public Shared Sub SetResult(recordset As Object, field As String, value As String)
+            recordset.MoveFirst()
+            recordset.Edit()
+            recordset.Fields(field).Value = value
+            recordset.Update()
+        End Sub
+
+        ' The texts of a screen's text boxes.
+        Public Shared Function Texts(parent As Control) As List(Of String)
+            Dim found As New List(Of String)
+            For Each c As Control In parent.Controls
+                If TypeOf c Is TextBox Then found.Add(c.Text)
+                found.AddRange(Texts(c))
+            Next
+            Return found
+        End Function
+
+        ' parmfiles.mdb as the program left it.
+        Public Shared Function Parmfiles(folder As String) As Data.DataSet
+            Dim ds As New Data.DataSet()
+            ds.ReadXml(TelumSys(folder, "parmfiles.mdb"), Data.XmlReadMode.ReadSchema)
+            Return ds
+        End Function
+
         ' Processes of the given exe started from the folder; the test ends them.
         Public Shared Function Started(folder As String, exe As String) As Process()
             Return Process.GetProcesses().Where(Function(p) CommandLine(p).Contains(exe) AndAlso CommandLine(p).Contains(folder)).ToArray()

@@ -78,7 +78,8 @@ Namespace Calib
             UiThread.Run(Sub()
                              CalibApp.Start()
                              For Each t In GetType(Calib2011.frmStartup).Assembly.GetTypes().Where(Function(x) GetType(Form).IsAssignableFrom(x)).OrderBy(Function(x) x.Name)
-                                 Dialogs.Messages.Clear() : File.AppendAllText("/tmp/ct/trace.txt", t.Name & vbLf)
+                                 Dialogs.Reset()
+                                 Dialogs.Answer(DialogResult.OK, DialogResult.OK, DialogResult.OK)
                                  Try
                                      Dim screen = CType(Activator.CreateInstance(t), Form)
                                      screen.Show()
@@ -86,12 +87,11 @@ Namespace Calib
                                      If Dialogs.Messages.Any() Then failures.Add(t.Name & ": " & String.Join(" | ", Dialogs.Messages))
                                      screen.Close()
                                  Catch ex As Exception
-                                     failures.Add(t.Name & ": " & ex.GetBaseException().ToString())
+                                     failures.Add(t.Name & ": " & ex.GetBaseException().Message)
                                  End Try
                              Next
                          End Sub)
-            File.WriteAllText("/tmp/ct/fail.txt", String.Join(vbLf & "----" & vbLf, failures))
-            Assert.Empty(failures)
+            Assert.True(failures.Count = 0, String.Join(vbLf, failures))
         End Sub
     End Class
 End Namespace

@@ -44,7 +44,8 @@ Public NotInheritable Class Dialogs
                 If answers.Count > 0 Then
                     f.DialogResult = answers.Dequeue()
                 Else
-                    f.DialogResult = buttons.First(Function(b) b IsNot Nothing).DialogResult
+                    ' Mono's message box buttons close it from their Click handlers (OK and Yes carry no DialogResult).
+                    buttons.First(Function(b) b IsNot Nothing).PerformClick()
                 End If
             ElseIf formActions.ContainsKey(f.Name) Then
                 Dim action = formActions(f.Name)

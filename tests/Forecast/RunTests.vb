@@ -16,6 +16,7 @@ Namespace Forecast
                              Assert.True(modForecast.option_forecast_new_flag)
 
                              Dim newRun = CType(Shown("P7_8_1B"), P7_8_1B)
+                             Dialogs.Answer(DialogResult.OK)
                              newRun.txtLabel.Text = "ALT1"
                              newRun.txtDesc.Text = "Alternative"
                              newRun.btnNext.PerformClick()
@@ -36,6 +37,7 @@ Namespace Forecast
                              Assert.False(change.Check1(5).Enabled)
                              change.Check1(0).Checked = True
                              change.Check1(4).Checked = True
+                             Dialogs.Answer(DialogResult.OK)
                              change.btnNext.PerformClick()
                              Assert.Contains("'No Change' and another option", Dialogs.Messages.Last())
                              change.Check1(4).Checked = False
@@ -74,6 +76,7 @@ Namespace Forecast
                              pick.btnNext.PerformClick()
                              Dim folder = CType(Shown("P7_8_1C"), P7_8_1C)
                              folder.txtDir.Text = "OLDBL"
+                             Dialogs.Answer(DialogResult.OK)
                              folder.btnNext.PerformClick()
                              Assert.Equal("OLDBL", modForecast.oldFcstDir)
 

@@ -8,6 +8,7 @@ Namespace MapIt
         Public Sub CalibStartShowsTheLicenceMessageAndOpensNoScreen()
             UiThread.Run(Sub()
                              Dialogs.Reset()
+                             Dialogs.Answer(DialogResult.OK)
                              Dim before = Application.OpenForms.Count
                              Call New Calib2011.My.MyApplication().Run(New String() {})
                              Dim message = Dialogs.Messages.Single()

@@ -29,9 +29,10 @@ Namespace Tipu
             Return folder
         End Function
 
-        ' Closes every open screen, as the end of a process would.
+        ' Closes every open screen, as the end of a process would (those of this thread: a test that
+        ' ran out of time leaves its own behind).
         Public Shared Sub CloseAll()
-            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) Not x.InvokeRequired).ToList()
                 f.Close()
                 f.Dispose()
             Next

@@ -1,0 +1,72 @@
+Imports Forecast2011
+
+Namespace Forecast
+    ' J3: the forecast-year impedance files, one loop per forecast year (2015, 2020).
+    Public Class ImpedanceTests
+        ' Enters 10 for every impedance value of the year on P7_19 and goes on to P7_20.
+        Private Shared Sub EnterValues()
+            Dim values = CType(Shown("P7_19"), P7_19)
+            For j = 0 To 2
+                values.txtImp(j).Text = "10"
+            Next
+            For j = 0 To 15
+                values.txtTopImp(j).Text = "10"
+                values.txtBottomImp(j).Text = "10"
+            Next
+            values.btnNext.PerformClick()
+        End Sub
+
+        <Fact>
+        Public Sub EachForecastYearGetsItsImpedanceFile()
+            UiThread.Run(Sub()
+                             Dialogs.Reset()
+                             Dim dir = ForecastApp.Start("P7_13")
+                             Dim data = Path.Combine(dir, "DATA")
+                             Dim original = File.ReadAllText(Path.Combine(data, "IMPD.TXT"))
+                             Dim question = CType(Shown("P7_13"), P7_13)
+                             question.radYes.Checked = True
+                             question.btnNext.PerformClick()
+                             CType(Shown("P7_14"), P7_14).btnNext.PerformClick()
+
+                             Dim years = CType(Shown("P7_15"), P7_15)
+                             years.txtFileNum.Text = "7"
+                             Dialogs.Answer(DialogResult.OK)
+                             years.btnNext.PerformClick()
+                             Assert.Contains("6 or fewer", Dialogs.Messages.Last())
+                             years.txtFileNum.Text = "2"
+                             years.txtImpFiles(0).Text = "2015"
+                             years.txtImpFiles(1).Text = "2020"
+                             years.btnNext.PerformClick()
+                             Assert.Equal(2S, modForecast.new_impds)
+
+                             CType(Shown("P7_16"), P7_16).btnNext.PerformClick()
+                             CType(Shown("P7_17"), P7_17).btnNext.PerformClick()
+                             Dim haveValues = CType(Shown("P7_18_1"), P7_18_1)
+                             haveValues.radYes.Checked = True
+                             haveValues.btnNext.PerformClick()
+                             ' P7_26 leads from one year back to P7_19 for the next.
+                             For Each fyear In {"2015", "2020"}
+                                 Assert.Equal(fyear, CType(Shown("P7_19"), P7_19).lblYear.Text)
+                                 EnterValues()
+                                 CType(Shown("P7_20"), P7_20).btnNext.PerformClick()
+                                 CType(Shown("P7_21"), P7_21).btnGO.PerformClick()
+                                 Dialogs.Answer(DialogResult.OK)
+                                 CType(Shown("P7_23"), P7_23).btnGO.PerformClick()
+                                 Assert.Contains("discrepancies", Dialogs.Messages.Last())
+                                 ' The values entered differ from those IMPD.EXE found: P7_25 offers to keep the file.
+                                 Assert.True(modForecast.err_flag)
+                                 CType(Shown("P7_24"), P7_24).btnNext.PerformClick()
+                                 CType(Shown("P7_25"), P7_25).btnNext.PerformClick()
+                                 Assert.True(File.Exists(Path.Combine(data, "IMPD" & fyear.Substring(2) & "BL.bin")))
+                                 CType(Shown("P7_26"), P7_26).btnNext.PerformClick()
+                             Next
+                             Assert.True(File.Exists(Path.Combine(dir, "TELUM_SYS", "FORECASTING", "IMPD20BL.bin")))
+                             ' The originals are restored after the last year.
+                             Assert.Equal(original, File.ReadAllText(Path.Combine(data, "IMPD.TXT")))
+                             Assert.Equal(original, File.ReadAllText(Path.Combine(data, "IMPD_ORIG.TXT")))
+                             Assert.NotNull(Shown("P7_5"))
+                             CloseAll()
+                         End Sub)
+        End Sub
+    End Class
+End Namespace
