@@ -11,10 +11,22 @@ Namespace Calib
             CloseAll()
             Dialogs.Reset()
             Calib2011.modCalib.app_path = folder
+            ' A new process starts with the LANCON ticks cleared; the set-up screens only report changes to them.
+            For Each ticks In {Calib2011.modCalib.empcat_chk, Calib2011.modCalib.hhlowcat_chk, Calib2011.modCalib.hhhighcat_chk}
+                Array.Clear(ticks, 0, ticks.Length)
+            Next
             Dim startup As New Calib2011.frmStartup()
             startup.Show()
             Return folder
         End Function
+
+        ' Starts Calib again in the same folder, as the next start of the program does.
+        Public Shared Sub Restart(folder As String)
+            CloseAll()
+            Calib2011.modCalib.app_path = folder
+            Dim startup As New Calib2011.frmStartup()
+            startup.Show()
+        End Sub
 
         ' Writes the screen key that Calib resumes at.
         Public Shared Function At(key As String) As Action(Of String)
@@ -103,6 +115,26 @@ Namespace Calib
             Dim ds As New Data.DataSet()
             ds.ReadXml(TelumSys(folder, "parmfiles.mdb"), Data.XmlReadMode.ReadSchema)
             Return ds
+        End Function
+
+        ' Clicks a link label (Help, About).
+        Public Shared Sub Link(label As LinkLabel)
+            Dim m = GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance)
+            m.Invoke(label, New Object() {New LinkLabelLinkClickedEventArgs(label.Links(0))})
+        End Sub
+
+        ' Waits up to 30 s for a window of that title on the display (a program Calib started).
+        Public Shared Function WindowAppears(title As String) As Boolean
+            For wait = 1 To 60
+                Dim info As New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+                Using p = Process.Start(info)
+                    Dim tree = p.StandardOutput.ReadToEnd()
+                    p.WaitForExit()
+                    If tree.Contains("""" & title & """") Then Return True
+                End Using
+                Threading.Thread.Sleep(500)
+            Next
+            Return False
         End Function
 
         ' Processes of the given exe started from the folder; the test ends them.

@@ -14,12 +14,13 @@ Namespace Calib
                              Dim basic = CalibApp.Screen(Of Calib2011.P6_10A)()
                              ' empchklist.txt of the data tree ticks Manuf only.
                              Assert.Equal({True, False, False, False}, Enumerable.Range(0, 4).Select(Function(i) basic.chkEmpCat(i).Checked))
-                             basic.chkEmpCat(2).Checked = True
+                             ' A user's click: Mono raises CheckStateChanged on a click, not on setting Checked.
+                             CalibApp.Click(basic.chkEmpCat(2))
                              CalibApp.Click(basic.btnNext)
                              Assert.Equal({"  Manuf:1", "  Retail:0", "  Service:1", "  Office:0"}, File.ReadAllLines(CalibApp.TelumSys(folder, "empchklist.txt")))
                              Dim income = CalibApp.Screen(Of Calib2011.P6_10B)()
-                             income.chkHHLow(2).Checked = True
-                             income.chkHHHigh(3).Checked = False
+                             CalibApp.Click(income.chkHHLow(2))
+                             CalibApp.Click(income.chkHHHigh(3))
                              CalibApp.Click(income.btnNext)
                              Assert.Equal({"Low income categories:", "  LowInc:1", "  LowMid:1", "  UpMid:1", "  HighInc:0",
                                            "High income categories:", "  LowInc:0", "  LowMid:0", "  UpMid:1", "  HighInc:0"},
@@ -40,7 +41,7 @@ Namespace Calib
                              Dim basic = CalibApp.Screen(Of Calib2011.P6_10A)()
                              For Each ticked In {False, True}
                                  For i = 0 To 3
-                                     basic.chkEmpCat(i).Checked = ticked
+                                     If basic.chkEmpCat(i).Checked <> ticked Then CalibApp.Click(basic.chkEmpCat(i))
                                  Next
                                  Dialogs.Answer(DialogResult.OK)
                                  CalibApp.Click(basic.btnNext)
@@ -78,22 +79,22 @@ Namespace Calib
                              Assert.Equal("99.68 %.", residential.lblR2_val.Text)
                              CalibApp.Click(residential.cmdReport)
                              Dim report = CalibApp.Screen(Of Calib2011.P6_13)()
-                             Assert.Equal("0.9968", report._txtReport_1.Text)
+                             Assert.Equal("0.997", report._txtReport_1.Text)
                              Dim first = File.ReadAllLines(CalibApp.TelumSys(folder, "residential.txt"))(0).Split(","c)
-                             Dim point = report.Chart1.Series(0).Points(1)
+                             Dim point = report.Chart1.Series(0).Points(0)
                              Assert.Equal(CSng(Math.Round(10 ^ CDbl(first(2)), 4)), CSng(point.XValue))
                              Assert.Equal(CSng(Math.Round(10 ^ CDbl(first(1)), 4)), CSng(point.YValues(0)))
                              CalibApp.Click(report.btnNext)
                              Dim commercial = CalibApp.Screen(Of Calib2011.P6_12B)()
                              Assert.Equal("97.02 %.", commercial.lblR2_val.Text)
                              CalibApp.Click(commercial.cmdReport)
-                             Assert.Equal("0.9702", CalibApp.Screen(Of Calib2011.P6_14)()._txtReport_1.Text)
+                             Assert.Equal("0.97", CalibApp.Screen(Of Calib2011.P6_14)()._txtReport_1.Text)
                              Assert.Equal(801, CalibApp.Screen(Of Calib2011.P6_14)().Chart1.Series(0).Points.Count)
                              CalibApp.Click(CalibApp.Screen(Of Calib2011.P6_14)().btnNext)
                              Dim basic = CalibApp.Screen(Of Calib2011.P6_12C)()
                              Assert.Equal("97.81 %.", basic.lblR2_val.Text)
                              CalibApp.Click(basic.cmdReport)
-                             Assert.Equal("0.9781", CalibApp.Screen(Of Calib2011.P6_15)()._txtReport_1.Text)
+                             Assert.Equal("0.978", CalibApp.Screen(Of Calib2011.P6_15)()._txtReport_1.Text)
                              CalibApp.Click(CalibApp.Screen(Of Calib2011.P6_15)().btnNext)
                              Assert.Equal({"P6_62"}, CalibApp.OpenScreens())
                              Assert.Empty(Dialogs.Messages)

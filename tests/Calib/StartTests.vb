@@ -71,25 +71,36 @@ Namespace Calib
             UiThread.Run(Sub() CalibApp.CloseAll())
         End Sub
 
-        ' Every screen of Calib opens on the data tree without an error or a message.
+        ' Every screen of Calib opens on the data tree, after a calibration, without an error or a message.
         <Fact>
-        Public Sub EveryScreenOpens()
+        Public Sub EveryScreenOpensAfterACalibration()
             Dim failures As New List(Of String)
             UiThread.Run(Sub()
-                             CalibApp.Start()
-                             For Each t In GetType(Calib2011.frmStartup).Assembly.GetTypes().Where(Function(x) GetType(Form).IsAssignableFrom(x)).OrderBy(Function(x) x.Name)
-                                 Dialogs.Reset()
-                                 Dialogs.Answer(DialogResult.OK, DialogResult.OK, DialogResult.OK)
-                                 Try
-                                     Dim screen = CType(Activator.CreateInstance(t), Form)
-                                     screen.Show()
-                                     Application.DoEvents()
-                                     If Dialogs.Messages.Any() Then failures.Add(t.Name & ": " & String.Join(" | ", Dialogs.Messages))
-                                     screen.Close()
-                                 Catch ex As Exception
-                                     failures.Add(t.Name & ": " & ex.GetBaseException().Message)
-                                 End Try
-                             Next
+                             Dim folder = CalibApp.Calibrated()
+                             ' The LANCON report (which the Excel stand-in cannot write) and, for P6_18A and P6_19A, a failed category.
+                             File.Copy(Path.Combine(AppFolder.RepoRoot, "datatree", "TELUM_SYS", "regressreport.txt"), CalibApp.TelumSys(folder, "regressreport.txt"))
+                             File.WriteAllText(CalibApp.TelumSys(folder, "ERR_CALIB.txt"), "Household type: ""LowInc""")
+                             Dim current As String = Nothing
+                             Dim loadFailed As Threading.ThreadExceptionEventHandler = Sub(sender, e) failures.Add(current & ": " & e.Exception.GetBaseException().Message)
+                             AddHandler Application.ThreadException, loadFailed
+                             Try
+                                 For Each t In GetType(Calib2011.frmStartup).Assembly.GetTypes().Where(Function(x) GetType(Form).IsAssignableFrom(x) AndAlso x IsNot GetType(Calib2011.frmStartup)).OrderBy(Function(x) x.Name)
+                                     current = t.Name
+                                     Dialogs.Reset()
+                                     Dialogs.Answer(DialogResult.OK, DialogResult.OK, DialogResult.OK)
+                                     Try
+                                         Dim screen = CType(Activator.CreateInstance(t), Form)
+                                         screen.Show()
+                                         Application.DoEvents()
+                                         If Dialogs.Messages.Any() Then failures.Add(t.Name & ": " & String.Join(" | ", Dialogs.Messages))
+                                         CalibApp.CloseAll()
+                                     Catch ex As Exception
+                                         failures.Add(t.Name & ": " & ex.GetBaseException().Message)
+                                     End Try
+                                 Next
+                             Finally
+                                 RemoveHandler Application.ThreadException, loadFailed
+                             End Try
                          End Sub)
             Assert.True(failures.Count = 0, String.Join(vbLf, failures))
         End Sub

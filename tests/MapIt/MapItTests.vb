@@ -8,7 +8,6 @@ Namespace MapIt
         Public Sub CalibStartShowsTheLicenceMessageAndOpensNoScreen()
             UiThread.Run(Sub()
                              Dialogs.Reset()
-                             Dialogs.Answer(DialogResult.OK)
                              Dim before = Application.OpenForms.Count
                              Call New Calib2011.My.MyApplication().Run(New String() {})
                              Dim message = Dialogs.Messages.Single()
@@ -80,9 +79,7 @@ Namespace MapIt
             Dim folder = ForecastFolder()
             UiThread.Run(Sub()
                              Dialogs.Reset()
-                             Forecast2011.modForecast.app_path = folder
-                             Dim screen = Forecast2011.My.MyProject.Forms.MAPIT_7_1
-                             screen.Show()
+                             Dim screen = ShowMapIt(folder)
                              screen.btnMapIt.PerformClick()
                              Assert.Empty(Dialogs.Messages)
                              Assert.Equal(8, GdbTable(folder, "GIS_LU").Rows.Count)
@@ -98,7 +95,6 @@ Namespace MapIt
             File.Delete(Path.Combine(folder, "TELUM_SYS", "shapefileJoinField.txt"))
             UiThread.Run(Sub()
                              Dialogs.Reset()
-                             Forecast2011.modForecast.app_path = folder
                              Dim offered As String() = Nothing
                              Dim picker As New Timer With {.Interval = 50}
                              AddHandler picker.Tick, Sub()
@@ -110,8 +106,7 @@ Namespace MapIt
                                                          form.cmdOkayButton.PerformClick()
                                                      End Sub
                              picker.Start()
-                             Dim screen = Forecast2011.My.MyProject.Forms.MAPIT_7_1
-                             screen.Show()
+                             Dim screen = ShowMapIt(folder)
                              screen.btnMapIt.PerformClick()
                              picker.Dispose()
                              Assert.Empty(Dialogs.Messages)
@@ -129,9 +124,7 @@ Namespace MapIt
             File.Delete(Path.Combine(folder, "Zone.shp"))
             UiThread.Run(Sub()
                              Dialogs.Reset()
-                             Forecast2011.modForecast.app_path = folder
-                             Dim screen = Forecast2011.My.MyProject.Forms.MAPIT_7_1
-                             screen.Show()
+                             Dim screen = ShowMapIt(folder)
                              screen.btnMapIt.PerformClick()
                              Assert.Contains("Zone.shp", Dialogs.Messages.Single())
                              Assert.True(screen.btnMapIt.Enabled)
@@ -140,6 +133,16 @@ Namespace MapIt
                              screen.Close()
                          End Sub)
         End Sub
+
+        ' Forecast's Map It screen (SelectZoneForm starts the session on its default instance) for the folder;
+        ' a screen that a failed test left open goes first.
+        Private Shared Function ShowMapIt(folder As String) As Forecast2011.MAPIT_7_1
+            Forecast2011.modForecast.app_path = folder
+            Forecast2011.My.MyProject.Forms.MAPIT_7_1 = Nothing
+            Dim screen = Forecast2011.My.MyProject.Forms.MAPIT_7_1
+            screen.Show()
+            Return screen
+        End Function
 
         ' A fresh app folder with the output database of a baseline run for 2015 and 2020, as the forecast's
         ' load step leaves it: per zone the data tree's base year values grown by 10 % and 20 %.
