@@ -3,6 +3,10 @@ Friend Module ForecastApp
     ' Lays out a fresh app folder, names the screen to resume in progress4.txt and runs Main.
     Public Function Start(screen As String) As String
         CloseAll()
+        ' A new start has none of the choices an earlier test made in the module globals.
+        Array.Clear(Forecast2011.modForecast.ifConstraint, 0, Forecast2011.modForecast.ifConstraint.Length)
+        Forecast2011.modForecast.new_impds = 0
+        Forecast2011.modForecast.prior_screen = Nothing
         Dim dir = AppFolder.Fresh()
         Forecast2011.modForecast.app_path = dir
         File.WriteAllText(Path.Combine(dir, "TELUM_SYS", "progress4.txt"), screen & vbCrLf)

@@ -27,6 +27,8 @@ Namespace Forecast
                              CType(Shown("P7_E"), P7_E).btnExit.PerformClick()
                              Assert.Equal("P7_2", File.ReadAllLines(Path.Combine(dir, "TELUM_SYS", "progress4.txt"))(0))
                              Assert.Empty(Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible))
+                             ' Takes the quit message that Application.Exit posted, so that later dialogs run.
+                             Application.DoEvents()
                          End Sub)
         End Sub
 
