@@ -2,7 +2,7 @@ Imports System.Reflection
 
 ' Answers the message boxes and modal dialogs that a program opens while a test drives it, and keeps their texts.
 ' A message box gets the next queued answer, else its first button; a modal form gets the action registered
-' for its name, else it is closed with Cancel.
+' for its name, else it is closed with Cancel. Only the innermost modal form is answered.
 Public NotInheritable Class Dialogs
     Public Shared ReadOnly Messages As New List(Of String)
     Private Shared ReadOnly answers As New Queue(Of DialogResult)
@@ -34,8 +34,9 @@ Public NotInheritable Class Dialogs
     End Sub
 
     Private Shared Sub watch_Tick(sender As Object, e As EventArgs) Handles watch.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.Visible OrElse Not f.Modal Then Continue For
+        ' Only the innermost modal form is answered: one that opened another waits for it.
+        Dim f = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Visible AndAlso x.Modal)
+        If f IsNot Nothing Then
             If f.GetType().Name = "MessageBoxForm" Then
                 Dim textField = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Messages.Add(CStr(textField.GetValue(f)))
@@ -54,6 +55,6 @@ Public NotInheritable Class Dialogs
             Else
                 f.DialogResult = DialogResult.Cancel
             End If
-        Next
+        End If
     End Sub
 End Class

@@ -1,19 +1,28 @@
 Imports Forecast2011
 
 Namespace Forecast
-    ' J4: location constraints of type I for the employees of both forecast periods.
+    ' J4: location constraints, entered from P7_5 as the program joins its screens.
     Public Class ConstraintTests
-        ' Answers the next P7_5_C editor: adds the rows (zone, type, value) and presses Next. The click is
-        ' posted, so that the watcher can answer the dialogs it opens.
-        Private Shared Sub EditorAdds(year As String, rows As Integer()(), Optional thenAlso As Action = Nothing)
+        ' Answers the P7_5_C editors that open one after another: each adds its rows (zone, type, value;
+        ' Nothing leaves a cell empty) and presses Next. The click is posted, so that the watcher can
+        ' answer the dialogs it opens; a row left incomplete is refused, then completed with 300.
+        Private Shared Sub EditorsAdd(editors As Queue(Of Tuple(Of String, String, Object()())))
             Dialogs.OnModal("P7_5_C", Sub(f)
                                           Dim editor = CType(f, P7_5_C)
-                                          Assert.Equal(year, editor.lblYear.Text)
-                                          For Each row In rows
-                                              editor.dgvConstraints.Rows.Add(row(0), row(1), row(2))
+                                          Dim expected = editors.Dequeue()
+                                          Assert.Equal(expected.Item1, editor.lblYear.Text)
+                                          Assert.Equal(expected.Item2, editor.lblEMPHH.Text)
+                                          For Each row In expected.Item3
+                                              editor.dgvConstraints.Rows.Add(row)
                                           Next
-                                          If thenAlso IsNot Nothing Then thenAlso()
-                                          editor.BeginInvoke(New Action(AddressOf editor.btnNext.PerformClick))
+                                          If editors.Count > 0 Then EditorsAdd(editors)
+                                          editor.BeginInvoke(Sub()
+                                                                 editor.btnNext.PerformClick()
+                                                                 For Each row As DataGridViewRow In editor.dgvConstraints.Rows
+                                                                     If Not row.IsNewRow AndAlso row.Cells(2).Value Is Nothing Then row.Cells(2).Value = 300
+                                                                 Next
+                                                                 If editor.Visible Then editor.btnNext.PerformClick()
+                                                             End Sub)
                                       End Sub)
         End Sub
 
@@ -21,28 +30,44 @@ Namespace Forecast
         Public Sub ConstraintsAreSavedFlaggedAndSummarised()
             UiThread.Run(Sub()
                              Dialogs.Reset()
-                             Dim dir = ForecastApp.Start("P7_5_3")
-                             Dim summaries As New List(Of Integer)
-                             ' P7_5_BC opens one editor per ticked period and flags the periods; its nested dialogs do not
-                             ' return under the test's dialog watcher on Mono, so the test opens the editors as it does.
-                             EditorAdds("2015", {New Integer() {3, 1, 500}, New Integer() {5, 2, 300}})
-                             Assert.Equal(modForecast.TELUMNext, constraints_subs.TELUM_FORM(1, "Employee", 2015, 0))
-                             EditorAdds("2020", {New Integer() {4, 3, 250}})
-                             Assert.Equal(modForecast.TELUMNext, constraints_subs.TELUM_FORM(1, "Employee", 2020, 0))
-                             modForecast.ifConstraint(1, 1, 1) = True
-                             modForecast.ifConstraint(1, 2, 1) = True
+                             Dim dir = ForecastApp.Start("P7_5")
+                             Dim constraints = CType(Shown("P7_5"), P7_5)
+                             constraints.radYes.Checked = True
+                             constraints.btnNext.PerformClick()
+
+                             ' Type I: employees in both periods, households in the first.
+                             Dialogs.OnModal("P7_5_BC", Sub(f)
+                                                            Dim periods = CType(f, P7_5_BC)
+                                                            periods.chkEmployment(0).Checked = True
+                                                            periods.chkEmployment(1).Checked = True
+                                                            periods.chkHousehold(0).Checked = True
+                                                            periods.BeginInvoke(New Action(AddressOf periods.btnNext.PerformClick))
+                                                        End Sub)
+                             EditorsAdd(New Queue(Of Tuple(Of String, String, Object()()))({
+                                 Tuple.Create("2015", "Employees", {New Object() {3, 1, 500}, New Object() {5, 2, Nothing}}),
+                                 Tuple.Create("2015", "Households", {New Object() {4, 1, 40}}),
+                                 Tuple.Create("2020", "Employees", {New Object() {4, 3, 250}})}))
+                             Dim type1 = CType(Shown("P7_5_1"), P7_5_1)
+                             type1.radYes.Checked = True
+                             type1.btnNext.PerformClick()
+                             Assert.Contains("Please enter a number", Dialogs.Messages.Single())
 
                              Dim rows = ForecastData.Table(dir, "BL_FORCST_IN2.mdb", "const").Rows.Cast(Of DataRow)().ToList()
-                             Assert.Equal({"2015", "2015", "2020"}, rows.Select(Function(r) CStr(r("year"))).ToArray())
+                             Assert.Equal({"2015", "2015", "2015", "2020"}, rows.Select(Function(r) CStr(r("year"))).ToArray())
                              Assert.Equal("Retail", CStr(rows(1)("typename")))
+                             Assert.Equal(300, CInt(rows(1)("value")))
                              Assert.True(modForecast.ifConstraint(1, 2, 1))
-                             Assert.False(modForecast.ifConstraint(1, 1, 2))
-                             Assert.Equal(1, constraints_subs.calculateifcon(2020S, "Employee"))
+                             Assert.False(modForecast.ifConstraint(1, 2, 2))
+                             Assert.Equal(1, constraints_subs.calculateifcon(2015S, "Household"))
+                             Assert.Equal(0, constraints_subs.calculateifcon(2020S, "Household"))
 
-                             ' Types III and IV: none; then one summary per year with constraints, and File Check.
-                             Dim type3 = CType(Shown("P7_5_3"), P7_5_3)
-                             type3.radNo.Checked = True
-                             type3.btnNext.PerformClick()
+                             ' Types II to IV: none; then one summary per year with constraints, and File Check.
+                             For Each name In {"P7_5_2", "P7_5_3"}
+                                 Dim none = Shown(name)
+                                 CType(none.Controls.Find("radNo", True)(0), RadioButton).Checked = True
+                                 CType(none.Controls.Find("btnNext", True)(0), Button).PerformClick()
+                             Next
+                             Dim summaries As New List(Of Integer)
                              Dim summaryAction As Action(Of Form) = Nothing
                              summaryAction = Sub(f)
                                                  Dim summary = CType(f, P7_5_5)
@@ -54,7 +79,7 @@ Namespace Forecast
                              Dim type4 = CType(Shown("P7_5_4"), P7_5_4)
                              type4.radNo.Checked = True
                              type4.btnNext.PerformClick()
-                             Assert.Equal({2, 1}, summaries.ToArray())
+                             Assert.Equal({3, 1}, summaries.ToArray())
                              Assert.NotNull(Shown("P7_3"))
                              CloseAll()
                          End Sub)
