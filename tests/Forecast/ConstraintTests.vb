@@ -62,11 +62,12 @@ Namespace Forecast
                              Assert.Equal(0, constraints_subs.calculateifcon(2020S, "Household"))
 
                              ' Types II to IV: none; then one summary per year with constraints, and File Check.
-                             For Each name In {"P7_5_2", "P7_5_3"}
-                                 Dim none = Shown(name)
-                                 CType(none.Controls.Find("radNo", True)(0), RadioButton).Checked = True
-                                 CType(none.Controls.Find("btnNext", True)(0), Button).PerformClick()
-                             Next
+                             Dim type2 = CType(Shown("P7_5_2"), P7_5_2)
+                             type2.radNo.Checked = True
+                             type2.btnNext.PerformClick()
+                             Dim type3 = CType(Shown("P7_5_3"), P7_5_3)
+                             type3.radNo.Checked = True
+                             type3.btnNext.PerformClick()
                              Dim summaries As New List(Of Integer)
                              Dim summaryAction As Action(Of Form) = Nothing
                              summaryAction = Sub(f)

@@ -1,7 +1,7 @@
 Imports Forecast2011
 
 Namespace Forecast
-    ' J15: About, Print, Back and Exit (P7_E saves the screen to resume at).
+    ' J15: About, Help, Print, Back and Exit (P7_E saves the screen to resume at).
     Public Class NavigationTests
         <Fact>
         Public Sub ExitScreenGoesBackOrSavesTheResumePoint()
@@ -18,6 +18,11 @@ Namespace Forecast
                              Dim clicked = GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                              clicked.Invoke(intro.lblAbout, {New LinkLabelLinkClickedEventArgs(intro.lblAbout.Links(0))})
                              Assert.True(aboutShown)
+                             ' Help opens the help viewer on TelumHelp.chm.
+                             clicked.Invoke(intro.lblHelp, {New LinkLabelLinkClickedEventArgs(intro.lblHelp.Links(0))})
+                             Dim viewer = Started("TelumHelp.chm", "HelpViewer.exe")
+                             Array.ForEach(viewer, AddressOf Tipu.TipuApp.EndProcess)
+                             Assert.Single(viewer)
 
                              intro.btnExit.PerformClick()
                              Dim leave = CType(Shown("P7_E"), P7_E)

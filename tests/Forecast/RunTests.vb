@@ -143,20 +143,14 @@ Namespace Forecast
                                                 File.WriteAllText(Path.Combine(d, "DATA", "impsetout.txt"), "old")
                                                 Confirm(RerunChange(d), 2)
                                             End Sub)
-            Dim started As Integer() = {}
             Try
-                For wait = 1 To 40
-                    started = Tipu.TipuApp.Started(dir, "Tipu2011.exe SESSION=3663346211476290")
-                    If started.Any() Then Exit For
-                    Threading.Thread.Sleep(250)
-                Next
-                Assert.Single(started)
+                Assert.Single(Started(dir, "Tipu2011.exe SESSION=3663346211476290"))
                 Assert.Equal("p5_29", File.ReadAllLines(Path.Combine(dir, "TELUM_SYS", "progress2.txt"))(0))
                 Assert.True(File.Exists(Path.Combine(dir, "TELUM_SYS", "CALIB_FLAG.TXT")))
                 Assert.Empty(Directory.GetFiles(Path.Combine(dir, "TELUM_SYS", "CALIB"), "*.out"))
                 Assert.False(File.Exists(Path.Combine(dir, "DATA", "impsetout.txt")))
             Finally
-                Array.ForEach(started, AddressOf Tipu.TipuApp.EndProcess)
+                Array.ForEach(Tipu.TipuApp.Started(dir, "Tipu2011.exe"), AddressOf Tipu.TipuApp.EndProcess)
             End Try
         End Sub
     End Class
