@@ -1450,12 +1450,4 @@ End Sub
         Maximum = c
     End Function
 
-''' <summary>
-''' Shell as the runtime's, with the program's path in this system's separator: Mono keeps a "\" of
-''' the path, so the started program would take the wrong folder for its own (its app_path).
-''' </summary>
-Public Function Shell(ByVal PathName As String, Optional ByVal Style As AppWinStyle = AppWinStyle.MinimizedFocus) As Integer
-    Return Interaction.Shell(PathName.Replace("\"c, IO.Path.DirectorySeparatorChar), Style)
-End Function
-
 End Module
