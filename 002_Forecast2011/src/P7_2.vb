@@ -1,19 +1,5 @@
 Public Class P7_2
 
-    Private Sub P7_2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Location = New Point(formLocationX, formLocationY)
-        Me.BackColor = formBackColor
-        Me.BackgroundImage = formBackground
-        Me.BackgroundImageLayout = ImageLayout.Center
-        Me.picTitle.Image = formTitle
-        Me.lblProjectName.Text = region_name
-        Me.pnlBackground.BackColor = Color.FromArgb(100, 34, 69, 138)
-    End Sub
-
-    Private Sub P7_2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        Me.Dispose()
-    End Sub
-
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         f_back = "P7_2"
         f_exit = "P7_2"
@@ -29,38 +15,6 @@ Public Class P7_2
     Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
         P7_2A.Show()
         Me.Close()
-    End Sub
-
-    Private Sub lblAbout_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblAbout.LinkClicked
-        frmAbout.ShowDialog()
-    End Sub
-
-    Private Sub lblHelp_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblHelp.LinkClicked
-        Help.ShowHelp(Me, "TelumHelp.chm", HelpNavigator.AssociateIndex)
-    End Sub
-
-    Private Sub btnExit_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.MouseEnter
-        btnExit.BackgroundImage = My.Resources.exit_on
-    End Sub
-
-    Private Sub btnExit_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.MouseLeave
-        btnExit.BackgroundImage = My.Resources.exit_off
-    End Sub
-
-    Private Sub btnBack_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBack.MouseEnter
-        btnBack.BackgroundImage = My.Resources.back_on
-    End Sub
-
-    Private Sub btnBack_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBack.MouseLeave
-        btnBack.BackgroundImage = My.Resources.back_off
-    End Sub
-
-    Private Sub btnNext_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNext.MouseEnter
-        btnNext.BackgroundImage = My.Resources.next_on
-    End Sub
-
-    Private Sub btnNext_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNext.MouseLeave
-        btnNext.BackgroundImage = My.Resources.next_off
     End Sub
 
 End Class

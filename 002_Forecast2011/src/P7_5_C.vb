@@ -1,14 +1,6 @@
 Public Class P7_5_C
 
     Private Sub P7_5_C_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Location = New Point(formLocationX, formLocationY)
-        Me.BackColor = formBackColor
-        Me.BackgroundImage = formBackground
-        Me.BackgroundImageLayout = ImageLayout.Center
-        Me.picTitle.Image = formTitle
-        Me.lblProjectName.Text = region_name
-        Me.pnlBackground.BackColor = Color.FromArgb(100, 34, 69, 138)
-
         ' Type II constraints are by zone only, so they have no type column.
         colType.Visible = (lblColno.Text <> "2")
         Dim rs As DAO.Recordset = bl_forecast_in.OpenRecordset("const", DAO.RecordsetTypeEnum.dbOpenDynaset)
@@ -17,10 +9,6 @@ Public Class P7_5_C
             rs.MoveNext()
         Loop
         rs.Close()
-    End Sub
-
-    Private Sub P7_5_C_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        Me.Dispose()
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
@@ -80,41 +68,9 @@ Public Class P7_5_C
         Me.Close()
     End Sub
 
-    Private Sub lblAbout_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblAbout.LinkClicked
-        frmAbout.ShowDialog()
-    End Sub
-
-    Private Sub lblHelp_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblHelp.LinkClicked
-        Help.ShowHelp(Me, "TelumHelp.chm", HelpNavigator.AssociateIndex)
-    End Sub
-
     ' True for a const row of the type, year and kind that this editor shows.
     Private Function IsShownConstraint(ByVal rs As DAO.Recordset) As Boolean
         Return CStr(rs.Fields("year").Value) = lblYear.Text And CStr(rs.Fields("conType").Value) = lblColno.Text And LCase(CStr(rs.Fields("EMPHH").Value)) = LCase(lblEMPHH.Text)
     End Function
-
-    Private Sub btnExit_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.MouseEnter
-        btnExit.BackgroundImage = My.Resources.exit_on
-    End Sub
-
-    Private Sub btnExit_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.MouseLeave
-        btnExit.BackgroundImage = My.Resources.exit_off
-    End Sub
-
-    Private Sub btnBack_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBack.MouseEnter
-        btnBack.BackgroundImage = My.Resources.back_on
-    End Sub
-
-    Private Sub btnBack_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBack.MouseLeave
-        btnBack.BackgroundImage = My.Resources.back_off
-    End Sub
-
-    Private Sub btnNext_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNext.MouseEnter
-        btnNext.BackgroundImage = My.Resources.next_on
-    End Sub
-
-    Private Sub btnNext_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNext.MouseLeave
-        btnNext.BackgroundImage = My.Resources.next_off
-    End Sub
 
 End Class

@@ -1,95 +1,32 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class P7_7
-    Inherits System.Windows.Forms.Form
-
-    'Form overrides dispose to clean up the component list.
-    <System.Diagnostics.DebuggerNonUserCode()> _
-    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        Try
-            If disposing AndAlso components IsNot Nothing Then
-                components.Dispose()
-            End If
-        Finally
-            MyBase.Dispose(disposing)
-        End Try
-    End Sub
-
-    'Required by the Windows Form Designer
-    Private components As System.ComponentModel.IContainer
+    Inherits ForecastScreen
 
     'NOTE: The following procedure is required by the Windows Form Designer
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.components = New System.ComponentModel.Container
-        Me.pnlBackground = New System.Windows.Forms.Panel
-        Me._Label3_2 = New System.Windows.Forms.Label
-        Me._Label3_3 = New System.Windows.Forms.Label
-        Me._Label3_4 = New System.Windows.Forms.Label
         Me.btnGO = New System.Windows.Forms.Button
-        Me.ToolTipTelum = New System.Windows.Forms.ToolTip(Me.components)
-        Me.lblProjectName = New System.Windows.Forms.Label
-        Me.Label3 = New System.Windows.Forms.Label
-        Me.lblAbout = New System.Windows.Forms.LinkLabel
-        Me.lblHelp = New System.Windows.Forms.LinkLabel
-        Me.btnExit = New System.Windows.Forms.Button
-        Me.btnBack = New System.Windows.Forms.Button
-        Me.Panel1 = New System.Windows.Forms.Panel
-        Me.picTitle = New System.Windows.Forms.PictureBox
         Me.pnlBackground.SuspendLayout()
-        Me.Panel1.SuspendLayout()
-        CType(Me.picTitle, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'pnlBackground
         '
-        Me.pnlBackground.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.pnlBackground.BackColor = System.Drawing.SystemColors.ControlDarkDark
-        Me.pnlBackground.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.pnlBackground.Controls.Add(Me._Label3_2)
-        Me.pnlBackground.Controls.Add(Me._Label3_3)
-        Me.pnlBackground.Controls.Add(Me._Label3_4)
         Me.pnlBackground.Controls.Add(Me.btnGO)
-        Me.pnlBackground.ForeColor = System.Drawing.Color.White
-        Me.pnlBackground.Location = New System.Drawing.Point(12, 94)
-        Me.pnlBackground.Name = "pnlBackground"
-        Me.pnlBackground.Size = New System.Drawing.Size(990, 550)
-        Me.pnlBackground.TabIndex = 1
         '
         '_Label3_2
         '
-        Me._Label3_2.AutoSize = False
-        Me._Label3_2.BackColor = System.Drawing.Color.Transparent
-        Me._Label3_2.Font = New System.Drawing.Font("Arial", 21.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me._Label3_2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(35, Byte), Integer), CType(CType(90, Byte), Integer))
-        Me._Label3_2.Location = New System.Drawing.Point(0, 40)
-        Me._Label3_2.Name = "_Label3_2"
-        Me._Label3_2.Size = New System.Drawing.Size(988, 40)
         Me._Label3_2.Text = "Household Forecast Input"
-        Me._Label3_2.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         '_Label3_3
         '
-        Me._Label3_3.AutoSize = False
-        Me._Label3_3.BackColor = System.Drawing.Color.Transparent
-        Me._Label3_3.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me._Label3_3.ForeColor = System.Drawing.Color.Gainsboro
-        Me._Label3_3.Location = New System.Drawing.Point(40, 110)
-        Me._Label3_3.Name = "_Label3_3"
         Me._Label3_3.Size = New System.Drawing.Size(908, 56)
         Me._Label3_3.Text = "TELUM will now write the household model input file" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "for each forecast period of your current forecast run."
-        Me._Label3_3.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         '_Label3_4
         '
-        Me._Label3_4.AutoSize = False
-        Me._Label3_4.BackColor = System.Drawing.Color.Transparent
-        Me._Label3_4.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me._Label3_4.ForeColor = System.Drawing.Color.Gainsboro
         Me._Label3_4.Location = New System.Drawing.Point(40, 180)
-        Me._Label3_4.Name = "_Label3_4"
         Me._Label3_4.Size = New System.Drawing.Size(908, 30)
         Me._Label3_4.Text = "Press GO to write the files."
-        Me._Label3_4.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'btnGO
         '
@@ -106,155 +43,21 @@ Partial Class P7_7
         Me.btnGO.TabIndex = 15
         Me.btnGO.UseVisualStyleBackColor = False
         '
-        'lblProjectName
+        'btnNext
         '
-        Me.lblProjectName.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.lblProjectName.AutoSize = True
-        Me.lblProjectName.BackColor = System.Drawing.Color.Transparent
-        Me.lblProjectName.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblProjectName.ForeColor = System.Drawing.Color.White
-        Me.lblProjectName.Location = New System.Drawing.Point(199, 2)
-        Me.lblProjectName.Name = "lblProjectName"
-        Me.lblProjectName.Size = New System.Drawing.Size(131, 20)
-        Me.lblProjectName.Text = "My New Project"
-        Me.ToolTipTelum.SetToolTip(Me.lblProjectName, "Name of the current project you are working on.")
-        '
-        'Label3
-        '
-        Me.Label3.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.Label3.AutoSize = True
-        Me.Label3.BackColor = System.Drawing.Color.Transparent
-        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label3.ForeColor = System.Drawing.Color.White
-        Me.Label3.Location = New System.Drawing.Point(79, 2)
-        Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(119, 20)
-        Me.Label3.Text = "Current Project:"
-        Me.ToolTipTelum.SetToolTip(Me.Label3, "Name of the current project you are working on.")
-        '
-        'lblAbout
-        '
-        Me.lblAbout.AutoSize = True
-        Me.lblAbout.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblAbout.LinkColor = System.Drawing.Color.White
-        Me.lblAbout.Location = New System.Drawing.Point(875, 5)
-        Me.lblAbout.Name = "lblAbout"
-        Me.lblAbout.Size = New System.Drawing.Size(43, 16)
-        Me.lblAbout.TabStop = True
-        Me.lblAbout.Text = "About"
-        Me.ToolTipTelum.SetToolTip(Me.lblAbout, "Click here to information about us")
-        '
-        'lblHelp
-        '
-        Me.lblHelp.AutoSize = True
-        Me.lblHelp.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblHelp.LinkColor = System.Drawing.Color.White
-        Me.lblHelp.Location = New System.Drawing.Point(815, 5)
-        Me.lblHelp.Name = "lblHelp"
-        Me.lblHelp.Size = New System.Drawing.Size(37, 16)
-        Me.lblHelp.TabStop = True
-        Me.lblHelp.Text = "Help"
-        Me.ToolTipTelum.SetToolTip(Me.lblHelp, "Click here for help")
-        '
-        'btnExit
-        '
-        Me.btnExit.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.btnExit.BackColor = System.Drawing.Color.Transparent
-        Me.btnExit.BackgroundImage = My.Resources.Resources.exit_off
-        Me.btnExit.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
-        Me.btnExit.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.btnExit.FlatAppearance.BorderSize = 0
-        Me.btnExit.FlatAppearance.MouseDownBackColor = System.Drawing.Color.White
-        Me.btnExit.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
-        Me.btnExit.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnExit.Location = New System.Drawing.Point(12, 656)
-        Me.btnExit.Name = "btnExit"
-        Me.btnExit.Size = New System.Drawing.Size(140, 43)
-        Me.btnExit.TabIndex = 2
-        Me.ToolTipTelum.SetToolTip(Me.btnExit, "Click to exit TELUM")
-        Me.btnExit.UseVisualStyleBackColor = False
-        '
-        'btnBack
-        '
-        Me.btnBack.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.btnBack.BackColor = System.Drawing.Color.Transparent
-        Me.btnBack.BackgroundImage = My.Resources.Resources.back_off
-        Me.btnBack.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
-        Me.btnBack.FlatAppearance.BorderSize = 0
-        Me.btnBack.FlatAppearance.MouseDownBackColor = System.Drawing.Color.White
-        Me.btnBack.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
-        Me.btnBack.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnBack.Location = New System.Drawing.Point(158, 656)
-        Me.btnBack.Name = "btnBack"
-        Me.btnBack.Size = New System.Drawing.Size(140, 43)
-        Me.btnBack.TabIndex = 3
-        Me.ToolTipTelum.SetToolTip(Me.btnBack, "Click to go to the previous screen")
-        Me.btnBack.UseVisualStyleBackColor = False
-        '
-        'Panel1
-        '
-        Me.Panel1.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.Panel1.BackColor = System.Drawing.Color.Black
-        Me.Panel1.Controls.Add(Me.lblAbout)
-        Me.Panel1.Controls.Add(Me.lblHelp)
-        Me.Panel1.Controls.Add(Me.Label3)
-        Me.Panel1.Controls.Add(Me.lblProjectName)
-        Me.Panel1.Location = New System.Drawing.Point(12, 68)
-        Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(990, 26)
-        Me.Panel1.TabIndex = 0
-        '
-        'picTitle
-        '
-        Me.picTitle.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.picTitle.Location = New System.Drawing.Point(12, 0)
-        Me.picTitle.Name = "picTitle"
-        Me.picTitle.Size = New System.Drawing.Size(990, 63)
-        Me.picTitle.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.picTitle.TabIndex = 6
-        Me.picTitle.TabStop = False
+        Me.btnNext.Visible = False
         '
         'P7_7
         '
+        Me.AcceptButton = Nothing
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.AutoScroll = True
-        Me.BackColor = System.Drawing.SystemColors.Control
-        Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
-        Me.CancelButton = Me.btnExit
-        Me.ClientSize = New System.Drawing.Size(1014, 732)
-        Me.Controls.Add(Me.picTitle)
-        Me.Controls.Add(Me.Panel1)
-        Me.Controls.Add(Me.btnExit)
-        Me.Controls.Add(Me.btnBack)
-        Me.Controls.Add(Me.pnlBackground)
-        Me.ForeColor = System.Drawing.Color.White
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
-        Me.MaximizeBox = False
         Me.Name = "P7_7"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "TELUM - P7.7"
         Me.pnlBackground.ResumeLayout(False)
         Me.pnlBackground.PerformLayout()
-        Me.Panel1.ResumeLayout(False)
-        Me.Panel1.PerformLayout()
-        CType(Me.picTitle, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents pnlBackground As System.Windows.Forms.Panel
-    Friend WithEvents _Label3_2 As System.Windows.Forms.Label
-    Friend WithEvents _Label3_3 As System.Windows.Forms.Label
-    Friend WithEvents _Label3_4 As System.Windows.Forms.Label
     Public WithEvents btnGO As System.Windows.Forms.Button
-    Friend WithEvents ToolTipTelum As System.Windows.Forms.ToolTip
-    Friend WithEvents lblProjectName As System.Windows.Forms.Label
-    Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents lblAbout As System.Windows.Forms.LinkLabel
-    Friend WithEvents lblHelp As System.Windows.Forms.LinkLabel
-    Friend WithEvents btnExit As System.Windows.Forms.Button
-    Friend WithEvents btnBack As System.Windows.Forms.Button
-    Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents picTitle As System.Windows.Forms.PictureBox
 End Class
