@@ -2,9 +2,6 @@
 ' with every member throwing NotImplementedException, so this is source compiled into the program that uses
 ' it: its types win over the framework's. It holds the chart areas, axes and series the code sets, and draws
 ' the points of each series plainly (a point or a column per value) between the axis bounds.
-Imports System.Collections.ObjectModel
-Imports System.ComponentModel
-Imports System.Drawing
 
 Namespace Global.System.Windows.Forms.DataVisualization.Charting
 
@@ -51,7 +48,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
     End Class
 
     Public Class DataPointCollection
-        Inherits Collection(Of DataPoint)
+        Inherits Global.System.Collections.ObjectModel.Collection(Of DataPoint)
 
         Public Function AddXY(ByVal xValue As Double, ByVal ParamArray yValue As Double()) As Integer
             Add(New DataPoint With {.XValue = xValue, .YValues = yValue})
@@ -90,15 +87,15 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
     End Class
 
     Public Class ChartAreaCollection
-        Inherits Collection(Of ChartArea)
+        Inherits Global.System.Collections.ObjectModel.Collection(Of ChartArea)
     End Class
 
     Public Class LegendCollection
-        Inherits Collection(Of Legend)
+        Inherits Global.System.Collections.ObjectModel.Collection(Of Legend)
     End Class
 
     Public Class SeriesCollection
-        Inherits Collection(Of Series)
+        Inherits Global.System.Collections.ObjectModel.Collection(Of Series)
 
         Public Overloads Function Add(ByVal name As String) As Series
             Dim s As New Series(name)
@@ -109,7 +106,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
 
     Public Class Chart
         Inherits Control
-        Implements ISupportInitialize
+        Implements Global.System.ComponentModel.ISupportInitialize
 
         Public ReadOnly Property ChartAreas As New ChartAreaCollection()
         Public ReadOnly Property Legends As New LegendCollection()
@@ -122,10 +119,10 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
             SetStyle(ControlStyles.SupportsTransparentBackColor, True)
         End Sub
 
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        Public Sub BeginInit() Implements Global.System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
 
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        Public Sub EndInit() Implements Global.System.ComponentModel.ISupportInitialize.EndInit
         End Sub
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)

@@ -1,6 +1,5 @@
 ' Part of the model-engine stand-ins (see Program.vb): DATACONVERT.EXE, run by Calib's P6_6 in TELUM_SYS\CALIB\DATA,
 ' and CALIBTEL.EXE, run by Calib's P6_18 in TELUM_SYS\CALIB once per employment and household category.
-Imports System.Globalization
 
 Module Calibration
 

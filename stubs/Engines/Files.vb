@@ -1,6 +1,5 @@
 ' Part of the model-engine stand-ins (see Program.vb): reading and writing the text and binary files of the
 ' working folder.
-Imports System.Globalization
 
 Module Files
 

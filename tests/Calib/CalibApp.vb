@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Namespace Calib
     ' Starts Calib behind its licence check as its start does (frmStartup's Load runs modCalib.Main) in a
     ' fresh copy of the app folder, and drives its screens. Call on the UI thread.

@@ -1,5 +1,3 @@
-Imports System.Data
-
 Namespace Calib
     ' J2 file check and conversion (P6_6), J3 calibration (P6_18), J4 recovery after a failed calibration (P6_18A).
     Public Class CalibrationTests

@@ -1,5 +1,3 @@
-Imports System.Data
-
 Namespace Calib
     ' J5-J9: the screens that show what the calibration loaded into parmfiles.mdb.
     Public Class ResultsTests

@@ -1,5 +1,3 @@
-Imports System.Data
-
 Namespace Calib
     ' J1: behind the licence check, frmStartup runs Main, which loads the settings and resumes at the saved screen.
     Public Class StartTests

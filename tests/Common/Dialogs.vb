@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Answers the message boxes and modal dialogs that a program opens while a test drives it, and keeps their texts.
 ' A message box gets the next queued answer, else its first button; a modal form gets the action registered
 ' for its name, else it is closed with Cancel. Only the innermost modal form is answered.

@@ -1,5 +1,3 @@
-Imports System.Threading
-
 ' Runs every test body on one long-lived STA thread, as the programs run all their screens on one thread
 ' (My.Forms default instances belong to the thread that creates them). A body that has not ended after
 ' five minutes fails its test, and the next test gets a new thread.
@@ -9,7 +7,7 @@ Public NotInheritable Class UiThread
 
     Public Shared Sub Run(body As Action)
         Dim failure As Exception = Nothing
-        Dim done As New ManualResetEventSlim(False)
+        Dim done As New System.Threading.ManualResetEventSlim(False)
         Queue().Add(Sub()
                         Try
                             body()
@@ -34,13 +32,13 @@ Public NotInheritable Class UiThread
         SyncLock lockObject
             If work Is Nothing Then
                 Dim items As New System.Collections.Concurrent.BlockingCollection(Of Action)
-                Dim thread As New Thread(Sub()
+                Dim thread As New System.Threading.Thread(Sub()
                                              For Each item In items.GetConsumingEnumerable()
                                                  item()
                                              Next
                                          End Sub)
                 thread.IsBackground = True
-                thread.SetApartmentState(ApartmentState.STA)
+                thread.SetApartmentState(System.Threading.ApartmentState.STA)
                 thread.Start()
                 work = items
             End If

@@ -1,5 +1,3 @@
-Imports Forecast2011
-
 Namespace Forecast
     ' J4: location constraints, entered from P7_5 as the program joins its screens.
     Public Class ConstraintTests

@@ -1,5 +1,3 @@
-Imports Forecast2011
-
 Namespace Forecast
     ' J3: the forecast-year impedance files, one loop per forecast year (2015, 2020).
     Public Class ImpedanceTests

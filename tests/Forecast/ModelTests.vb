@@ -1,5 +1,3 @@
-Imports Forecast2011
-
 Namespace Forecast
     ' The model run of the current run BL, two forecast periods (2015, 2020): J5 File Check, J6 cards,
     ' J7 models, J8 results database, J9 review.

@@ -1,5 +1,3 @@
-Imports Forecast2011
-
 Namespace Forecast
     ' J15: About, Help, Print, Back and Exit (P7_E saves the screen to resume at).
     Public Class NavigationTests

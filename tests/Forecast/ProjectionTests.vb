@@ -1,5 +1,3 @@
-Imports Forecast2011
-
 Namespace Forecast
     ' J2: the regional projections of the current run, edited on P7_8_4.
     Public Class ProjectionTests

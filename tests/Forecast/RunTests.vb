@@ -1,5 +1,3 @@
-Imports Forecast2011
-
 Namespace Forecast
     ' The forecast menu and the runs it makes: J11 new run, J12 re-run, J13 what to change, J14 fewer periods.
     Public Class RunTests

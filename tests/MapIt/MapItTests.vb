@@ -1,5 +1,3 @@
-Imports System.Data
-
 Namespace MapIt
 
     ' Calib's start: the ArcGIS licence check runs first and always refuses.

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Namespace Tipu
     ' Starts TIPU as its start does (frmStartup's Load runs ModTipu.Main) in a fresh copy of the app
     ' folder, and drives its screens. Call on the UI thread.
