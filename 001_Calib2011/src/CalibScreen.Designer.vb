@@ -249,7 +249,6 @@ Partial Class CalibScreen
         'CalibScreen
         '
         Me.AcceptButton = Me.btnNext
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
         Me.CancelButton = Me.btnExit

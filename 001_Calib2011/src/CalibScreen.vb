@@ -3,6 +3,8 @@
 ''' heading, a message and the page of a report, and the row of Exit, Back, Print, Main Menu, OK and
 ''' Next buttons. Each screen that inherits it sets its texts and visible buttons in its designer and
 ''' handles its own Back, Next and Exit. OK and Main Menu close the screen, as on the other Calib screens.
+''' Each screen also sets AutoScaleDimensions in its designer, so that the font scaling runs once, after
+''' the screen has set its own sizes and places.
 ''' </summary>
 Public Class CalibScreen
 

@@ -22,7 +22,7 @@ Imports System.Reflection
 Imports System.Math
 Imports System.Runtime.InteropServices.Marshal
 
-Module hstatsumm
+Partial Module hstatsumm
 
     ''' <summary>
     ''' Replaces every row of hstatsumm3 with a copy of each row of hstatsumm_temp, in the order

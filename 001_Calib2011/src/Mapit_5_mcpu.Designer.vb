@@ -31,6 +31,7 @@ Partial Class Mapit_5_mcpu
         '
         'Mapit_5_mcpu
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "Mapit_5_mcpu"
         Me.Text = "TELUM - Mapit.5.mcpu"
         Me.pnlBackground.ResumeLayout(False)

@@ -44,6 +44,7 @@ Partial Class P6_10D1
         '
         'P6_10D1
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P6_10D1"
         Me.Text = "TELUM - P6.10D1"
         Me.pnlBackground.ResumeLayout(False)

@@ -73,6 +73,7 @@ Partial Class P6_1_1
         '
         'P6_1_1
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P6_1_1"
         Me.Text = "TELUM - P6.1.1"
         Me.pnlBackground.ResumeLayout(False)

@@ -120,6 +120,7 @@ Partial Class P6_1_1A
         '
         'P6_1_1A
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P6_1_1A"
         Me.Text = "TELUM - P6.1.1A"
         Me.pnlBackground.ResumeLayout(False)

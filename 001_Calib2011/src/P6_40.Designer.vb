@@ -48,6 +48,7 @@ Partial Class P6_40
         '
         'P6_40
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P6_40"
         Me.Text = "TELUM - P6.40"
         Me.pnlBackground.ResumeLayout(False)

@@ -48,6 +48,7 @@ Partial Class P6_45
         '
         'P6_45
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P6_45"
         Me.Text = "TELUM - P6.45"
         Me.pnlBackground.ResumeLayout(False)

@@ -74,6 +74,7 @@ Partial Class P6_47
         '
         'P6_47
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P6_47"
         Me.Text = "TELUM - P6.47"
         Me.pnlBackground.ResumeLayout(False)

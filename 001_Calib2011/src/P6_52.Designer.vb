@@ -35,6 +35,7 @@ Partial Class P6_52
         '
         'P6_52
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P6_52"
         Me.Text = "TELUM - P6.52"
         Me.pnlBackground.ResumeLayout(False)

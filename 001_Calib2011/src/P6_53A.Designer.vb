@@ -39,6 +39,7 @@ Partial Class P6_53A
         '
         'P6_53A
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P6_53A"
         Me.Text = "TELUM - P6.53A"
         Me.pnlBackground.ResumeLayout(False)

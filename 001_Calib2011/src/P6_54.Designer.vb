@@ -35,6 +35,7 @@ Partial Class P6_54
         '
         'P6_54
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P6_54"
         Me.Text = "TELUM - P6.54"
         Me.pnlBackground.ResumeLayout(False)

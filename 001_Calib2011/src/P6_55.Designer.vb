@@ -74,6 +74,7 @@ Partial Class P6_55
         '
         'P6_55
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P6_55"
         Me.Text = "TELUM - P6.55"
         Me.pnlBackground.ResumeLayout(False)

@@ -31,6 +31,7 @@ Partial Class P6_56
         '
         'P6_56
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P6_56"
         Me.Text = "TELUM - P6.56"
         Me.pnlBackground.ResumeLayout(False)

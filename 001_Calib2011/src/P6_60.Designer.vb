@@ -35,6 +35,7 @@ Partial Class P6_60
         '
         'P6_60
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P6_60"
         Me.Text = "TELUM - P6.60"
         Me.pnlBackground.ResumeLayout(False)

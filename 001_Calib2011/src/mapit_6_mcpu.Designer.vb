@@ -31,6 +31,7 @@ Partial Class mapit_6_mcpu
         '
         'mapit_6_mcpu
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "mapit_6_mcpu"
         Me.Text = "TELUM - Mapit.6.mcpu"
         Me.pnlBackground.ResumeLayout(False)

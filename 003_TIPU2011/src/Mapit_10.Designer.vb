@@ -20,6 +20,7 @@ Partial Class Mapit_10
         '
         'Mapit_10
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "Mapit_10"
         Me.Text = "TELUM - Mapit.10"
         Me.pnlBackground.ResumeLayout(False)

@@ -20,6 +20,7 @@ Partial Class P4_28
         '
         'P4_28
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P4_28"
         Me.Text = "TELUM - P4.28"
         Me.pnlBackground.ResumeLayout(False)

@@ -20,6 +20,7 @@ Partial Class P4_29
         '
         'P4_29
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P4_29"
         Me.Text = "TELUM - P4.29"
         Me.pnlBackground.ResumeLayout(False)

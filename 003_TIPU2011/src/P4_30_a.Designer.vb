@@ -25,6 +25,7 @@ Partial Class P4_30_a
         Me.btnBack.Visible = False
         Me.btnNext.Visible = False
         Me.btnOK.Visible = True
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P4_30_a"
         Me.Text = "TELUM - P4.30.a"
         Me.pnlBackground.ResumeLayout(False)

@@ -21,6 +21,7 @@ Partial Class P5_15
         'P5_15
         '
         Me.btnBack.Visible = False
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_15"
         Me.Text = "TELUM - P5.15"
         Me.pnlBackground.ResumeLayout(False)

@@ -21,6 +21,7 @@ Partial Class P5_29
         'P5_29
         '
         Me.btnBack.Visible = False
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_29"
         Me.Text = "TELUM - P5.29"
         Me.pnlBackground.ResumeLayout(False)

@@ -25,6 +25,7 @@ Partial Class P5_3
         Me.btnBack.Visible = False
         Me.btnNext.Visible = False
         Me.btnOK.Visible = True
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_3"
         Me.Text = "TELUM - P5.3"
         Me.pnlBackground.ResumeLayout(False)

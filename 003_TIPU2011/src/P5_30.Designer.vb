@@ -21,6 +21,7 @@ Partial Class P5_30
         'P5_30
         '
         Me.btnBack.Visible = False
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_30"
         Me.Text = "TELUM - P5.30"
         Me.pnlBackground.ResumeLayout(False)

@@ -20,6 +20,7 @@ Partial Class P5_30_1
         '
         'P5_30_1
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_30_1"
         Me.Text = "TELUM - P5.30.1"
         Me.pnlBackground.ResumeLayout(False)

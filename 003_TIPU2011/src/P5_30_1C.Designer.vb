@@ -20,6 +20,7 @@ Partial Class P5_30_1C
         '
         'P5_30_1C
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_30_1C"
         Me.Text = "TELUM - P5.30.1C"
         Me.pnlBackground.ResumeLayout(False)

@@ -20,6 +20,7 @@ Partial Class P5_30_1D
         '
         'P5_30_1D
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_30_1D"
         Me.Text = "TELUM - P5.30.1D"
         Me.pnlBackground.ResumeLayout(False)

@@ -20,6 +20,7 @@ Partial Class P5_30_1E
         '
         'P5_30_1E
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_30_1E"
         Me.Text = "TELUM - P5.30.1E"
         Me.pnlBackground.ResumeLayout(False)

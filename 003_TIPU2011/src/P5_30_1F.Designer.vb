@@ -20,6 +20,7 @@ Partial Class P5_30_1F
         '
         'P5_30_1F
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_30_1F"
         Me.Text = "TELUM - P5.30.1F"
         Me.pnlBackground.ResumeLayout(False)

@@ -20,6 +20,7 @@ Partial Class P5_30_2
         '
         'P5_30_2
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_30_2"
         Me.Text = "TELUM - P5.30.2"
         Me.pnlBackground.ResumeLayout(False)

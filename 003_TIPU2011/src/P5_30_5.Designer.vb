@@ -92,6 +92,7 @@ Partial Class P5_30_5
         '
         'P5_30_5
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_30_5"
         Me.Text = "TELUM - P5.30.5"
         Me.pnlBackground.ResumeLayout(False)

@@ -20,6 +20,7 @@ Partial Class P5_30_A
         '
         'P5_30_A
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_30_A"
         Me.Text = "TELUM - P5.30.A"
         Me.pnlBackground.ResumeLayout(False)

@@ -20,6 +20,7 @@ Partial Class P5_30_B
         '
         'P5_30_B
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_30_B"
         Me.Text = "TELUM - P5.30.B"
         Me.pnlBackground.ResumeLayout(False)

@@ -20,6 +20,7 @@ Partial Class P5_31
         '
         'P5_31
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_31"
         Me.Text = "TELUM - P5.31"
         Me.pnlBackground.ResumeLayout(False)

@@ -20,6 +20,7 @@ Partial Class P5_31_C
         '
         'P5_31_C
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_31_C"
         Me.Text = "TELUM - P5.31.C"
         Me.pnlBackground.ResumeLayout(False)

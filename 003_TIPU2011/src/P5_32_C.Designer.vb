@@ -20,6 +20,7 @@ Partial Class P5_32_C
         '
         'P5_32_C
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_32_C"
         Me.Text = "TELUM - P5.32.C"
         Me.pnlBackground.ResumeLayout(False)

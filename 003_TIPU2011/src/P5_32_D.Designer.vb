@@ -20,6 +20,7 @@ Partial Class P5_32_D
         '
         'P5_32_D
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_32_D"
         Me.Text = "TELUM - P5.32.D"
         Me.pnlBackground.ResumeLayout(False)

@@ -20,6 +20,7 @@ Partial Class P5_32_E
         '
         'P5_32_E
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_32_E"
         Me.Text = "TELUM - P5.32.E"
         Me.pnlBackground.ResumeLayout(False)

@@ -20,6 +20,7 @@ Partial Class P5_33
         '
         'P5_33
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_33"
         Me.Text = "TELUM - P5.33"
         Me.pnlBackground.ResumeLayout(False)

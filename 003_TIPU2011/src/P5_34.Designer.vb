@@ -21,6 +21,7 @@ Partial Class P5_34
         'P5_34
         '
         Me.btnNext.Visible = False
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_34"
         Me.Text = "TELUM - P5.34"
         Me.pnlBackground.ResumeLayout(False)

@@ -23,6 +23,7 @@ Partial Class P5_E
         Me.btnPrint.Visible = False
         Me.btnNext.Visible = False
         Me.btnReturnMain.Visible = True
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "P5_E"
         Me.Text = "TELUM - P5.E"
         Me.pnlBackground.ResumeLayout(False)

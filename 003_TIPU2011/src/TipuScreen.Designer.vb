@@ -271,7 +271,6 @@ Partial Class TipuScreen
         'TipuScreen
         '
         Me.AcceptButton = Me.btnNext
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
         Me.BackColor = System.Drawing.SystemColors.Control

@@ -2,7 +2,9 @@
 ''' The common look of the TIPU screens: title, project bar, see-through panel with a heading and a
 ''' message, and the row of Exit, Back, Print, Main Menu, OK and Next buttons. Each screen that
 ''' inherits it sets its texts and visible buttons in its designer and handles its own Back, Next
-''' and Exit. OK closes the screen, as on the other TIPU screens.
+''' and Exit. OK closes the screen, as on the other TIPU screens. Each screen also sets
+''' AutoScaleDimensions in its designer, so that the font scaling runs once, after the screen has set
+''' its own sizes and places.
 ''' </summary>
 Public Class TipuScreen
 

@@ -20,6 +20,7 @@ Partial Class mapit_11
         '
         'mapit_11
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "mapit_11"
         Me.Text = "TELUM - mapit.11"
         Me.pnlBackground.ResumeLayout(False)

@@ -20,6 +20,7 @@ Partial Class mapit_12
         '
         'mapit_12
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "mapit_12"
         Me.Text = "TELUM - mapit.12"
         Me.pnlBackground.ResumeLayout(False)

@@ -48,6 +48,7 @@ Partial Class mapit_4
         '
         'mapit_4
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "mapit_4"
         Me.Text = "TELUM - mapit.4"
         Me.pnlBackground.ResumeLayout(False)

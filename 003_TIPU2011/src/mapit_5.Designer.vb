@@ -20,6 +20,7 @@ Partial Class mapit_5
         '
         'mapit_5
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "mapit_5"
         Me.Text = "TELUM - mapit.5"
         Me.pnlBackground.ResumeLayout(False)

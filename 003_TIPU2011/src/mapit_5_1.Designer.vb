@@ -20,6 +20,7 @@ Partial Class mapit_5_1
         '
         'mapit_5_1
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "mapit_5_1"
         Me.Text = "TELUM - mapit.5.1"
         Me.pnlBackground.ResumeLayout(False)

@@ -20,6 +20,7 @@ Partial Class mapit_6
         '
         'mapit_6
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "mapit_6"
         Me.Text = "TELUM - mapit.6"
         Me.pnlBackground.ResumeLayout(False)

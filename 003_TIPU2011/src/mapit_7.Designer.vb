@@ -48,6 +48,7 @@ Partial Class mapit_7
         '
         'mapit_7
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "mapit_7"
         Me.Text = "TELUM - mapit.7"
         Me.pnlBackground.ResumeLayout(False)

@@ -48,6 +48,7 @@ Partial Class mapit_8
         '
         'mapit_8
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "mapit_8"
         Me.Text = "TELUM - mapit.8"
         Me.pnlBackground.ResumeLayout(False)

@@ -48,6 +48,7 @@ Partial Class mapit_9
         '
         'mapit_9
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "mapit_9"
         Me.Text = "TELUM - mapit.9"
         Me.pnlBackground.ResumeLayout(False)
