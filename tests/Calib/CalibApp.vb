@@ -135,17 +135,5 @@ Namespace Calib
             Return False
         End Function
 
-        ' Processes of the given exe started from the folder; the test ends them.
-        Public Shared Function Started(folder As String, exe As String) As Process()
-            Return Process.GetProcesses().Where(Function(p) CommandLine(p).Contains(exe) AndAlso CommandLine(p).Contains(folder)).ToArray()
-        End Function
-
-        Private Shared Function CommandLine(p As Process) As String
-            Try
-                Return File.ReadAllText("/proc/" & p.Id & "/cmdline").Replace(ChrW(0), " "c)
-            Catch ex As Exception
-                Return ""
-            End Try
-        End Function
     End Class
 End Namespace

@@ -18,12 +18,12 @@ Namespace Calib
                              Assert.Equal("P7_1", File.ReadAllLines(CalibApp.TelumSys(folder, "progress4.txt"))(0))
                              Assert.Empty(Application.OpenForms)
                          End Sub)
-            Dim forecast = CalibApp.Started(folder, "Forecast2011.exe")
+            Dim forecast = Processes.Started(folder, "Forecast2011.exe")
             Try
                 Assert.Single(forecast)
                 Assert.True(CalibApp.WindowAppears("TELUM - P7.1"))
             Finally
-                Array.ForEach(forecast, Sub(p) If Not p.HasExited Then p.Kill())
+                Processes.EndAll(forecast)
             End Try
         End Sub
 
@@ -110,13 +110,8 @@ Namespace Calib
                              Assert.Equal("About Calib2011", about)
                              CalibApp.Link(screen.lblHelp)
                          End Sub)
-            Dim viewer As Process() = {}
-            For wait = 1 To 40
-                viewer = CalibApp.Started("TelumHelp.chm", "HelpViewer.exe")
-                If viewer.Any() Then Exit For
-                Threading.Thread.Sleep(250)
-            Next
-            Array.ForEach(viewer, Sub(p) p.Kill())
+            Dim viewer = Processes.Started("TelumHelp.chm", "HelpViewer.exe")
+            Processes.EndAll(viewer)
             Assert.Single(viewer)
         End Sub
     End Class

@@ -25,17 +25,6 @@ Friend Module ForecastApp
         Next
     End Sub
 
-    ' The processes started with both texts in their command line, waiting up to ten seconds for one.
-    Public Function Started(text As String, exe As String) As Integer()
-        Dim found As Integer() = {}
-        For wait = 1 To 40
-            found = Tipu.TipuApp.Started(text, exe)
-            If found.Any() Then Exit For
-            Threading.Thread.Sleep(250)
-        Next
-        Return found
-    End Function
-
     ' A branch that ends with VB's End ends the whole process, so the test runs it in a second test process:
     ' there (the variable names its app folder) drive runs on the UI thread and must end the program; here
     ' the test lays out the folder, runs itself in that process and returns the folder once End has ended it.

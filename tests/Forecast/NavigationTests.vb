@@ -18,8 +18,8 @@ Namespace Forecast
                              Assert.True(aboutShown)
                              ' Help opens the help viewer on TelumHelp.chm.
                              clicked.Invoke(intro.lblHelp, {New LinkLabelLinkClickedEventArgs(intro.lblHelp.Links(0))})
-                             Dim viewer = Started("TelumHelp.chm", "HelpViewer.exe")
-                             Array.ForEach(viewer, AddressOf Tipu.TipuApp.EndProcess)
+                             Dim viewer = Processes.Started("TelumHelp.chm", "HelpViewer.exe")
+                             Processes.EndAll(viewer)
                              Assert.Single(viewer)
 
                              intro.btnExit.PerformClick()

@@ -142,13 +142,13 @@ Namespace Forecast
                                                 Confirm(RerunChange(d), 2)
                                             End Sub)
             Try
-                Assert.Single(Started(dir, "Tipu2011.exe SESSION=3663346211476290"))
+                Assert.Single(Processes.Started(dir, "Tipu2011.exe SESSION=3663346211476290"))
                 Assert.Equal("p5_29", File.ReadAllLines(Path.Combine(dir, "TELUM_SYS", "progress2.txt"))(0))
                 Assert.True(File.Exists(Path.Combine(dir, "TELUM_SYS", "CALIB_FLAG.TXT")))
                 Assert.Empty(Directory.GetFiles(Path.Combine(dir, "TELUM_SYS", "CALIB"), "*.out"))
                 Assert.False(File.Exists(Path.Combine(dir, "DATA", "impsetout.txt")))
             Finally
-                Array.ForEach(Tipu.TipuApp.Started(dir, "Tipu2011.exe"), AddressOf Tipu.TipuApp.EndProcess)
+                Processes.EndAll(Processes.Started(dir, "Tipu2011.exe"))
             End Try
         End Sub
     End Class

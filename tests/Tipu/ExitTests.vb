@@ -56,8 +56,8 @@ Namespace Tipu
                              TipuApp.Screen(Of TIPU2011.P5_34)().btnExit.PerformClick()
                              TipuApp.Screen(Of TIPU2011.P5_E)().btnReturnMain.PerformClick()
                              Assert.Equal("p0_2", File.ReadAllText(TelumSys(folder, "progress.txt")).Trim())
-                             Dim launcher = TipuApp.Started(folder, "Telum2011.exe")
-                             Array.ForEach(launcher, AddressOf TipuApp.EndProcess)
+                             Dim launcher = Processes.Started(folder, "Telum2011.exe")
+                             Processes.EndAll(launcher)
                              Assert.Single(launcher)
                          End Sub)
         End Sub
@@ -76,13 +76,8 @@ Namespace Tipu
                              Assert.StartsWith("TELUM is an integrated interactive land use modeling software package", about)
 
                              TipuApp.Raise(screen.lblHelp, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(screen.lblHelp.Links(0)))
-                             Dim viewer As Integer() = {}
-                             For wait = 1 To 40
-                                 viewer = TipuApp.Started("TelumHelp.chm", "HelpViewer.exe")
-                                 If viewer.Any() Then Exit For
-                                 Threading.Thread.Sleep(250)
-                             Next
-                             Array.ForEach(viewer, AddressOf TipuApp.EndProcess)
+                             Dim viewer = Processes.Started("TelumHelp.chm", "HelpViewer.exe")
+                             Processes.EndAll(viewer)
                              Assert.Single(viewer)
                          End Sub)
         End Sub

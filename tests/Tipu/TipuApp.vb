@@ -45,30 +45,6 @@ Namespace Tipu
             Return Application.OpenForms.OfType(Of T)().Any(Function(f) f.Visible)
         End Function
 
-        ' Processes whose command line holds both texts (an exe the program started, and its folder or file).
-        ' Reads /proc directly: the launcher stand-in lives for a moment only.
-        Public Shared Function Started(text As String, exe As String) As Integer()
-            Return Directory.GetDirectories("/proc").Select(Function(d) Path.GetFileName(d)).Where(Function(id) id.All(AddressOf Char.IsDigit)).
-                Where(Function(id) CommandLine(id).Contains(exe) AndAlso CommandLine(id).Contains(text)).Select(Function(id) CInt(id)).ToArray()
-        End Function
-
-        ' Ends a process the program started, if it still runs.
-        Public Shared Sub EndProcess(id As Integer)
-            Try
-                Process.GetProcessById(id).Kill()
-            Catch ex As ArgumentException
-            Catch ex As InvalidOperationException
-            End Try
-        End Sub
-
-        Private Shared Function CommandLine(id As String) As String
-            Try
-                Return File.ReadAllText("/proc/" & id & "/cmdline").Replace(ChrW(0), " "c)
-            Catch ex As Exception
-                Return ""
-            End Try
-        End Function
-
         ' Raises a control's event as a user's click or focus change would.
         Public Shared Sub Raise(control As Control, method As String, Optional args As EventArgs = Nothing)
             Dim m = control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {If(args, EventArgs.Empty).GetType()}, Nothing)
