@@ -6,7 +6,7 @@ Namespace Calib
         Public Shared Function Start(Optional prepare As Action(Of String) = Nothing) As String
             Dim folder = AppFolder.Fresh()
             If prepare IsNot Nothing Then prepare(folder)
-            CloseAll()
+            Screens.CloseAll()
             Dialogs.Reset()
             Calib2011.modCalib.app_path = folder
             ' A new process starts with the LANCON ticks cleared; the set-up screens only report changes to them.
@@ -20,7 +20,7 @@ Namespace Calib
 
         ' Starts Calib again in the same folder, as the next start of the program does.
         Public Shared Sub Restart(folder As String)
-            CloseAll()
+            Screens.CloseAll()
             Calib2011.modCalib.app_path = folder
             Dim startup As New Calib2011.frmStartup()
             startup.Show()
@@ -35,21 +35,9 @@ Namespace Calib
             Return Path.Combine({folder, "TELUM_SYS"}.Concat(names).ToArray())
         End Function
 
-        ' Closes every open screen, as the end of a process would.
-        Public Shared Sub CloseAll()
-            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                f.Close()
-                f.Dispose()
-            Next
-        End Sub
-
         ' The one visible screen of that type.
         Public Shared Function Screen(Of T As Form)() As T
             Return Application.OpenForms.OfType(Of T)().Single(Function(f) f.Visible)
-        End Function
-
-        Public Shared Function IsOpen(Of T As Form)() As Boolean
-            Return Application.OpenForms.OfType(Of T)().Any(Function(f) f.Visible)
         End Function
 
         ' The names of the visible screens, the hidden start form aside.
@@ -85,7 +73,7 @@ Namespace Calib
 
         ' Opens a screen by its key, as Back and the resume do.
         Public Shared Function Show(Of T As Form)(key As String) As T
-            CloseAll()
+            Screens.CloseAll()
             Calib2011.modCalib.find_screen_name(key)
             Return Screen(Of T)()
         End Function
@@ -110,9 +98,7 @@ Namespace Calib
 
         ' parmfiles.mdb as the program left it.
         Public Shared Function Parmfiles(folder As String) As Data.DataSet
-            Dim ds As New Data.DataSet()
-            ds.ReadXml(TelumSys(folder, "parmfiles.mdb"), Data.XmlReadMode.ReadSchema)
-            Return ds
+            Return AppFolder.Database(folder, "parmfiles.mdb")
         End Function
 
         ' Clicks a link label (Help, About).

@@ -4,7 +4,7 @@ Namespace Calib
         Implements IDisposable
 
         Public Sub Dispose() Implements IDisposable.Dispose
-            UiThread.Run(Sub() CalibApp.CloseAll())
+            UiThread.Run(Sub() Screens.CloseAll())
         End Sub
 
         <Fact>

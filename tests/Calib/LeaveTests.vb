@@ -4,7 +4,7 @@ Namespace Calib
         Implements IDisposable
 
         Public Sub Dispose() Implements IDisposable.Dispose
-            UiThread.Run(Sub() CalibApp.CloseAll())
+            UiThread.Run(Sub() Screens.CloseAll())
         End Sub
 
         ' J15: P6_62 saves Forecast's first screen, closes the databases and starts Forecast2011.exe, which opens P7_1.

@@ -4,7 +4,7 @@ Namespace Calib
         Implements IDisposable
 
         Public Sub Dispose() Implements IDisposable.Dispose
-            UiThread.Run(Sub() CalibApp.CloseAll())
+            UiThread.Run(Sub() Screens.CloseAll())
         End Sub
 
         ' J5: categories with a best/worst likelihood ratio of 0.7 or more are the reliably forecast ones.

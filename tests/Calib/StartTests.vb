@@ -4,7 +4,7 @@ Namespace Calib
         Implements IDisposable
 
         Public Sub Dispose() Implements IDisposable.Dispose
-            UiThread.Run(Sub() CalibApp.CloseAll())
+            UiThread.Run(Sub() Screens.CloseAll())
         End Sub
 
         <Fact>
@@ -66,7 +66,7 @@ Namespace Calib
         Implements IDisposable
 
         Public Sub Dispose() Implements IDisposable.Dispose
-            UiThread.Run(Sub() CalibApp.CloseAll())
+            UiThread.Run(Sub() Screens.CloseAll())
         End Sub
 
         ' Every screen of Calib opens on the data tree, after a calibration, without an error or a message.
@@ -91,7 +91,7 @@ Namespace Calib
                                          screen.Show()
                                          Application.DoEvents()
                                          If Dialogs.Messages.Any() Then failures.Add(t.Name & ": " & String.Join(" | ", Dialogs.Messages))
-                                         CalibApp.CloseAll()
+                                         Screens.CloseAll()
                                      Catch ex As Exception
                                          failures.Add(t.Name & ": " & ex.GetBaseException().Message)
                                      End Try

@@ -19,6 +19,13 @@ Public NotInheritable Class AppFolder
         Return target
     End Function
 
+    ' A database file of the app folder's TELUM_SYS (a DataSet saved with its schema), as the program left it.
+    Public Shared Function Database(folder As String, fileName As String) As DataSet
+        Dim ds As New DataSet()
+        ds.ReadXml(Path.Combine(folder, "TELUM_SYS", fileName), XmlReadMode.ReadSchema)
+        Return ds
+    End Function
+
     Private Shared Sub CopyTree(source As String, target As String)
         Directory.CreateDirectory(target)
         For Each d In Directory.GetDirectories(source, "*", SearchOption.AllDirectories)

@@ -80,7 +80,7 @@ Namespace Forecast
                              type4.btnNext.PerformClick()
                              Assert.Equal({3, 1}, summaries.ToArray())
                              Assert.NotNull(Shown("P7_3"))
-                             CloseAll()
+                             Screens.CloseAll()
                          End Sub)
         End Sub
     End Class

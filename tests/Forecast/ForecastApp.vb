@@ -2,7 +2,7 @@
 Friend Module ForecastApp
     ' Lays out a fresh app folder (unless given one), names the screen to resume in progress4.txt and runs Main.
     Public Function Start(screen As String, Optional dir As String = Nothing) As String
-        CloseAll()
+        Screens.CloseAll()
         ' A new start has none of the choices an earlier test made in the module globals.
         Array.Clear(Forecast2011.modForecast.ifConstraint, 0, Forecast2011.modForecast.ifConstraint.Length)
         Forecast2011.modForecast.new_impds = 0
@@ -18,12 +18,6 @@ Friend Module ForecastApp
     Public Function Shown(name As String) As Form
         Return Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Name = name AndAlso f.Visible)
     End Function
-
-    Public Sub CloseAll()
-        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-            f.Close()
-        Next
-    End Sub
 
     ' A branch that ends with VB's End ends the whole process, so the test runs it in a second test process:
     ' there (the variable names its app folder) drive runs on the UI thread and must end the program; here
@@ -58,8 +52,6 @@ End Module
 ' Reads a database file of the app folder (a DataSet saved with its schema) to check what a job wrote.
 Friend Module ForecastData
     Public Function Table(dir As String, fileName As String, tableName As String) As DataTable
-        Dim ds As New DataSet()
-        ds.ReadXml(Path.Combine(dir, "TELUM_SYS", fileName), XmlReadMode.ReadSchema)
-        Return ds.Tables.Cast(Of DataTable)().Single(Function(t) String.Equals(t.TableName, tableName, StringComparison.OrdinalIgnoreCase))
+        Return AppFolder.Database(dir, fileName).Tables.Cast(Of DataTable)().Single(Function(t) String.Equals(t.TableName, tableName, StringComparison.OrdinalIgnoreCase))
     End Function
 End Module

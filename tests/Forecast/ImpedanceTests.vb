@@ -63,7 +63,7 @@ Namespace Forecast
                              Assert.Equal(original, File.ReadAllText(Path.Combine(data, "IMPD.TXT")))
                              Assert.Equal(original, File.ReadAllText(Path.Combine(data, "IMPD_ORIG.TXT")))
                              Assert.NotNull(Shown("P7_5"))
-                             CloseAll()
+                             Screens.CloseAll()
                          End Sub)
         End Sub
     End Class

@@ -30,7 +30,7 @@ Namespace Forecast
                              Next
                              Assert.NotNull(Shown("P7_4"))
                              Assert.Empty(Dialogs.Messages)
-                             CloseAll()
+                             Screens.CloseAll()
                          End Sub)
         End Sub
 
@@ -46,7 +46,7 @@ Namespace Forecast
                              Dim dram = File.ReadAllLines(Path.Combine(forecasting, "DRAM15BL.CRD"))
                              Assert.Equal("BL 2010-2015", dram(2))
                              Assert.NotNull(Shown("P7_8"))
-                             CloseAll()
+                             Screens.CloseAll()
                          End Sub)
         End Sub
 
@@ -87,7 +87,7 @@ Namespace Forecast
                              Assert.Equal(expected, CDbl(change.txtReport(1).Text), 3)
                              change.btnNext.PerformClick()
                              Assert.NotNull(Shown("P7_30_3"))
-                             CloseAll()
+                             Screens.CloseAll()
                          End Sub)
         End Sub
     End Class

@@ -47,7 +47,7 @@ Namespace Forecast
                              Assert.True(help.btnPrint.Visible)
                              help.btnOK.PerformClick()
                              Assert.NotNull(Shown("P7_5"))
-                             CloseAll()
+                             Screens.CloseAll()
                          End Sub)
         End Sub
     End Class

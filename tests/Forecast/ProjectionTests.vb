@@ -25,7 +25,7 @@ Namespace Forecast
                              Assert.Equal(36000, CInt(rows(2)("F2")))
                              Assert.Equal("P7_8_4", modForecast.prior_screen)
                              Assert.NotNull(Shown("P7_13"))
-                             CloseAll()
+                             Screens.CloseAll()
                          End Sub)
         End Sub
     End Class

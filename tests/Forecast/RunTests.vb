@@ -55,7 +55,7 @@ Namespace Forecast
                              Assert.Equal(1, CInt(ForecastData.Table(dir, "BL_FORCST_IN2.mdb", "runtype").Rows(1)("run_type_num_fcst_yrs")))
                              Assert.Equal(3, ForecastData.Table(dir, "BL_FORCST_IN2.mdb", "Projections_ALT").Rows.Count)
                              Assert.NotNull(Shown("P7_8_4"))
-                             CloseAll()
+                             Screens.CloseAll()
                          End Sub)
         End Sub
 
@@ -98,7 +98,7 @@ Namespace Forecast
                              Assert.Equal("old 2020", File.ReadAllText(Path.Combine(dir, "OLDBL", "DRAM20BL.out")))
                              Assert.False(File.Exists(Path.Combine(forecasting, "EMPAL15BL.out")))
                              Assert.NotNull(Shown("P7_6"))
-                             CloseAll()
+                             Screens.CloseAll()
                          End Sub)
         End Sub
 
@@ -117,7 +117,7 @@ Namespace Forecast
                                  Assert.NotNull(Shown(choice.Item2))
                                  Assert.Equal(choice.Item1(0) = 4, File.Exists(output))
                                  Assert.Equal(choice.Item1.Last() = 1, File.ReadAllText(Path.Combine(dir, "DATA", "IMPD.TXT")) <> "edited")
-                                 CloseAll()
+                                 Screens.CloseAll()
                              Next
                          End Sub)
         End Sub

@@ -8,7 +8,7 @@ Namespace Forecast
                              ForecastApp.Start("P7_13")
                              Assert.NotNull(Shown("P7_13"))
                              Assert.Null(Shown("P7_1"))
-                             CloseAll()
+                             Screens.CloseAll()
                          End Sub)
         End Sub
 
@@ -23,7 +23,7 @@ Namespace Forecast
                              Dim p72a = CType(Shown("P7_2A"), Forecast2011.P7_2A)
                              Assert.Equal("BL", p72a.lblPolicy.Text)
                              Assert.Empty(Dialogs.Messages)
-                             CloseAll()
+                             Screens.CloseAll()
                          End Sub)
         End Sub
     End Class

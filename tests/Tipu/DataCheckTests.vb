@@ -6,7 +6,7 @@ Namespace Tipu
         Private Shared ReadOnly Red As System.Drawing.Color = System.Drawing.ColorTranslator.FromOle(&HC0)
 
         Public Sub Dispose() Implements IDisposable.Dispose
-            UiThread.Run(Sub() TipuApp.CloseAll())
+            UiThread.Run(Sub() Screens.CloseAll())
         End Sub
 
         Private Shared Function At(key As String, ParamArray lineValues() As Object) As Action(Of String)
@@ -35,7 +35,7 @@ Namespace Tipu
                              Assert.Equal({"4.7", "4.9", "5.0", "5.9", "0.0"}, {changes.txtReport_4.Text, changes.txtReport_5.Text, changes.txtReport_6.Text, changes.txtReport_7.Text, changes.txtReport_8.Text})
                              Assert.Empty(changes.List2.Items)
                              changes.btnBack.PerformClick()
-                             Assert.True(TipuApp.IsOpen(Of TIPU2011.P4_30_3)())
+                             Assert.True(Screens.IsOpen(Of TIPU2011.P4_30_3)())
                          End Sub)
         End Sub
 
@@ -51,9 +51,9 @@ Namespace Tipu
                              TipuApp.Raise(s.lnkNoCorr, "OnClick")
                              TipuApp.Raise(s.lnkLowCorr, "OnClick")
                              TipuApp.Raise(s.lnkHiCorr, "OnClick")
-                             Assert.True(TipuApp.IsOpen(Of TIPU2011.P4_30_a)() And TipuApp.IsOpen(Of TIPU2011.P4_30_b)() And TipuApp.IsOpen(Of TIPU2011.P4_30_c)())
+                             Assert.True(Screens.IsOpen(Of TIPU2011.P4_30_a)() And Screens.IsOpen(Of TIPU2011.P4_30_b)() And Screens.IsOpen(Of TIPU2011.P4_30_c)())
                              TipuApp.Screen(Of TIPU2011.P4_30_b)().btnOK.PerformClick()
-                             Assert.False(TipuApp.IsOpen(Of TIPU2011.P4_30_b)())
+                             Assert.False(Screens.IsOpen(Of TIPU2011.P4_30_b)())
                          End Sub)
         End Sub
 
@@ -79,7 +79,7 @@ Namespace Tipu
                              Assert.NotEqual(Red, s.txtCat(18).ForeColor)
                              Assert.Equal({"Manuf: See No Correlation.", "Retail: See Low Correlation.", "Office: See High Correlation."}, s.List1.Items.Cast(Of String)())
                              TipuApp.Raise(s.lnkHiCorr, "OnClick")
-                             Assert.True(TipuApp.IsOpen(Of TIPU2011.P4_31_C)())
+                             Assert.True(Screens.IsOpen(Of TIPU2011.P4_31_C)())
                          End Sub)
         End Sub
 
@@ -94,7 +94,7 @@ Namespace Tipu
                              Assert.StartsWith("Population per Household: A regional population to household ratio greater than 3.00", comments.lblComm_0.Text)
                              Assert.Contains("there are 2.5 persons per job", comments.lblComm_1.Text)
                              comments.btnNext.PerformClick()
-                             Assert.True(TipuApp.IsOpen(Of TIPU2011.P5_31_B)())
+                             Assert.True(Screens.IsOpen(Of TIPU2011.P5_31_B)())
                          End Sub)
         End Sub
 

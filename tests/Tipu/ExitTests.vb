@@ -5,7 +5,7 @@ Namespace Tipu
 
         Public Sub Dispose() Implements IDisposable.Dispose
             UiThread.Run(Sub()
-                             TipuApp.CloseAll()
+                             Screens.CloseAll()
                              ' Application.Exit leaves a quit message that would end the next message box at once.
                              Application.DoEvents()
                          End Sub)

@@ -5,7 +5,7 @@ Namespace Tipu
         Implements IDisposable
 
         Public Sub Dispose() Implements IDisposable.Dispose
-            UiThread.Run(Sub() TipuApp.CloseAll())
+            UiThread.Run(Sub() Screens.CloseAll())
         End Sub
 
         Private Shared Function At(key As String) As Action(Of String)
@@ -43,7 +43,7 @@ Namespace Tipu
                              Dialogs.Answer(DialogResult.Yes)
                              top.btnNext.PerformClick()
                              Assert.StartsWith("Warning: The entered impedance value is equal to 1.", Dialogs.Messages.Last())
-                             Assert.True(TipuApp.IsOpen(Of TIPU2011.P5_30_6)())
+                             Assert.True(Screens.IsOpen(Of TIPU2011.P5_30_6)())
                              Dialogs.Answer(DialogResult.No)
                              top.btnNext.PerformClick()
 
@@ -60,7 +60,7 @@ Namespace Tipu
                              Assert.Equal("The smallest zone-to-zone impedance: 3", saved(2))
                              Assert.Equal("The top 4x4 from the impedance table: 5,9,12,16,9,4,7,11,12,7,1,6,16,11,6,2", saved(4))
                              Assert.EndsWith(",15,10,6,3", saved(5))
-                             Assert.True(TipuApp.IsOpen(Of TIPU2011.P5_32A)())
+                             Assert.True(Screens.IsOpen(Of TIPU2011.P5_32A)())
                          End Sub)
         End Sub
 
@@ -75,7 +75,7 @@ Namespace Tipu
                              Assert.NotEqual(System.Drawing.Color.Red, report.List1.ForeColor)
                              Assert.NotEqual(System.Drawing.Color.Red, report.txt_empl_0.ForeColor)
                              report.btnNext.PerformClick()
-                             Assert.True(TipuApp.IsOpen(Of TIPU2011.P5_32_D)())
+                             Assert.True(Screens.IsOpen(Of TIPU2011.P5_32_D)())
                          End Sub)
         End Sub
 
@@ -96,7 +96,7 @@ Namespace Tipu
                              Assert.NotEqual(System.Drawing.Color.Red, report.txt_empl_1.ForeColor)
                              Assert.NotEqual(System.Drawing.Color.Red, report.List2.ForeColor)
                              report.btnNext.PerformClick()
-                             Assert.True(TipuApp.IsOpen(Of TIPU2011.P5_32_C)())
+                             Assert.True(Screens.IsOpen(Of TIPU2011.P5_32_C)())
                          End Sub)
         End Sub
 
@@ -108,9 +108,9 @@ Namespace Tipu
                                                File.Delete(Path.Combine(f, "DATA", "IMPD.TXT"))
                                            End Sub)
                              TipuApp.Screen(Of TIPU2011.P5_31)().btnNext.PerformClick()
-                             Assert.True(TipuApp.IsOpen(Of TIPU2011.P5_31_A)())
-                             Assert.True(TipuApp.IsOpen(Of TIPU2011.P5_31)())
-                             Assert.False(TipuApp.IsOpen(Of TIPU2011.P5_32)())
+                             Assert.True(Screens.IsOpen(Of TIPU2011.P5_31_A)())
+                             Assert.True(Screens.IsOpen(Of TIPU2011.P5_31)())
+                             Assert.False(Screens.IsOpen(Of TIPU2011.P5_32)())
                          End Sub)
         End Sub
 

@@ -4,7 +4,7 @@ Namespace Tipu
         Implements IDisposable
 
         Public Sub Dispose() Implements IDisposable.Dispose
-            UiThread.Run(Sub() TipuApp.CloseAll())
+            UiThread.Run(Sub() Screens.CloseAll())
         End Sub
 
         Private Shared Function AtP4_30_2(f As String) As String
@@ -34,7 +34,7 @@ Namespace Tipu
                              TipuApp.Screen(Of TIPU2011.Mapit_10)().btnNext.PerformClick()
                              TipuApp.Screen(Of TIPU2011.mapit_8)().btnNext.PerformClick()
                              TipuApp.Screen(Of TIPU2011.mapit_9)().btnNext.PerformClick()
-                             Assert.True(TipuApp.IsOpen(Of TIPU2011.P5_30)())
+                             Assert.True(Screens.IsOpen(Of TIPU2011.P5_30)())
                              Assert.Equal(1, Application.OpenForms.OfType(Of TIPU2011.TipuScreen)().Count())
                          End Sub)
         End Sub
@@ -47,7 +47,7 @@ Namespace Tipu
                              Assert.True(File.Exists(Path.Combine(folder, "GIS", "GIS_emp.prn")))
                              Assert.False(File.Exists(Path.Combine(folder, "GIS", "GIS_lu.prn")))
                              Assert.False(File.Exists(Path.Combine(folder, "GIS", "GIS_hh.prn")))
-                             Assert.False(TipuApp.IsOpen(Of TIPU2011.P4_30_2)() Or TipuApp.IsOpen(Of TIPU2011.mapit_4)())
+                             Assert.False(Screens.IsOpen(Of TIPU2011.P4_30_2)() Or Screens.IsOpen(Of TIPU2011.mapit_4)())
                          End Sub)
         End Sub
     End Class

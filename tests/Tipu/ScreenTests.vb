@@ -18,7 +18,7 @@ Namespace Tipu
                              Next
                              Assert.Empty(failures)
                              Assert.Empty(Dialogs.Messages)
-                             TipuApp.CloseAll()
+                             Screens.CloseAll()
                          End Sub)
         End Sub
     End Class

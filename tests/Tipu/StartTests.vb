@@ -4,14 +4,14 @@ Namespace Tipu
         Implements IDisposable
 
         Public Sub Dispose() Implements IDisposable.Dispose
-            UiThread.Run(Sub() TipuApp.CloseAll())
+            UiThread.Run(Sub() Screens.CloseAll())
         End Sub
 
         <Fact>
         Public Sub OpensTheScreenProgress2Names()
             UiThread.Run(Sub()
                              Dim folder = TipuApp.Start(Sub(f) File.WriteAllText(Path.Combine(f, "TELUM_SYS", "progress2.txt"), "p4_30_3" & vbCrLf))
-                             Assert.True(TipuApp.IsOpen(Of TIPU2011.P4_30_3)())
+                             Assert.True(Screens.IsOpen(Of TIPU2011.P4_30_3)())
                              Assert.Equal("p4_30_3", TIPU2011.ModTipu.tipu_screen_name)
                              ' settings.txt gives the region and the zone count, which goes to IMPD.EXE's input.
                              Assert.Equal("Sample Region", TipuApp.Screen(Of TIPU2011.P4_30_3)().lblProjectName.Text)
@@ -27,7 +27,7 @@ Namespace Tipu
                                                File.Delete(Path.Combine(f, "TELUM_SYS", "progress2.txt"))
                                                File.WriteAllText(Path.Combine(f, "TELUM_SYS", "progress.txt"), "p5_29" & vbCrLf)
                                            End Sub)
-                             Assert.True(TipuApp.IsOpen(Of TIPU2011.P5_29)())
+                             Assert.True(Screens.IsOpen(Of TIPU2011.P5_29)())
                          End Sub)
         End Sub
 
@@ -45,7 +45,7 @@ Namespace Tipu
         Public Sub WithoutDataCheckShowsP5_1()
             UiThread.Run(Sub()
                              TipuApp.Start(Sub(f) File.Delete(Path.Combine(f, "TELUM_SYS", "Data Check.prn")))
-                             Assert.True(TipuApp.IsOpen(Of TIPU2011.P5_1)())
+                             Assert.True(Screens.IsOpen(Of TIPU2011.P5_1)())
                              ' The saved screen (p5_1 in the data tree is replaced) is not opened as well.
                              Assert.Equal(1, Application.OpenForms.OfType(Of TIPU2011.TipuScreen)().Count())
                          End Sub)

@@ -14,7 +14,7 @@ Namespace Tipu
         ' message boxes: on Mono the watcher cannot press a box's first button by itself.
         Public Shared Function Prepare(change As Action(Of String)) As String
             Dim folder = AppFolder.Fresh()
-            CloseAll()
+            Screens.CloseAll()
             Dialogs.Reset()
             If change IsNot Nothing Then change(folder)
             TIPU2011.ModTipu.app_path = folder
@@ -27,22 +27,9 @@ Namespace Tipu
             Return folder
         End Function
 
-        ' Closes every open screen, as the end of a process would (those of this thread: a test that
-        ' ran out of time leaves its own behind).
-        Public Shared Sub CloseAll()
-            For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) Not x.InvokeRequired).ToList()
-                f.Close()
-                f.Dispose()
-            Next
-        End Sub
-
         ' The one open screen of that type.
         Public Shared Function Screen(Of T As Form)() As T
             Return Application.OpenForms.OfType(Of T)().Single()
-        End Function
-
-        Public Shared Function IsOpen(Of T As Form)() As Boolean
-            Return Application.OpenForms.OfType(Of T)().Any(Function(f) f.Visible)
         End Function
 
         ' Raises a control's event as a user's click or focus change would.
