@@ -46,17 +46,11 @@ Namespace Calib
             Return Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso TypeOf f IsNot Calib2011.frmStartup).Select(Function(f) f.Name).ToArray()
         End Function
 
-        ' Clicks a button or label of a screen as the user does.
-        Public Shared Sub Click(control As Control)
-            Dim m = GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
-            m.Invoke(control, New Object() {EventArgs.Empty})
-        End Sub
-
         ' Opens P6_18 as the program does and runs the calibration (after the file check).
         Public Shared Sub Calibrate(Optional beforeGo As Action = Nothing)
             Calib2011.modCalib.find_screen_name("P6_18")
             If beforeGo IsNot Nothing Then beforeGo()
-            Click(Screen(Of Calib2011.P6_18)().cmdGO)
+            Screens.Click(Screen(Of Calib2011.P6_18)().cmdGO)
         End Sub
 
         ' Starts at the file check and runs it and the calibration; P6_18 stays open.
@@ -65,7 +59,7 @@ Namespace Calib
                                    At("P6_6")(f)
                                    If prepare IsNot Nothing Then prepare(f)
                                End Sub)
-            Click(Screen(Of Calib2011.P6_6)().cmdGO)
+            Screens.Click(Screen(Of Calib2011.P6_6)().cmdGO)
             Calibrate()
             Assert.Empty(Dialogs.Messages)
             Return folder
@@ -100,12 +94,6 @@ Namespace Calib
         Public Shared Function Parmfiles(folder As String) As Data.DataSet
             Return AppFolder.Database(folder, "parmfiles.mdb")
         End Function
-
-        ' Clicks a link label (Help, About).
-        Public Shared Sub Link(label As LinkLabel)
-            Dim m = GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance)
-            m.Invoke(label, New Object() {New LinkLabelLinkClickedEventArgs(label.Links(0))})
-        End Sub
 
         ' Waits up to 30 s for a window of that title on the display (a program Calib started).
         Public Shared Function WindowAppears(title As String) As Boolean

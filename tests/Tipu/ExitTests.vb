@@ -72,10 +72,10 @@ Namespace Tipu
                                                              about = CType(f, TIPU2011.frmAbout).TextBoxDescription.Text
                                                              f.Close()
                                                          End Sub)
-                             TipuApp.Raise(screen.lblAbout, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(screen.lblAbout.Links(0)))
+                             Screens.Link(screen.lblAbout)
                              Assert.StartsWith("TELUM is an integrated interactive land use modeling software package", about)
 
-                             TipuApp.Raise(screen.lblHelp, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(screen.lblHelp.Links(0)))
+                             Screens.Link(screen.lblHelp)
                              Dim viewer = Processes.Started("TelumHelp.chm", "HelpViewer.exe")
                              Processes.EndAll(viewer)
                              Assert.Single(viewer)

@@ -13,7 +13,7 @@ Namespace Tipu
         End Function
 
         Private Shared Sub Leave(box As TextBox)
-            TipuApp.Raise(box, "OnLeave")
+            Screens.Raise(box, "OnLeave")
         End Sub
 
         <Fact>

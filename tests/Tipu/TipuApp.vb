@@ -32,12 +32,6 @@ Namespace Tipu
             Return Application.OpenForms.OfType(Of T)().Single()
         End Function
 
-        ' Raises a control's event as a user's click or focus change would.
-        Public Shared Sub Raise(control As Control, method As String, Optional args As EventArgs = Nothing)
-            Dim m = control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {If(args, EventArgs.Empty).GetType()}, Nothing)
-            m.Invoke(control, New Object() {If(args, EventArgs.Empty)})
-        End Sub
-
         ' Replaces the value (after the first ';') of the given 1-based lines of Data Check.prn.
         Public Shared Sub SetDataCheck(folder As String, ParamArray lineValues() As Object)
             Dim file = Path.Combine(folder, "TELUM_SYS", "Data Check.prn")
