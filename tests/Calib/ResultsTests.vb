@@ -100,6 +100,8 @@ Namespace Calib
                              Screens.Click(CalibApp.Screen(Of Calib2011.P6_54)().btnNext)
                              Dim households = CalibApp.Screen(Of Calib2011.P6_61)()
                              Assert.Contains(CStr(stats("hh1_avg_elas")), CalibApp.Texts(households))
+                             ' Category 3's HH2 average elasticity, the first value of that row of its dcalib3.out.
+                             Assert.Equal(File.ReadAllLines(CalibApp.TelumSys(folder, "CALIB", "dcalib3.out")).SkipWhile(Function(l) l <> "ELASTICITIES").First(Function(l) l.StartsWith("HH2 ")).Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)(1), households.txtReport(26).Text)
                              Assert.Empty(Dialogs.Messages)
                          End Sub)
         End Sub
