@@ -1238,6 +1238,8 @@ ErrorHandler:
                 P7_5_3C.Show()
             Case "P7_5_3E"
                 P7_5_3E.Show()
+            Case "P7_5_4"
+                My.Forms.P7_5_4.Show()
             Case "P7_5_4A"
                 My.Forms.P7_5_4A.Show()
             Case "P7_5_4C"
@@ -1265,6 +1267,8 @@ ErrorHandler:
             Case "P7_8_1a"
                 My.Forms.P7_8_1.Show()
             Case "P7_8_1b"
+                My.Forms.P7_8_1.Show()
+            Case "P7_8_1c"
                 My.Forms.P7_8_1.Show()
             Case "P7_8_3"
                 My.Forms.P7_8_1.Show()
@@ -1320,6 +1324,8 @@ ErrorHandler:
                 My.Forms.P7_25.Show()
             Case "P7_26"
                 My.Forms.P7_26.Show()
+            Case "P7_26_1"
+                My.Forms.P7_26_1.Show()
             Case "P7_27"
                 My.Forms.P7_27.Show()
             Case "P7_30"

@@ -42,6 +42,13 @@ Public Class P5_30_5
         Me.Close()
     End Sub
 
+    Private Sub txtAverage_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtAverage.Leave, txtSmallest.Leave, txtLargest.Leave
+        Dim box As TextBox = CType(eventSender, TextBox)
+
+        box.Text = ModTipu.DoubleToInteger(box.Text)
+
+    End Sub
+
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         f_back = "p5_30_5"
         f_exit = "p5_30_4"

@@ -6,7 +6,7 @@ Module Impedance
     ''' Reads the zone-to-zone impedances of IMPD.TXT (one line per pair, origin by origin; the value from
     ''' character 11) for the zone count of impsettings.txt (or the square root of the line count when that file
     ''' is absent). Writes IMPD.BIN and impsetout.txt: smallest, largest and average impedance, then the top
-    ''' 4x4 and the bottom 4x4 corners of the table, 4 values in 8 columns from column 9.
+    ''' 4x4 and the bottom 4x4 corners of the table, 4 values in 8 columns from column 9, each as Whole keeps it.
     ''' </summary>
     Sub Impd()
         Dim lines() As String = Array.FindAll(ReadLines("IMPD.TXT"), Function(line) line.Trim() <> "")
@@ -27,15 +27,15 @@ Module Impedance
             Next
         Next
         Dim summary As New List(Of String) From {
-            "SMALLEST IMPEDANCE = " & Plain(smallest),
-            "LARGEST IMPEDANCE = " & Plain(largest),
-            "AVERAGE IMPEDANCE = " & Plain(total / (zones * zones))}
+            "SMALLEST IMPEDANCE = " & Whole(smallest),
+            "LARGEST IMPEDANCE = " & Whole(largest),
+            "AVERAGE IMPEDANCE = " & Whole(total / (zones * zones))}
         Dim corner As Integer = Math.Min(4, zones)
         For Each first As Integer In New Integer() {0, zones - corner}
             For origin As Integer = first To first + corner - 1
                 Dim line As String = CStr(origin + 1).PadLeft(8)
                 For destination As Integer = first To first + corner - 1
-                    line &= Plain(table.Value(origin, destination)).PadLeft(8)
+                    line &= Whole(table.Value(origin, destination)).PadLeft(8)
                 Next
                 summary.Add(line)
             Next
@@ -43,5 +43,11 @@ Module Impedance
         table.Save("IMPD.BIN")
         File.WriteAllLines("impsetout.txt", summary)
     End Sub
+
+    ''' <summary>A value as the programs keep the user's entry (DoubleToInteger): the whole part, or all of it when that is 0.</summary>
+    Function Whole(ByVal value As Double) As String
+        Dim text As String = Plain(value)
+        Return If(text.StartsWith("0."), text, text.Split("."c)(0))
+    End Function
 
 End Module

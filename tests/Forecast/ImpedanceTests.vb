@@ -1,15 +1,17 @@
 Namespace Forecast
     ' J3: the forecast-year impedance files, one loop per forecast year (2015, 2020).
     Public Class ImpedanceTests
-        ' Enters 10 for every impedance value of the year on P7_19 and goes on to P7_20.
-        Private Shared Sub EnterValues()
+        ' Types the year's impedances on P7_19, leaving the summary boxes as the user does, and goes on to P7_20: the
+        ' average, smallest and largest, then the 4x4 corners of the 8-zone table (cell by line of the table file).
+        Private Shared Sub EnterValues(summary() As String, cell As Func(Of Integer, String))
             Dim values = CType(Shown("P7_19"), P7_19)
             For j = 0 To 2
-                values.txtImp(j).Text = "10"
+                values.txtImp(j).Text = summary(j)
+                Screens.Raise(values.txtImp(j), "OnLeave")
             Next
             For j = 0 To 15
-                values.txtTopImp(j).Text = "10"
-                values.txtBottomImp(j).Text = "10"
+                values.txtTopImp(j).Text = cell((j \ 4) * 8 + j Mod 4)
+                values.txtBottomImp(j).Text = cell(36 + (j \ 4) * 8 + j Mod 4)
             Next
             values.btnNext.PerformClick()
         End Sub
@@ -45,16 +47,24 @@ Namespace Forecast
                              ' P7_26 leads from one year back to P7_19 for the next.
                              For Each fyear In {"2015", "2020"}
                                  Assert.Equal(fyear, CType(Shown("P7_19"), P7_19).lblYear.Text)
-                                 EnterValues()
+                                 If fyear = "2015" Then
+                                     EnterValues({"10", "10", "10"}, Function(i) "10")
+                                 Else
+                                     ' IMPD20.TXT's own values; its average 12.5625 typed as 12.56.
+                                     Dim table = File.ReadAllLines(Path.Combine(data, "IMPD20.TXT"))
+                                     EnterValues({"12.56", "2", "25"}, Function(i) table(i).Substring(10).Trim())
+                                 End If
                                  CType(Shown("P7_20"), P7_20).btnNext.PerformClick()
                                  CType(Shown("P7_21"), P7_21).btnGO.PerformClick()
                                  Dialogs.Answer(DialogResult.OK)
                                  CType(Shown("P7_23"), P7_23).btnGO.PerformClick()
-                                 Assert.Contains("discrepancies", Dialogs.Messages.Last())
-                                 ' The values entered differ from those IMPD.EXE found: P7_25 offers to keep the file.
-                                 Assert.True(modForecast.err_flag)
+                                 ' 2015's values differ from those IMPD.EXE found: P7_25 offers to keep the file. 2020's match.
+                                 Assert.Equal(fyear = "2015", modForecast.err_flag)
                                  CType(Shown("P7_24"), P7_24).btnNext.PerformClick()
-                                 CType(Shown("P7_25"), P7_25).btnNext.PerformClick()
+                                 If fyear = "2015" Then
+                                     Assert.Contains("discrepancies", Dialogs.Messages.Last())
+                                     CType(Shown("P7_25"), P7_25).btnNext.PerformClick()
+                                 End If
                                  Assert.True(File.Exists(Path.Combine(data, "IMPD" & fyear.Substring(2) & "BL.bin")))
                                  CType(Shown("P7_26"), P7_26).btnNext.PerformClick()
                              Next

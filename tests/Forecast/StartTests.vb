@@ -8,6 +8,11 @@ Namespace Forecast
                              ForecastApp.Start("P7_13")
                              Assert.NotNull(Shown("P7_13"))
                              Assert.Null(Shown("P7_1"))
+                             ' The keys that Exit saves on P7_13, P7_26_1 and P7_8_4 (P7_26_1), P7_5_4 and P7_8_1C.
+                             For Each key In {"P7_26_1", "P7_5_4", "P7_8_1c"}
+                                 ForecastApp.Start(key)
+                                 Assert.NotNull(Shown(If(key = "P7_8_1c", "P7_8_1", key)))
+                             Next
                              Screens.CloseAll()
                          End Sub)
         End Sub

@@ -26,7 +26,8 @@ Namespace Tipu
                              Dialogs.Answer(DialogResult.OK)
                              summary.btnNext.PerformClick()
                              Assert.Equal("Please enter a number", Dialogs.Messages.Last())
-                             summary.txtSmallest.Text = "3"
+                             summary.txtSmallest.Text = "3.6"
+                             Leave(summary.txtSmallest)
                              summary.btnNext.PerformClick()
 
                              ' The top 4x4 comes from settings2.txt; a bad cell stops Next, a 1 asks first.
