@@ -63,62 +63,62 @@ Public Class P4_30
             ' Within a pair only the first matching band applies, so a value adds at most one list
             ' entry and sets at most one flag. A value in none of the bands keeps the default text
             ' colour. Text that is not numeric, including an empty box, is skipped with no entry.
-            If txtCorr_0.Text <= CStr(0.1) Then
+            If CDbl(txtCorr_0.Text) <= 0.1 Then
                 List1.Items.Add(Label3_4.Text & ": See No Correlation.")
                 ' OLE colours are stored as BGR, so &HC0& is red 192 with no green or blue, the
                 ' red type the screen refers to.
                 txtCorr_0.ForeColor = ColorTranslator.FromOle(&HC0&)
                 no_flag = True
-            ElseIf txtCorr_0.Text > CStr(0.101) And txtCorr_0.Text < CStr(0.69) Then
+            ElseIf CDbl(txtCorr_0.Text) > 0.101 And CDbl(txtCorr_0.Text) < 0.69 Then
                 List1.Items.Add(Label3_4.Text & ": See Low Correlation.")
                 txtCorr_0.ForeColor = ColorTranslator.FromOle(&HC0&)
                 low_flag = True
-            ElseIf txtCorr_0.Text > CStr(0.96) Then
+            ElseIf CDbl(txtCorr_0.Text) > 0.96 Then
                 List1.Items.Add(Label3_4.Text & ": See High Correlation.")
                 txtCorr_0.ForeColor = ColorTranslator.FromOle(&HC0&)
                 high_flag = True
             End If
         End If
         If IsNumeric(txtCorr_1.Text) Then
-            If txtCorr_1.Text <= CStr(0.1) Then
+            If CDbl(txtCorr_1.Text) <= 0.1 Then
                 List1.Items.Add(Label3_5.Text & ": See No Correlation.")
                 txtCorr_1.ForeColor = ColorTranslator.FromOle(&HC0&)
                 no_flag = True
-            ElseIf txtCorr_1.Text > CStr(0.101) And txtCorr_1.Text < CStr(0.69) Then
+            ElseIf CDbl(txtCorr_1.Text) > 0.101 And CDbl(txtCorr_1.Text) < 0.69 Then
                 List1.Items.Add(Label3_5.Text & ": See Low Correlation.")
                 txtCorr_1.ForeColor = ColorTranslator.FromOle(&HC0&)
                 low_flag = True
-            ElseIf txtCorr_1.Text > CStr(0.96) Then
+            ElseIf CDbl(txtCorr_1.Text) > 0.96 Then
                 List1.Items.Add(Label3_5.Text & ": See High Correlation.")
                 txtCorr_1.ForeColor = ColorTranslator.FromOle(&HC0&)
                 high_flag = True
             End If
         End If
         If IsNumeric(txtCorr_2.Text) Then
-            If txtCorr_2.Text <= CStr(0.1) Then
+            If CDbl(txtCorr_2.Text) <= 0.1 Then
                 List1.Items.Add(Label3_6.Text & ": See No Correlation.")
                 txtCorr_2.ForeColor = ColorTranslator.FromOle(&HC0&)
                 no_flag = True
-            ElseIf txtCorr_2.Text > CStr(0.101) And txtCorr_2.Text < CStr(0.29) Then
+            ElseIf CDbl(txtCorr_2.Text) > 0.101 And CDbl(txtCorr_2.Text) < 0.29 Then
                 List1.Items.Add(Label3_6.Text & ": See Low Correlation.")
                 txtCorr_2.ForeColor = ColorTranslator.FromOle(&HC0&)
                 low_flag = True
-            ElseIf txtCorr_2.Text > CStr(0.71) Then
+            ElseIf CDbl(txtCorr_2.Text) > 0.71 Then
                 List1.Items.Add(Label3_6.Text & ": See High Correlation.")
                 txtCorr_2.ForeColor = ColorTranslator.FromOle(&HC0&)
                 high_flag = True
             End If
         End If
         If IsNumeric(txtCorr_3.Text) Then
-            If txtCorr_3.Text <= CStr(0.1) Then
+            If CDbl(txtCorr_3.Text) <= 0.1 Then
                 List1.Items.Add(Label3_7.Text & ": See No Correlation.")
                 txtCorr_3.ForeColor = ColorTranslator.FromOle(&HC0&)
                 no_flag = True
-            ElseIf txtCorr_3.Text > CStr(0.101) And txtCorr_3.Text < CStr(0.89) Then
+            ElseIf CDbl(txtCorr_3.Text) > 0.101 And CDbl(txtCorr_3.Text) < 0.89 Then
                 List1.Items.Add(Label3_7.Text & ": See Low Correlation.")
                 txtCorr_3.ForeColor = ColorTranslator.FromOle(&HC0&)
                 low_flag = True
-            ElseIf txtCorr_3.Text >= CStr(1.0) Then
+            ElseIf CDbl(txtCorr_3.Text) >= 1.0 Then
                 List1.Items.Add(Label3_7.Text & ": See High Correlation.")
                 txtCorr_3.ForeColor = ColorTranslator.FromOle(&HC0&)
                 high_flag = True

@@ -324,8 +324,8 @@ Public Class P5_32A
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
 
         P5_E.Show()
-        f_back = "P5_32a"
-        f_exit = "P5_32"
+        f_back = "p5_32a"
+        f_exit = "p5_32"
         Me.Close()
 
     End Sub

@@ -719,6 +719,8 @@ read_settings2_error:
                 P5_31_C.Show()
             Case "p5_32"
                 P5_32.Show()
+            Case "p5_32a"
+                P5_32A.Show()
             Case "p5_32_c"
                 P5_32_C.Show()
             Case "p5_32_d"

@@ -42,7 +42,8 @@ Namespace Tipu
         <Fact>
         Public Sub CorrelationsOutsideTheirBandsAreRedAndExplained()
             UiThread.Run(Sub()
-                             TipuApp.Start(At("p4_30", 2, "0.05", 3, "0.5", 4, "0.8", 5, "#DIV/0!"))
+                             ' 0.1000, with the four decimals of the file, is still No Correlation.
+                             TipuApp.Start(At("p4_30", 2, "0.1000", 3, "0.5", 4, "0.8", 5, "#DIV/0!"))
                              Dim s = TipuApp.Screen(Of TIPU2011.P4_30)()
                              Assert.Equal({Red, Red, Red}, {s.txtCorr_0.ForeColor, s.txtCorr_1.ForeColor, s.txtCorr_2.ForeColor})
                              Assert.Equal("-", s.txtCorr_3.Text)

@@ -39,12 +39,12 @@ Namespace Tipu
         <Fact>
         Public Sub TipuExitSavesTheResumeScreenOrStartsTheLauncher()
             UiThread.Run(Sub()
-                             Dim folder = TipuApp.Start(Sub(f) File.WriteAllText(TelumSys(f, "progress2.txt"), "p5_30_6" & vbCrLf))
-                             TipuApp.Screen(Of TIPU2011.P5_30_6)().btnExit.PerformClick()
+                             Dim folder = TipuApp.Start(Sub(f) File.WriteAllText(TelumSys(f, "progress2.txt"), "p5_32a" & vbCrLf))
+                             TipuApp.Screen(Of TIPU2011.P5_32A)().btnExit.PerformClick()
                              TipuApp.Screen(Of TIPU2011.P5_E)().btnBack.PerformClick()
-                             TipuApp.Screen(Of TIPU2011.P5_30_6)().btnExit.PerformClick()
+                             TipuApp.Screen(Of TIPU2011.P5_32A)().btnExit.PerformClick()
                              TipuApp.Screen(Of TIPU2011.P5_E)().btnExit.PerformClick()
-                             Assert.Equal("p5_30_5", File.ReadAllText(TelumSys(folder, "progress2.txt")).Trim())
+                             Assert.Equal("p5_32", File.ReadAllText(TelumSys(folder, "progress2.txt")).Trim())
                              Assert.Empty(Application.OpenForms)
                              Application.DoEvents()
 

@@ -1,5 +1,6 @@
 Namespace Tipu
-    ' P4_30_2's Next stages the GIS files for mapping; the Map It screens then ask about the highlighted zones.
+    ' P4_30_2's Next stages the GIS files for mapping; Map It loads them into the map's tables and the Map It screens
+    ' then ask about the highlighted zones.
     Public Class MapItTests
         Implements IDisposable
 
@@ -13,7 +14,7 @@ Namespace Tipu
         End Function
 
         <Fact>
-        Public Sub GisFilesAreCopiedAndTheReviewFollowsTheAnswers()
+        Public Sub GisFilesAreCopiedMappedAndTheReviewFollowsTheAnswers()
             UiThread.Run(Sub()
                              Dim folder = TipuApp.Start(Sub(f) AtP4_30_2(f))
                              TipuApp.Screen(Of TIPU2011.P4_30_2)().btnNext.PerformClick()
@@ -26,7 +27,19 @@ Namespace Tipu
                              first.btnNext.PerformClick()
                              TipuApp.Screen(Of TIPU2011.mapit_5)().btnNext.PerformClick()
                              TipuApp.Screen(Of TIPU2011.mapit_5_1)().btnNext.PerformClick()
-                             TipuApp.Screen(Of TIPU2011.mapit_6)().btnNext.PerformClick()
+                             ' Map It loads the GIS files into TELUM2011.gdb: a changed value of GIS_emp.prn shows in GIS_EMP.
+                             Dim emp = Path.Combine(folder, "TELUM_SYS", "GIS_emp.prn")
+                             File.WriteAllText(emp, File.ReadAllText(emp).Replace("5410", "5411"))
+                             Dim map = TipuApp.Screen(Of TIPU2011.mapit_6)()
+                             map.cmdMapIt.PerformClick()
+                             Dim table As New DataTable()
+                             table.ReadXml(Path.Combine(folder, "TELUM_SYS", "TELUM2011.gdb", "GIS_EMP.xml"))
+                             Assert.Equal(5411.0, CDbl(table.Rows(0)("TotalEmp")))
+                             Assert.True(File.Exists(Path.Combine(folder, "TELUM_SYS", "TELUM2011.gdb", "GIS_LU.xml")))
+                             Assert.False(map.cmdMapIt.Enabled Or map.btnNext.Enabled)
+                             map.btnShutdown.PerformClick()
+                             Assert.True(map.cmdMapIt.Enabled And map.btnNext.Enabled And Not map.btnShutdown.Enabled)
+                             map.btnNext.PerformClick()
                              Dim largest = TipuApp.Screen(Of TIPU2011.mapit_7)()
                              largest.optNo.Checked = True
                              largest.btnNext.PerformClick()
