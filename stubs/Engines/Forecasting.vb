@@ -54,8 +54,9 @@ Module Forecasting
     ''' <summary>
     ''' Employment forecast of one period. EMPAL.CRD: line 1 zones 1-5, categories 6-10, IFKFAC 21-25 (not 0 =
     ''' apply EKFAC.BIN); lines 7 on, one per category: Alpha Beta Emp Land Lambda in 8 columns each; then the
-    ''' regional projection of each category in 10 columns (blank = the base total). The base is DRMEMP.BIN
-    ''' (employment of the previous period) and DRMDAT.BIN; writes EMPFCST.BIN and EMPAL.OUT.
+    ''' regional projection of each category in 10 columns (blank = the base total); then the constraint blocks
+    ''' that IFCON (16-20) enables (see Constrain). The base is DRMEMP.BIN (employment of the previous period) and
+    ''' DRMDAT.BIN; writes EMPFCST.BIN and EMPAL.OUT.
     ''' </summary>
     Sub Empalt()
         Dim card() As String = ReadLines("EMPAL.CRD")
@@ -82,6 +83,7 @@ Module Forecasting
             Store(forecast, e, Region.EmpTotal, eq, report, "Employment")
         Next
         forecast.Zone = data.Emp.Zone
+        Constrain(forecast, empCount, Region.EmpTotal, card, CInt(NumberAt(card(0), 16, 5)), 7 + empCount)
         forecast.Save("EMPFCST.BIN")
         report.Add("Total employment: " & Plain(Sum(data.EmpColumn(Region.EmpTotal))) & " -> " & Plain(Sum(Region.Column(forecast, Region.EmpTotal))))
         File.WriteAllLines("EMPAL.OUT", report)
@@ -92,7 +94,8 @@ Module Forecasting
     ''' categories 11-15, IFKK 26-30 (not 0 = apply DKFAC.BIN); from line 7 one line per category: Alpha (15),
     ''' Beta, VacDev, PerDev, ResLand (10 each); the categories' household exponents (one line each, two when
     ''' there are 6 or more categories); one Lambda line each; three regression lines, the optional two
-    ''' employment-split lines, UN_EMP, REG_EMP and the employment-by-household conversion matrix. Each category
+    ''' employment-split lines, UN_EMP, REG_EMP, the employment-by-household conversion matrix, the commuting line,
+    ''' the total population and the constraint blocks that IFCON (21-25) enables (see Constrain). Each category
     ''' grows with the employment it converts from (EMPFCST.BIN of this period against DRMEMP.BIN) and is
     ''' shared out over the zones; population and employed residents follow the households. Writes DRMFCST.BIN
     ''' and DRAM.OUT.
@@ -160,6 +163,7 @@ Module Forecasting
             Store(forecast, h, Region.HHTotal, eq, report, "Household")
         Next
         forecast.Zone = data.Dat.Zone
+        Constrain(forecast, hhCount, Region.HHTotal, card, CInt(NumberAt(card(0), 21, 5)), index + 4 + empCount)
         For z As Integer = 0 To data.Zones - 1
             Dim growth As Double = 1
             If data.Dat.Value(z, Region.HHTotal) > 0 Then growth = forecast.Value(z, Region.HHTotal) / data.Dat.Value(z, Region.HHTotal)
@@ -204,6 +208,63 @@ Module Forecasting
             forecast.Value(z, total) += estimated(z)
         Next
         report.Add(kind & " category " & (category + 1) & ": " & Plain(Sum(eq.Lag)) & " -> " & Plain(eq.Total))
+    End Sub
+
+    ''' <summary>
+    ''' Applies a card's location constraints to the forecast of its categories (columns 0 to categories - 1, their
+    ''' sum in column total). IFCON tells which blocks follow from line first, in type order: types 1 to 3 as its
+    ''' remainder by 8 (1, 2, 3 alone; 4 = 1+2; 5 = 1+3; 6 = 2+3; 7 = all), type 4 when it is 8 or more. A block is
+    ''' a count (7 columns), then per constraint: zone 7, category 5, value 10; type 2 zone 7, value 10. Type 1
+    ''' sets the zone's value of the category, 2 scales the zone's categories so that their total is the value, 3
+    ''' lowers the value to at most, 4 raises it to at least the given one. What is left of each category's total
+    ''' is then shared over the zones that no constraint of the category holds, in proportion to their values.
+    ''' </summary>
+    Private Sub Constrain(ByVal forecast As ZoneTable, ByVal categories As Integer, ByVal total As Integer, ByVal card() As String, ByVal ifcon As Integer, ByVal first As Integer)
+        Dim typeCodes()() As Integer = {New Integer() {1, 4, 5, 7}, New Integer() {2, 4, 6, 7}, New Integer() {3, 5, 6, 7}}
+        Dim held(forecast.Rows - 1, categories - 1) As Boolean
+        Dim totals(categories - 1) As Double
+        For c As Integer = 0 To categories - 1
+            totals(c) = Sum(Region.Column(forecast, c))
+        Next
+        Dim index As Integer = first
+        For type As Integer = 1 To 4
+            If Not If(type = 4, ifcon >= 8, Array.IndexOf(typeCodes(type - 1), ifcon Mod 8) >= 0) Then Continue For
+            Dim count As Integer = CInt(NumberAt(LineAt(card, index), 1, 7))
+            For Each line As String In card.Skip(index + 1).Take(count)
+                Dim z As Integer = Array.IndexOf(forecast.Zone, CInt(NumberAt(line, 1, 7)))
+                If z < 0 Then Throw New InvalidDataException("A constraint names a zone that is not in the zone tables: " & line)
+                If type = 2 Then
+                    Dim value As Double = NumberAt(line, 8, 10), zoneTotal As Double = 0
+                    For c As Integer = 0 To categories - 1
+                        zoneTotal += forecast.Value(z, c)
+                    Next
+                    For c As Integer = 0 To categories - 1
+                        forecast.Value(z, c) = If(zoneTotal > 0, forecast.Value(z, c) * value / zoneTotal, value / categories)
+                        held(z, c) = True
+                    Next
+                Else
+                    Dim c As Integer = CInt(NumberAt(line, 8, 5)) - 1, value As Double = NumberAt(line, 13, 10)
+                    If type = 1 OrElse (type = 3 AndAlso forecast.Value(z, c) > value) OrElse (type = 4 AndAlso forecast.Value(z, c) < value) Then forecast.Value(z, c) = value
+                    held(z, c) = True
+                End If
+            Next
+            index += count + 1
+        Next
+        For c As Integer = 0 To categories - 1
+            Dim left As Double = totals(c), free As Double = 0
+            For z As Integer = 0 To forecast.Rows - 1
+                If held(z, c) Then left -= forecast.Value(z, c) Else free += forecast.Value(z, c)
+            Next
+            For z As Integer = 0 To forecast.Rows - 1
+                If Not held(z, c) AndAlso free > 0 Then forecast.Value(z, c) *= Math.Max(0, left) / free
+            Next
+        Next
+        For z As Integer = 0 To forecast.Rows - 1
+            forecast.Value(z, total) = 0
+            For c As Integer = 0 To categories - 1
+                forecast.Value(z, total) += forecast.Value(z, c)
+            Next
+        Next
     End Sub
 
     Private Sub CheckCard(ByVal card() As String, ByVal data As Region, ByVal categories As Integer)

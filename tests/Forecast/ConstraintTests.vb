@@ -80,6 +80,15 @@ Namespace Forecast
                              type4.btnNext.PerformClick()
                              Assert.Equal({3, 1}, summaries.ToArray())
                              Assert.NotNull(Shown("P7_3"))
+
+                             ' The forecast from File Check on: zone 3 has the 500 employees of category 1 set for 2015,
+                             ' and the category keeps its projected regional total (Projections_BL, 2015: 5970).
+                             CType(Shown("P7_3"), P7_3).btnGO.PerformClick()
+                             CType(Shown("P7_4"), P7_4).btnGO.PerformClick()
+                             CType(Shown("P7_7"), P7_7).btnGO.PerformClick()
+                             CType(Shown("P7_8"), P7_8).btnGO.PerformClick()
+                             Dim zones = File.ReadAllLines(Path.Combine(dir, "TELUM_SYS", "FORECASTING", "EMPFCST15BL.TXT")).Select(Function(l) l.Split(","c)).ToList()
+                             Assert.Equal({500.0, 5970.0}, {CDbl(zones.Single(Function(z) z(0) = "3")(1)), Math.Round(zones.Sum(Function(z) CDbl(z(1))))})
                              Screens.CloseAll()
                          End Sub)
         End Sub
