@@ -46,7 +46,7 @@ Module Impedance
 
     ''' <summary>A value as the programs keep the user's entry (DoubleToInteger): the whole part, or all of it when that is 0.</summary>
     Function Whole(ByVal value As Double) As String
-        Dim text As String = Plain(value)
+        Dim text As String = Plain(If(value < 1, value, Math.Floor(value)))
         Return If(text.StartsWith("0."), text, text.Split("."c)(0))
     End Function
 

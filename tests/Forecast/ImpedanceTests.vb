@@ -50,9 +50,10 @@ Namespace Forecast
                                  If fyear = "2015" Then
                                      EnterValues({"10", "10", "10"}, Function(i) "10")
                                  Else
-                                     ' IMPD20.TXT's own values; its average 12.5625 typed as 12.56.
+                                     ' IMPD20.TXT's own values, its largest made 25.996 (kept as 25); its average 12.578 typed as 12.56.
+                                     File.WriteAllText(Path.Combine(data, "IMPD20.TXT"), File.ReadAllText(Path.Combine(data, "IMPD20.TXT")).Replace("    1    8        25", "    1    8    25.996"))
                                      Dim table = File.ReadAllLines(Path.Combine(data, "IMPD20.TXT"))
-                                     EnterValues({"12.56", "2", "25"}, Function(i) table(i).Substring(10).Trim())
+                                     EnterValues({"12.56", "2", "25.996"}, Function(i) table(i).Substring(10).Trim())
                                  End If
                                  CType(Shown("P7_20"), P7_20).btnNext.PerformClick()
                                  CType(Shown("P7_21"), P7_21).btnGO.PerformClick()
