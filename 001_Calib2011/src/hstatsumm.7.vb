@@ -8,6 +8,8 @@ Partial Module hstatsumm
     ''' an empty line are not touched and keep whatever they held before this call.
     ''' </summary>
     Private Sub eightcats()
+        Dim z1, z2, z3, z4 As Object
+        Dim x1, x2, x3, x4 As Object
 
         '   cat 1 and 8
         '   removal summary

@@ -79,6 +79,8 @@ Partial Module hstatsumm
                 sixcats()
             Case 41, 42
                 sevencats()
+            Case 43, 44
+                eightcats()
         End Select
 
         'Inserts values from the text matrix into the correct fields of the hstatsumm data matrix

@@ -101,9 +101,31 @@ Namespace Calib
                              Dim households = CalibApp.Screen(Of Calib2011.P6_61)()
                              Assert.Contains(CStr(stats("hh1_avg_elas")), CalibApp.Texts(households))
                              ' Category 3's HH2 average elasticity, the first value of that row of its dcalib3.out.
-                             Assert.Equal(File.ReadAllLines(CalibApp.TelumSys(folder, "CALIB", "dcalib3.out")).SkipWhile(Function(l) l <> "ELASTICITIES").First(Function(l) l.StartsWith("HH2 ")).Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)(1), households.txtReport(26).Text)
+                             Assert.Equal(ReportedElasticity(folder, 3, "HH2"), households.txtReport(26).Text)
                              Assert.Empty(Dialogs.Messages)
                          End Sub)
         End Sub
+
+        ' With eight household categories the statistics of each category are loaded from its own report.
+        <Fact>
+        Public Sub EightHouseholdCategoriesLoadTheirElasticities()
+            UiThread.Run(Sub()
+                             ' Categories 5-8 repeat the households and conversion rates of 1-4.
+                             Dim folder = CalibApp.Calibrated(Sub(f)
+                                                                  Dim settings = File.ReadAllLines(CalibApp.TelumSys(f, "settings.txt"))
+                                                                  settings(12) = "The number of household categories: 8"
+                                                                  settings(13) = "The household categories:LowInc,LowMid,UpMid,HighInc,LowInc2,LowMid2,UpMid2,HighInc2"
+                                                                  File.WriteAllLines(CalibApp.TelumSys(f, "settings.txt"), settings)
+                                                                  File.WriteAllLines(CalibApp.TelumSys(f, "GIS_hh.prn"), File.ReadAllLines(CalibApp.TelumSys(f, "GIS_hh.prn")).Select(Function(l) l.Substring(0, 50) & l.Substring(10)))
+                                                                  File.WriteAllLines(CalibApp.TelumSys(f, "output.prn"), File.ReadAllLines(CalibApp.TelumSys(f, "output.prn")).Select(Function(l) l.Substring(0, 40) & l.Substring(0, 40)))
+                                                              End Sub)
+                             Assert.Equal(ReportedElasticity(folder, 8, "HH8"), CStr(CalibApp.Parmfiles(folder).Tables("hstatsumm8").Rows(0)("hh8_avg_elas")))
+                         End Sub)
+        End Sub
+
+        ' A variable's average elasticity, the first value of its row in the elasticities of dcalib<n>.out.
+        Private Shared Function ReportedElasticity(folder As String, n As Integer, variable As String) As String
+            Return File.ReadAllLines(CalibApp.TelumSys(folder, "CALIB", "dcalib" & n & ".out")).SkipWhile(Function(l) l <> "ELASTICITIES").First(Function(l) l.StartsWith(variable & " ")).Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)(1)
+        End Function
     End Class
 End Namespace
