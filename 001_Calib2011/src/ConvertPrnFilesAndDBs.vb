@@ -115,6 +115,7 @@ Module ConvertPrnFilesAndDBs
             Case Else
                 MsgBox("Error in Convert Telum Files to CSV: Unknown spart " & sPart & ".")
                 cmdConvertTelumFilesToCSV = False
+                Exit Function
         End Select
         cmdConvertTelumFilesToCSV = True
 
@@ -251,8 +252,8 @@ L3:
                 convertFileToCSV = True
 
                 ' Runs only after both files are closed, so the geoprocessor reads the finished
-                ' CSV. Load errors are shown by ConvertCSVToGDB but not returned, so this function
-                ' still returns True.
+                ' CSV. Load errors are shown and raised by ConvertCSVToGDB, so this function then
+                ' returns False.
                 ConvertCSVToGDB(sOutputFilename, outputTableName)
 
             Case Else
@@ -268,6 +269,8 @@ L2:
             sDate = sDate + Err.Description
             MsgBox(sDate, , "Error")
         End If
+        If iOutputFile <> 0 Then FileClose(iOutputFile)
+        If iInputFile <> 0 Then FileClose(iInputFile)
         convertFileToCSV = False
     End Function
 
@@ -390,6 +393,8 @@ L2:
             sDate = sDate + Err.Description
             MsgBox(sDate, , "Error")
         End If
+        If iOutputFile <> 0 Then FileClose(iOutputFile)
+        If iInputFile <> 0 Then FileClose(iInputFile)
         convertResidualFileToCSV = False
     End Function
 
@@ -476,16 +481,20 @@ L0:
                 gp.Execute(DelProcess, Nothing)
             Catch ex As Exception
                 MessageBox.Show(gp.GetMessages(nullValue))
+                System.IO.File.Delete(CStr(objInput))
+                Throw
             End Try
         End If
         ' Set up and run the Table To Table conversion tool.
         Dim ttaProcess As New TableToTable(objInput, app_path & "\TELUM_SYS\TELUM2011.gdb", strOutputTable)
-        ' A failure here only shows the geoprocessor messages. The caller is not told, and the old
-        ' table has already been deleted.
+        ' A failure here shows the geoprocessor messages, removes the CSV so the next run converts
+        ' again, and raises the error to the caller. The old table has already been deleted.
         Try
             gp.Execute(ttaProcess, Nothing)
         Catch ex As Exception
             MessageBox.Show(gp.GetMessages(nullValue))
+            System.IO.File.Delete(CStr(objInput))
+            Throw
         End Try
     End Sub
 End Module
