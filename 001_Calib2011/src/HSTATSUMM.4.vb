@@ -196,9 +196,9 @@ Partial Module hstatsumm
                 For valcnt = 58 To 59
                     length = Len(lineoftext(reccnt))
                     If valcnt = 58 Then
-                        ' This field is 12 wide from column 18, so its last character is column
-                        ' 29. That column is also the first character of slot 59.
-                        text_value(58) = Trim(Mid(lineoftext(reccnt), 18, 12))
+                        ' This field is 11 wide from column 18, so its last character is column
+                        ' 28. Slot 59 starts at column 29.
+                        text_value(58) = Trim(Mid(lineoftext(reccnt), 18, 11))
                     ElseIf valcnt = 59 Then
                         text_value(59) = Trim(Mid(lineoftext(reccnt), 29, 11))
                     End If
