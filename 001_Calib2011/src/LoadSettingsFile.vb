@@ -106,7 +106,7 @@ ErrorHandler:
 
     ''' <summary>
     ''' Returns a String array trimmed or padded to categoryCount items when categoryCount is above
-    ''' 1, otherwise only the first item as a String. For example, "A,B,C" with a count of 2 gives
+    ''' 1, otherwise a String array holding only the first item. For example, "A,B,C" with a count of 2 gives
     ''' {"A","B"}; with a count of 4 it gives {"A","B","C",Nothing}.
     ''' </summary>
     Public Function ParseCategoriesLine(ByRef line As String, _
@@ -131,7 +131,7 @@ ErrorHandler:
             ReDim Preserve listOfCategories(categoryCount - 1)
             Return VB6.CopyArray(listOfCategories)
         Else
-            Return listOfCategories(0)
+            Return New String() {listOfCategories(0)}
         End If
 
 ErrorHandler:
@@ -177,6 +177,7 @@ ErrorHandler:
             MessageBox.Show("Error in Read Settings File: " & fileName & " does not exist.", strAppTitle, MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Return False
         End If
+        On Error GoTo ErrorHandler
         file = New System.IO.StreamReader(fileName)
 
         Do While Not file.EndOfStream
@@ -221,6 +222,7 @@ ErrorHandler:
                                 index += 1
                             Case Else
                                 MessageBox.Show("Error in Read Settings File: Too many items in first line of settings.txt.", strAppTitle, MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                                file.Close()
                                 Return False
                         End Select
                     End If
@@ -237,6 +239,7 @@ ErrorHandler:
                 strSplitComma = line.Split(":")
                 If UBound(strSplitComma) <> 1 Then
                     MessageBox.Show("Error in Read Settings File: Error reading from settings.txt. Read line: " & line & ".", strAppTitle, MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                    file.Close()
                     Return False
                 End If
                 ' The key is not trimmed, so it must match the looked-up text exactly, with no
@@ -259,6 +262,7 @@ ErrorHandler:
 ErrorHandler:
         errMsg = "Read Settings File: Error #" & Str(Err.Number) & " - " & Err.Description & vbCrLf & "Map It is shutting down."
         MsgBox(errMsg, MsgBoxStyle.OkOnly, "Error")
+        If file IsNot Nothing Then file.Close()
         Return False
 
     End Function
