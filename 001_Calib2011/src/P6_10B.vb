@@ -251,7 +251,8 @@ Problem:
             ' Each section is a header plus one line per category, and rowtotal is the line count
             ' plus one. With 4 categories the file has 10 lines, rowtotal is 11, and the high
             ' values start at str_value(7) (offset i + 6). Each pair of rowtotal values maps to
-            ' one offset. Any rowtotal outside 10 to 19 leaves the high checkboxes untouched.
+            ' one offset. Below 10 the offset is (rowtotal + 1) \ 2. Any rowtotal above 19 leaves
+            ' the high checkboxes untouched.
             For i = 1 To hh_cat_count
                 If rowtotal = 10 Or rowtotal = 11 Then
                     If str_value(i + 6) <> Space(1) Then
@@ -303,6 +304,16 @@ Problem:
 
                         End Select
                     End If
+                ElseIf rowtotal < 10 Then
+                    If str_value(i + (rowtotal + 1) \ 2) <> Space(1) Then
+                        Select Case Val(str_value(i + (rowtotal + 1) \ 2))
+                            Case 0
+                                chkHHHigh(CShort(i - 1)).CheckState = System.Windows.Forms.CheckState.Unchecked
+                            Case 1
+                                chkHHHigh(CShort(i - 1)).CheckState = System.Windows.Forms.CheckState.Checked
+
+                        End Select
+                    End If
                 End If
 
             Next
@@ -321,8 +332,8 @@ Problem:
             End If
         Next i
 
-        ' This tests the fifth row (index 4), which is visible only when category 5 has a name.
-        If chkHHLow(4).Visible Then
+        ' This tests whether category 5 has a name, which makes the fifth row (index 4) visible.
+        If Len(household_Category(5)) > 0 Then
             Label4.Visible = True
         End If
         Label3_1.Text = "Which of your " & CStr(hh_cat_count) & " household categories are included in these categories? (Check all that apply.)"
