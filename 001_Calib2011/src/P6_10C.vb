@@ -92,7 +92,9 @@ Partial Public Class P6_10C
             xl_app.Workbooks("atpvbaen.xla").RunAutoMacros(1)
         Else
             MsgBox("Cannot recognize office version. Library Path:" & xl_app.LibraryPath, MsgBoxStyle.OkOnly, "TELUM")
-            Me.Close()
+            QuitExcel(xl_app)
+            btnExit.Enabled = True
+            btnBack.Enabled = True
             LANCON_loading.Close()
             Show()
             Exit Sub
@@ -104,6 +106,7 @@ Partial Public Class P6_10C
             Exit Sub
         End If
         LANCON_loading.Close()
+        QuitExcel(xl_app)
         MessageBox.Show("Lancon has completed processing.", "TELUM", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Me.cmdReport.Enabled = False
         btnExit.Enabled = True
@@ -119,6 +122,7 @@ errHandler:
         ' when Excel was started.
         MsgBox("An unknown error has occurred and Lancon did not run. Please exit TELUM and start TELUM again." & If(xl_app Is Nothing, "", xl_app.LibraryPath), MsgBoxStyle.OkOnly, "TELUM")
         LANCON_loading.Close()
+        QuitExcel(xl_app)
         ' After a failure the Lancon button stays disabled and Next stays hidden. Only Back and
         ' Exit remain available.
         Me.cmdReport.Enabled = False
@@ -187,6 +191,16 @@ errHandler:
     'Show the help file
     Private Sub lblHelp_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblHelp.LinkClicked
         Help.ShowHelp(Me, "TelumHelp.chm", HelpNavigator.KeywordIndex, "TELUM")
+    End Sub
+
+    ' Closes the hidden Excel instance without prompting.
+    Private Sub QuitExcel(ByVal xl_app As Object)
+        If xl_app Is Nothing Then Exit Sub
+        Try
+            xl_app.DisplayAlerts = False
+            xl_app.Quit()
+        Catch
+        End Try
     End Sub
 
     Private Sub ButtonVisible()

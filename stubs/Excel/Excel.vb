@@ -19,6 +19,7 @@ Namespace Microsoft.Office.Interop.Excel
     Public Class Application
         Public Property Visible As Boolean
         Public Property EnableEvents As Boolean = True
+        Public Property DisplayAlerts As Boolean = True
         Public ReadOnly Property Workbooks As New Workbooks
         Public ReadOnly Property AddIns As New AddIns
         Public ReadOnly Property WorksheetFunction As New WorksheetFunction
