@@ -196,7 +196,7 @@ Partial Public Class P6_13
         For i = 1 To Val(zone_number)
             Variance = Variance + ((Average - residential(i, 3)) * (Average - residential(i, 3)))
         Next i
-        Std_Dev = (Math.Sqrt(Variance))
+        Std_Dev = (Math.Sqrt(Variance / Val(zone_number)))
 
         For i = 1 To Val(zone_number)
             ' With cumulative True, NormDist returns the cumulative probability, a value from 0 to
@@ -211,7 +211,7 @@ Partial Public Class P6_13
         For i = 1 To Val(zone_number)
             Variance_2 = Variance_2 + ((Average_2 - residential(i, 2)) * (Average_2 - residential(i, 2)))
         Next i
-        Std_Dev_2 = (Math.Sqrt(Variance_2))
+        Std_Dev_2 = (Math.Sqrt(Variance_2 / Val(zone_number)))
 
         For i = 1 To Val(zone_number)
             Prob_2(i) = oXL.WorksheetFunction.NormDist(residential(i, 2), Average_2, Std_Dev_2, True)
@@ -279,9 +279,7 @@ Partial Public Class P6_13
             .ChartAreas(0).AxisY.Interval = (range_y / 10)
 
             'Set the distribution data the the chart.
-            For j = 1 To 801
-                ' Rows 1 to 801 are added whatever the zone count is, so norm_data needs at least
-                ' 802 rows.
+            For j = 1 To Val(zone_number)
                 .Series(0).Points.AddXY(norm_data(j, 0), norm_data(j, 1))
             Next j
 
@@ -290,6 +288,7 @@ Partial Public Class P6_13
         Exit Sub
 
 ERROR_HANDLER:
+        If oXL IsNot Nothing Then oXL.Quit()
         MsgBox("An error has occurred. Please exit TELUM and rerun LANCON2.", , "TELUM")
 
     End Sub

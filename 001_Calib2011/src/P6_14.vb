@@ -111,7 +111,7 @@ Partial Public Class P6_14
             total_x = total_x + ((xbar_x - commercial(i, 2)) * (xbar_x - commercial(i, 2)))
         Next
 
-        std_dev_x = Math.Sqrt(total_x)
+        std_dev_x = Math.Sqrt(total_x / Val(zone_number))
 
         For i = 1 To Val(zone_number)
             x_normdist(i) = xObj.WorksheetFunction.NormDist(commercial(i, 2), xbar_x, std_dev_x, True)
@@ -124,7 +124,7 @@ Partial Public Class P6_14
             total_y = total_y + ((xbar_y - commercial(i, 3)) * (xbar_y - commercial(i, 3)))
         Next
 
-        std_dev_y = Math.Sqrt(total_y)
+        std_dev_y = Math.Sqrt(total_y / Val(zone_number))
 
         For i = 1 To Val(zone_number)
             y_normdist(i) = xObj.WorksheetFunction.NormDist(commercial(i, 3), xbar_y, std_dev_y, True)
