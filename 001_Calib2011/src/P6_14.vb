@@ -96,6 +96,7 @@ Partial Public Class P6_14
         xObj.Visible = False
         xObj.EnableEvents = False
 
+        Try
         sum_x = 0
         sum_y = 0
 
@@ -135,9 +136,11 @@ Partial Public Class P6_14
             norm_data(i, 1) = Math.Pow(10, commercial(i, 3))
         Next
 
+        Finally
         xObj.Workbooks.Close()
         xObj.Quit()
         xObj = Nothing
+        End Try
 
         min_x = 100000
         min_y = 100000
@@ -175,7 +178,7 @@ Partial Public Class P6_14
             .ChartAreas(0).AxisY.Maximum = max_y
             .ChartAreas(0).AxisY.Interval = range_y / 10
 
-            For o = 1 To 801
+            For o = 1 To Val(zone_number)
                 .Series(0).Points.AddXY(norm_data(o, 0), norm_data(o, 1))
             Next
         End With

@@ -191,6 +191,7 @@ Partial Public Class P6_15
         xObj.Visible = False
         xObj.EnableEvents = False
 
+        Try
         sum_x = 0
         sum_y = 0
 
@@ -210,9 +211,9 @@ Partial Public Class P6_15
             total_x = total_x + ((xbar_x - industrial(i, 2)) * (xbar_x - industrial(i, 2)))
         Next
 
-        ' This is the square root of the summed squared deviations. For two zones holding 1 and 3,
-        ' the mean is 2, total_x is 2 and std_dev_x is about 1.414.
-        std_dev_x = Math.Sqrt(total_x)
+        ' This is the square root of the mean squared deviation. For two zones holding 1 and 3,
+        ' the mean is 2, total_x is 2 and std_dev_x is 1.
+        std_dev_x = Math.Sqrt(total_x / Val(zone_number))
 
         For i = 1 To Val(zone_number)
             ' With True, NormDist returns the cumulative probability of a value at or below the
@@ -228,7 +229,7 @@ Partial Public Class P6_15
             total_y = total_y + ((xbar_y - industrial(i, 3)) * (xbar_y - industrial(i, 3)))
         Next
 
-        std_dev_y = Math.Sqrt(total_y)
+        std_dev_y = Math.Sqrt(total_y / Val(zone_number))
 
         For i = 1 To Val(zone_number)
             y_normdist(i) = xObj.WorksheetFunction.NormDist(industrial(i, 3), xbar_y, std_dev_y, True)
@@ -243,9 +244,11 @@ Partial Public Class P6_15
 
         ' Excel is shut and released here because nothing after this point uses it. The chart work
         ' below needs only norm_data.
+        Finally
         xObj.Workbooks.Close()
         xObj.Quit()
         xObj = Nothing
+        End Try
 
         ' These starting values hold only while every back-transformed value is under 100000.
         ' Powers of 10 are always positive, so 0 works as the starting value for the maxima.
@@ -294,7 +297,7 @@ Partial Public Class P6_15
             .ChartAreas(0).AxisY.Maximum = max_y
             .ChartAreas(0).AxisY.Interval = range_y / 10
 
-            For o = 1 To 801
+            For o = 1 To Val(zone_number)
                 .Series(0).Points.AddXY(norm_data(o, 0), norm_data(o, 1))
             Next
         End With

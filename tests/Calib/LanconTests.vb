@@ -89,7 +89,7 @@ Namespace Calib
                              Assert.Equal("97.02 %.", commercial.lblR2_val.Text)
                              Screens.Click(commercial.cmdReport)
                              Assert.Equal("0.97", CalibApp.Screen(Of Calib2011.P6_14)()._txtReport_1.Text)
-                             Assert.Equal(801, CalibApp.Screen(Of Calib2011.P6_14)().Chart1.Series(0).Points.Count)
+                             Assert.Equal(8, CalibApp.Screen(Of Calib2011.P6_14)().Chart1.Series(0).Points.Count)
                              Screens.Click(CalibApp.Screen(Of Calib2011.P6_14)().btnNext)
                              Dim basic = CalibApp.Screen(Of Calib2011.P6_12C)()
                              Assert.Equal("97.81 %.", basic.lblR2_val.Text)
