@@ -116,7 +116,7 @@ Public Class P6_18
         'Disable GO Button and previous button.  Do not allow the user to go to any form until calibration is complete.
         'DO NOT ENABLE NEXT BUTTON
         cmdGO.Enabled = False
-        ' Navigation stays disabled until both loops finish or a household failure reaches L0.
+        ' Navigation stays disabled until both loops finish or a load failure reaches L0.
         btnBack.Enabled = False
         btnNext.Enabled = False
         btnExit.Enabled = False
@@ -194,9 +194,9 @@ Public Class P6_18
             If emprese_b = False Then
                 'the processing of this section fo Telum no longer needs to be activated.
                 Processing.Close()
-                ' Leaving here keeps GO, Back, Next and Exit disabled as set at the start of this
-                ' handler, and skips the closes done at L0.
-                Exit Sub
+                ' Employment load failures go to L0, which closes the restore files and re-enables
+                ' GO and the navigation buttons.
+                GoTo L0
             End If
 
             Restorecount = empl
@@ -208,7 +208,7 @@ Public Class P6_18
             If hpstfl_b = False Then
                 'the processing of this section fo Telum no longer needs to be activated.
                 Processing.Close()
-                Exit Sub
+                GoTo L0
             End If
 
             Restorecount = empl
@@ -218,7 +218,7 @@ Public Class P6_18
             If estatsumm_b = False Then
                 'the processing of this section fo Telum no longer needs to be activated.
                 Processing.Close()
-                Exit Sub
+                GoTo L0
             End If
 
             Processing.Close()
@@ -305,8 +305,8 @@ Public Class P6_18
         'Close the restore files.
         emprese_temp.Close()
 
-        ' These restore files are closed on the success path and again at L0, but not when the
-        ' employment loop exits early.
+        ' These restore files are closed on the success path and again at L0, but not when a
+        ' calibration run fails.
         drmres_temp.Close()
         parmse_temp.Close()
         parmsh_temp.Close()
@@ -674,6 +674,8 @@ L1:
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            MyProcess.Dispose()
         End Try
 
     End Function
