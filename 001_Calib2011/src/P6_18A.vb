@@ -74,9 +74,14 @@ Public Class P6_18A
 			Dim xlApp As Object
 			' This late-bound Excel call relies on Option Strict Off. Excel runs as its own
 			' process and stays open after Application.Exit.
-			xlApp = CreateObject("excel.application")
-            xlApp.Visible = True
-            xlApp.Workbooks.Open(app_path & "\TELUM_SYS\1230-2_DATAPREP_v.2.xls")
+			Try
+				xlApp = CreateObject("excel.application")
+				xlApp.Visible = True
+				xlApp.Workbooks.Open(app_path & "\TELUM_SYS\1230-2_DATAPREP_v.2.xls")
+			Catch ex As Exception
+				If xlApp IsNot Nothing Then xlApp.Quit()
+				xlApp = Nothing
+			End Try
 			If xlApp Is Nothing Then
 				MsgBox("Dataprep.xls is not available at this time.", MsgBoxStyle.OkOnly, "TELUM")
 				Exit Sub
