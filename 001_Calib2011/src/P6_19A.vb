@@ -51,7 +51,6 @@ Public Class P6_19A
     End Sub
     Private Sub P6_19A_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
-        P6_18A = Nothing
         Me.Dispose()
 
     End Sub
@@ -92,6 +91,7 @@ Public Class P6_19A
             FileClose(fn)
 
             'OPEN DATA PREP FILE
+            On Error GoTo L1
             objExcel = CreateObject("excel.application")
             objExcel.Visible = True
             objExcel.Workbooks.Open(app_path & "\TELUM_SYS\1230-2_DATAPREP_v.2.xls")
@@ -108,6 +108,10 @@ Public Class P6_19A
 
         Me.Close()
 
+        Exit Sub
+L1:
+        If objExcel IsNot Nothing Then objExcel.Quit()
+        MsgBox("Dataprep.xls is not available at this time.", , "TELUM")
         Exit Sub
 
 L0:
