@@ -80,14 +80,6 @@ Public Class Mapit_7_mcpu
     End Sub
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        ' Margins are in hundredths of an inch, so 20 is 0.2 inch on the left and 40 is 0.4 inch
-        ' at the top.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
 
         ' The print button is hidden so it does not appear in the printed image of the form. It is
         ' shown again whether or not the dialog was confirmed.
@@ -96,7 +88,7 @@ Public Class Mapit_7_mcpu
         Dim diagRes As DialogResult = printDiag.ShowDialog()
         If diagRes = DialogResult.OK Then
             ' Only the printer name is taken from the dialog, so the margins and landscape setting
-            ' above stay in force.
+            ' in PrintForm_QueryPageSettings stay in force.
             PrintForm.PrinterSettings.PrinterName = printDiag.PrinterSettings.PrinterName
 
             PrintForm.Print(Me, PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
@@ -105,6 +97,12 @@ Public Class Mapit_7_mcpu
         btnPrint.Visible = True
 
 
+    End Sub
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 is 0.2 inch on the left and 40 is 0.4 inch
+        ' at the top.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
     ''' <summary>
     ''' Esc also runs this handler, because the Designer makes btnExit the form's CancelButton.

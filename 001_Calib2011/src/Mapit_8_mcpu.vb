@@ -94,12 +94,6 @@ Public Class Mapit_8_mcpu
     End Sub
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        ' Margins are in hundredths of an inch, so 20 is 0.2 inch and 40 is 0.4 inch.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The button is hidden while the print runs so it does not appear in the captured image.
         ' It is made visible again whether the dialog is accepted or cancelled.
         btnPrint.Visible = False
@@ -116,6 +110,11 @@ Public Class Mapit_8_mcpu
 
         End If
         btnPrint.Visible = True
+    End Sub
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 is 0.2 inch and 40 is 0.4 inch.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         P6_E.Show()

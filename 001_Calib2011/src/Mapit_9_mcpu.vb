@@ -80,13 +80,6 @@ Public Class Mapit_9_mcpu
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        ' Margins are in hundredths of an inch, so 20 is 0.2 inch on the left and 40 is 0.4 inch
-        ' at the top.
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' Hidden so the button is left out of the printed image. It is shown again at the end
         ' whether the dialog was confirmed or cancelled.
         Me.btnPrint.Visible = False
@@ -103,6 +96,13 @@ Public Class Mapit_9_mcpu
             PrintForm.Print(Me, PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         Me.btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 is 0.2 inch on the left and 40 is 0.4 inch
+        ' at the top.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

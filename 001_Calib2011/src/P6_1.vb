@@ -47,12 +47,6 @@ Public Class P6_1
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Margins are in hundredths of an inch, so 20 is 0.2 inch and 40 is 0.4 inch.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The button is hidden while printing so it does not appear in the captured image, and it
         ' is shown again whether or not the dialog was confirmed.
         btnPrint.Visible = False
@@ -60,13 +54,19 @@ Public Class P6_1
         Dim oResult As DialogResult = oDialog.ShowDialog()
         If oResult = Windows.Forms.DialogResult.OK Then
             ' Only the printer name is taken from the dialog, so the margins and landscape setting
-            ' above still apply.
+            ' in PrintForm_QueryPageSettings still apply.
             PrintForm.PrinterSettings.PrinterName = oDialog.PrinterSettings.PrinterName
             ' Only the client area is captured, so the window's title bar and border are left off
             ' the page.
             PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 is 0.2 inch and 40 is 0.4 inch.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

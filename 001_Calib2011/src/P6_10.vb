@@ -62,11 +62,6 @@ Public Class P6_10
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
         'Print the screen
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
 
         ' Hidden so the print button is not captured in the printed image; it is shown again after
         ' the dialog, whether the user prints or cancels.
@@ -75,7 +70,7 @@ Public Class P6_10
         Dim printthis As DialogResult
         printthis = printThisOne.ShowDialog()
         If printthis = Windows.Forms.DialogResult.OK Then
-            ' Only the printer name is taken from the dialog; the margins and landscape set above
+            ' Only the printer name is taken from the dialog; the margins and landscape set in PrintForm_QueryPageSettings
             ' are kept.
             PrintForm.PrinterSettings.PrinterName = printThisOne.PrinterSettings.PrinterName
             ' Prints only the client area, without the title bar and border.
@@ -83,6 +78,11 @@ Public Class P6_10
         End If
         btnPrint.Visible = True
 
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -94,13 +94,6 @@ Public Class P6_10A
     'print form as document
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        ' Margins are in hundredths of an inch.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         ' The print button is hidden so it is left out of the printed image, and it is shown again
         ' whether the dialog was confirmed or cancelled.
         btnPrint.Visible = False
@@ -118,6 +111,11 @@ Public Class P6_10A
         btnPrint.Visible = True
 
 
+    End Sub
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
     ''' <summary>
     ''' Exit saves the choices in the same format as Next but skips the count check, so any

@@ -42,13 +42,6 @@ Public Class P6_10D2
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        'Print Setup
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        ' Margins are in hundredths of an inch, so Left 20 is 0.2 inch and Top 40 is 0.4 inch.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The button is hidden so the print capture does not include it. It is shown again below
         ' whether or not the dialog was cancelled.
         btnPrint.Visible = False
@@ -62,6 +55,13 @@ Public Class P6_10D2
             PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        'Print Setup
+        ' Margins are in hundredths of an inch, so Left 20 is 0.2 inch and Top 40 is 0.4 inch.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -38,11 +38,6 @@ Public Class P6_10_1
         Me.Close()
     End Sub
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The print button is hidden during printing so it does not show in the printed image, and
         ' it is shown again whether or not the dialog was cancelled.
         btnPrint.Visible = False
@@ -50,12 +45,16 @@ Public Class P6_10_1
         Dim dlgPrintDialogResult As DialogResult = dlgPrint.ShowDialog
         If dlgPrintDialogResult = Windows.Forms.DialogResult.OK Then
             ' Only the printer name is taken from the dialog. The margins and landscape setting
-            ' above stay, and other dialog choices are not passed on.
+            ' in PrintForm_QueryPageSettings stay, and other dialog choices are not passed on.
             PrintForm.PrinterSettings.PrinterName = dlgPrint.PrinterSettings.PrinterName
             ' This prints only the client area, without the title bar or border.
             PrintForm.Print(Me, PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
     ''' <summary>
     ''' btnExit is the form's CancelButton, so pressing Esc also runs this handler.

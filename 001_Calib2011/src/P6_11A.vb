@@ -45,14 +45,6 @@ Public Class P6_11A
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        'Set Printer Properties
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        ' Margins are in hundredths of an inch, so the left margin is 0.2 in and the top is 0.4
-        ' in. These settings stay on PrintForm for later prints.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
 
         'Make PrintScreen form button invisible
         Me.btnPrint.Visible = False
@@ -73,6 +65,14 @@ Public Class P6_11A
 
         'Make PrintScreen form button visible
         Me.btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        'Set Printer Properties
+        ' Margins are in hundredths of an inch, so the left margin is 0.2 in and the top is 0.4
+        ' in.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -53,16 +53,6 @@ Public Class P6_11B
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        ' Margins are in hundredths of an inch, so Left 20 is 0.2 inch and Top 40 is 0.4 inch.
-        ' Landscape suits the wider-than-tall form.
-        With PrintForm.PrinterSettings.DefaultPageSettings
-            .Margins.Left = 20
-            .Margins.Right = 0
-            .Margins.Top = 40
-            .Margins.Bottom = 0
-            .Landscape = True
-        End With
-
         ' Hiding the print button before printing keeps it out of the captured image; it is shown
         ' again whether or not the dialog was confirmed.
         btnPrint.Visible = False
@@ -71,11 +61,18 @@ Public Class P6_11B
         answer = print.ShowDialog()
         If answer = Windows.Forms.DialogResult.OK Then
             ' Only the chosen printer's name is copied from the dialog, so the margins and
-            ' landscape setting above still apply.
+            ' landscape setting in PrintForm_QueryPageSettings still apply.
             PrintForm.PrinterSettings.PrinterName = print.PrinterSettings.PrinterName
             PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so Left 20 is 0.2 inch and Top 40 is 0.4 inch.
+        ' Landscape suits the wider-than-tall form.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

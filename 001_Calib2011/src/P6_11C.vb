@@ -46,13 +46,6 @@ Public Class P6_11C
 
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Margins are in hundredths of an inch, so 20 and 40 give 0.2 and 0.4 inch; landscape fits
-        ' the 1014 by 732 form.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' Hidden first so the print button does not appear in the printed image of the form; it is
         ' shown again below whether or not the user cancels the dialog.
         btnPrint.Visible = False
@@ -66,6 +59,13 @@ Public Class P6_11C
             PrintForm.Print(Me, PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 and 40 give 0.2 and 0.4 inch; landscape fits
+        ' the 1014 by 732 form.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     ''' <summary>

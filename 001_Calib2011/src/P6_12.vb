@@ -108,15 +108,6 @@ Public Class P6_12
         ''-----------------
         'Default:Margins(left:  1.18", right: 0.95", top: 0.98", bottom:  1.23" (3.0cm,2.4cm,2.5cm,3.1cm)) Landscape=False
 
-        'Set Printing margins and landscape orientation
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        ' Margins are in hundredths of an inch, so the left margin is 0.2" and the top margin is
-        ' 0.4".
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         ' Hidden so the button does not appear in the printed screen. It is shown again whether
         ' the dialog is confirmed or cancelled, but an exception from Print skips that.
         Me.btnPrint.Visible = False
@@ -134,6 +125,14 @@ Public Class P6_12
 
         Me.btnPrint.Visible = True
 
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        'Set Printing margins and landscape orientation
+        ' Margins are in hundredths of an inch, so the left margin is 0.2" and the top margin is
+        ' 0.4".
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -73,13 +73,6 @@ Public Class P6_12B
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Dim dr As DialogResult
-        ' Margins are in hundredths of an inch, so 20 is 0.2 inch and 40 is 0.4 inch. Landscape
-        ' suits the form, which is 1014 wide by 732 high.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
 
         ' The Print button is hidden so it is left out of the captured image. It is shown again
         ' after both OK and Cancel.
@@ -100,6 +93,13 @@ Public Class P6_12B
         End If
 
         Me.btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 is 0.2 inch and 40 is 0.4 inch. Landscape
+        ' suits the form, which is 1014 wide by 732 high.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

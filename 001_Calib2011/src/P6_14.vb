@@ -221,11 +221,6 @@ Partial Public Class P6_14
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        PrintForm1.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm1.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm1.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm1.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm1.PrinterSettings.DefaultPageSettings.Landscape = True
         btnPrint.Visible = False
         Dim pdi As New PrintDialog
         If pdi.ShowDialog() = DialogResult.OK Then
@@ -233,6 +228,11 @@ Partial Public Class P6_14
             PrintForm1.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm1_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm1.QueryPageSettings
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -38,13 +38,6 @@ Public Class P6_17
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Margins are in hundredths of an inch: 20 gives 0.2 in on the left and 40 gives 0.4 in at
-        ' the top. Landscape suits the 1014 by 732 client area.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The button is hidden while the dialog is open and the page prints, so it is left out of
         ' the printed image. It is shown again whatever the dialog returns.
         btnPrint.Visible = False
@@ -55,12 +48,19 @@ Public Class P6_17
 
         If result = Windows.Forms.DialogResult.OK Then
             ' Only the printer name is taken from the dialog, so the margins and orientation set
-            ' above stay in force.
+            ' in PrintForm_QueryPageSettings stay in force.
             PrintForm.PrinterSettings.PrinterName = dialog.PrinterSettings.PrinterName
             ' Client area only, so the title bar and border are left out of the print.
             PrintForm.Print(Me, PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch: 20 gives 0.2 in on the left and 40 gives 0.4 in at
+        ' the top. Landscape suits the 1014 by 732 client area.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -357,12 +357,6 @@ L0:
         Me.Close()
     End Sub
     Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPrint.Click
-        'Print layout: Landscape, left margin of 20 and top margin of 40.
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
 
         ' Hidden during printing so the button does not appear in the printed client area.
         btnPrint.Visible = False
@@ -376,6 +370,11 @@ L0:
 
         End If
         btnPrint.Visible = True
+    End Sub
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        'Print layout: Landscape, left margin of 20 and top margin of 40.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         f_back = "P6_18"

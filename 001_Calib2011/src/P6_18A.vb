@@ -102,12 +102,6 @@ Public Class P6_18A
 	End Sub
 	
 	Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-		' Margins are in hundredths of an inch, so 20 is 0.2 inch and 40 is 0.4 inch.
-		PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-		PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-		PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-		PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-		PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
 		
 		' The print button is hidden so it does not appear in the printed window. It is shown
 		' again whether or not the dialog was cancelled.
@@ -120,6 +114,12 @@ Public Class P6_18A
 			PrintForm.Print(Me, PowerPacks.Printing.PrintForm.PrintOption.FullWindow)
 		End If
 		btnPrint.Visible = True
+	End Sub
+
+	Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+		' Margins are in hundredths of an inch, so 20 is 0.2 inch and 40 is 0.4 inch.
+		e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+		e.PageSettings.Landscape = True
 	End Sub
 	
 	Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -69,14 +69,6 @@ Public Class P6_19
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        'Determine the orientation and margins 
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        ' Margins are in hundredths of an inch, so 20 on the left is 0.2 inch and 40 at the top is
-        ' 0.4 inch.
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The print button is hidden first so it does not appear in the printed capture of the
         ' form.
         btnPrint.Visible = False
@@ -96,6 +88,14 @@ Public Class P6_19
         ' Restored whether the dialog was confirmed or cancelled.
         btnPrint.Visible = True
 
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        'Determine the orientation and margins
+        ' Margins are in hundredths of an inch, so 20 on the left is 0.2 inch and 40 at the top is
+        ' 0.4 inch.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -52,14 +52,6 @@ Public Class P6_1_1A1
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        ' Margins are in hundredths of an inch, so 20 is 0.2 in on the left and 40 is 0.4 in at
-        ' the top.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         ' The print button is hidden while the screen is captured so it does not appear on the
         ' page. It is shown again afterwards whether or not the dialog was confirmed.
         btnPrint.Visible = False
@@ -69,7 +61,7 @@ Public Class P6_1_1A1
         dResult = printDialog.ShowDialog()
 
         If (dResult = Windows.Forms.DialogResult.OK) Then
-            ' Only the printer name is taken from the dialog. The margins and landscape set above
+            ' Only the printer name is taken from the dialog. The margins and landscape set in PrintForm_QueryPageSettings
             ' are kept, and other dialog choices are not carried over.
             PrintForm.PrinterSettings.PrinterName = printDialog.PrinterSettings.PrinterName
             ' Prints just the client area, without the title bar or border.
@@ -79,6 +71,13 @@ Public Class P6_1_1A1
 
         btnPrint.Visible = True
 
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 is 0.2 in on the left and 40 is 0.4 in at
+        ' the top.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

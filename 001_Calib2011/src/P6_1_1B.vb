@@ -95,13 +95,6 @@ ProcError:
     ''' Print screen.
     ''' </summary>
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Margins are in hundredths of an inch: 20 gives a 0.2 inch left margin and 40 gives a 0.4
-        ' inch top margin.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The button is hidden so it does not appear in the printed image. It is shown again below
         ' whether or not the dialog was accepted.
         btnPrint.Visible = False
@@ -111,13 +104,20 @@ ProcError:
 
         If (result = DialogResult.OK) Then
             ' Only the printer name is taken from the dialog. The margins and landscape setting
-            ' above stay on PrintForm's own settings.
+            ' in PrintForm_QueryPageSettings apply to each page.
             PrintForm.PrinterSettings.PrinterName = dlg.PrinterSettings.PrinterName
             PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
 
 
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch: 20 gives a 0.2 inch left margin and 40 gives a 0.4
+        ' inch top margin.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     ''' <summary>

@@ -39,13 +39,6 @@ Public Class P6_1_1B_1
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Margin values are in hundredths of an inch, so 20 is 0.2 inch and 40 is 0.4 inch.
-        ' Landscape suits the 1014 by 732 client area.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' Hidden so the button does not show up in the printed image. It is shown again afterwards
         ' whether or not the dialog was confirmed.
         btnPrint.Visible = False
@@ -61,6 +54,13 @@ Public Class P6_1_1B_1
             PrintForm.Print(Me, PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margin values are in hundredths of an inch, so 20 is 0.2 inch and 40 is 0.4 inch.
+        ' Landscape suits the 1014 by 732 client area.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -48,13 +48,6 @@ Public Class P6_1_1C1
         'PRINTING SECTION
         'Reference: http://msdn.microsoft.com/en-us/library/8xszh1hb.aspx
         'http://www.example-code.com/vbnet/print.asp 
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        ' Margins are in hundredths of an inch: left 20 is 0.2 in and top 40 is 0.4 in.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        ' Landscape gives the 1014-pixel-wide client area room on the page.
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' Hidden while printing so the print button does not appear in the printed image of the
         ' screen.
         btnPrint.Visible = False
@@ -71,6 +64,13 @@ Public Class P6_1_1C1
             PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch: left 20 is 0.2 in and top 40 is 0.4 in.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        ' Landscape gives the 1014-pixel-wide client area room on the page.
+        e.PageSettings.Landscape = True
     End Sub
 
     ''' <summary>

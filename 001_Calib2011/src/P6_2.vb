@@ -54,14 +54,6 @@ Public Class P6_2
     End Sub
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        ' Margins are in hundredths of an inch, so 20 is 0.2 inch on the left and 40 is 0.4 inch
-        ' at the top.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         ' The print button is hidden while the form is captured so it does not appear on the page.
         ' It is shown again afterwards whether the user printed or cancelled.
         btnPrint.Visible = False
@@ -71,13 +63,19 @@ Public Class P6_2
 
         If result = Windows.Forms.DialogResult.OK Then
             ' Only the printer name is taken from the dialog. Other choices made there are not
-            ' applied, so the margins and landscape set above are what gets used.
+            ' applied, so the margins and landscape set in PrintForm_QueryPageSettings are what gets used.
             PrintForm.PrinterSettings.PrinterName = PD.PrinterSettings.PrinterName
             PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
 
         btnPrint.Visible = True
 
+    End Sub
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 is 0.2 inch on the left and 40 is 0.4 inch
+        ' at the top.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         ' These are set before P6_E is shown so they already hold this screen's values when it

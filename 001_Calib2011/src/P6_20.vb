@@ -59,13 +59,6 @@ Public Class P6_20
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
         'Printing the results in the Dialog Box
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        ' Only PrinterName is copied from the dialog later, so these margins and the landscape
-        ' setting are what PrintForm uses, whatever else the user picks in the dialog.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
 
         'Hiding the print button so that the button will be visible when printing is completed
         btnPrint.Visible = False
@@ -90,6 +83,13 @@ Public Class P6_20
 
         Exit Sub
 
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Only PrinterName is copied from the dialog later, so these margins and the landscape
+        ' setting are what PrintForm uses, whatever else the user picks in the dialog.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

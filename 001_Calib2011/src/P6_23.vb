@@ -60,16 +60,6 @@ Public Class P6_23
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        'Change settings such that the form fits the page!!!
-        'Use the default printer settings!
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        ' Margins are in hundredths of an inch, so the left is 0.2 in and the top 0.4 in.
-        ' Landscape lets the 1014-pixel-wide client area fit across the page.
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         ' The print button is hidden so it does not appear on the printout, and it is shown again
         ' whether the dialog was confirmed or cancelled.
         btnPrint.Visible = False 'hides print button and notes on screen when printing
@@ -78,12 +68,21 @@ Public Class P6_23
         If (result = DialogResult.OK) Then
             'override printer settings from control panel
             Me.PrintForm.PrinterSettings.PrinterName = PrintSettings.PrinterSettings.PrinterName
-            ' Only the printer name is taken from the dialog. The margins and landscape set above
-            ' stay in PrintForm's own settings, and other dialog choices are not applied. Only the
+            ' Only the printer name is taken from the dialog. The margins and landscape set in PrintForm_QueryPageSettings
+            ' apply to each page, and other dialog choices are not applied. Only the
             ' client area is printed, without the title bar or border.
             Me.PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True 'shows print button after print is done
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        'Change settings such that the form fits the page!!!
+        'Use the default printer settings!
+        ' Margins are in hundredths of an inch, so the left is 0.2 in and the top 0.4 in.
+        ' Landscape lets the 1014-pixel-wide client area fit across the page.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

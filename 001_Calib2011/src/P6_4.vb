@@ -34,25 +34,24 @@ Public Class P6_4
         Me.Close()
     End Sub
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Margins are in hundredths of an inch, so Left 20 is 0.2 inch and Top 40 is 0.4 inch.
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' Hidden while printing so the Print button does not appear on the printed image. It is
         ' shown again whether or not the dialog was confirmed.
         Me.btnPrint.Visible = False
         Dim dlgSettings As New PrintDialog
         Dim result As DialogResult = dlgSettings.ShowDialog
         If result = Windows.Forms.DialogResult.OK Then
-            ' Only the printer name comes from the dialog. The margins and landscape setting above
+            ' Only the printer name comes from the dialog. The margins and landscape setting in PrintForm_QueryPageSettings
             ' are kept.
             Me.PrintForm.PrinterSettings.PrinterName = dlgSettings.PrinterSettings.PrinterName
             ' Prints only the client area, without the title bar or border.
             Me.PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         Me.btnPrint.Visible = True
+    End Sub
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so Left 20 is 0.2 inch and Top 40 is 0.4 inch.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Me.Close()

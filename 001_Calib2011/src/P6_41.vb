@@ -40,13 +40,6 @@ Public Class P6_41
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' These page settings are applied again on every click. Landscape suits the form's client
-        ' area, which is wider than it is tall (1014 x 732).
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' Hide the print button so it is left out of the printed image. It is shown again below
         ' whether or not the user prints.
         btnPrint.Visible = False
@@ -57,11 +50,18 @@ Public Class P6_41
 
         If resPrint = DialogResult.OK Then
             ' Only the printer name is taken from the dialog. The margins and orientation set
-            ' above are kept.
+            ' in PrintForm_QueryPageSettings are kept.
             PrintForm.PrinterSettings.PrinterName = pdi.PrinterSettings.PrinterName
             PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' These page settings are applied to each page as it prints. Landscape suits the form's client
+        ' area, which is wider than it is tall (1014 x 732).
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

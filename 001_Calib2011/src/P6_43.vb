@@ -45,12 +45,6 @@ Public Class P6_43
         Me.Close()
     End Sub
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Margins are in hundredths of an inch. They are set again on every print.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The print button is hidden while the form is captured so it does not show on the page,
         ' and it is shown again whether or not the user cancels.
         btnPrint.Visible = False
@@ -58,11 +52,16 @@ Public Class P6_43
         Dim result As DialogResult = PrintDialog1.ShowDialog()
         If (result = DialogResult.OK) Then
             ' Only the printer name is taken from the dialog; margins and orientation stay as set
-            ' above.
+            ' in PrintForm_QueryPageSettings.
             PrintForm.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
             PrintForm.Print(Me, CType(0, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption))
         End If
         btnPrint.Visible = True
+    End Sub
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch. They are set again on every print.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         ' Both globals are assigned before P6_E is shown, so they already hold this screen's

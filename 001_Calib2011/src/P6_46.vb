@@ -66,13 +66,6 @@ Public Class P6_46
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Margins are in hundredths of an inch. Landscape suits the 1014 by 732 client area, which
-        ' is wider than it is tall.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
 
         'Hide the Print button
         btnPrint.Visible = False
@@ -84,7 +77,7 @@ Public Class P6_46
         ' A cancelled dialog skips printing, but the button below is still made visible again.
         If (result = DialogResult.OK) Then
             ' Only the printer name is taken from the dialog. The margins and orientation set
-            ' above stay in force.
+            ' in PrintForm_QueryPageSettings stay in force.
             PrintForm.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
             'Print without dialog
             PrintForm.Print(Me, PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
@@ -93,6 +86,13 @@ Public Class P6_46
         'Show the Print Button
         btnPrint.Visible = True
 
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch. Landscape suits the 1014 by 732 client area, which
+        ' is wider than it is tall.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -47,13 +47,6 @@ Public Class P6_48
         Me.Close()
     End Sub
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Margins are in hundredths of an inch, so 20 gives a 0.2 inch left margin and 40 a 0.4
-        ' inch top margin. Landscape suits the 1014 by 732 client area.
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The print button is hidden first so it does not appear in the captured image of the
         ' form.
         Me.btnPrint.Visible = False
@@ -69,6 +62,12 @@ Public Class P6_48
         End If
         ' The button is shown again whether the user printed or cancelled.
         Me.btnPrint.Visible = True
+    End Sub
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 gives a 0.2 inch left margin and 40 a 0.4
+        ' inch top margin. Landscape suits the 1014 by 732 client area.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Me.Close()

@@ -36,13 +36,6 @@ Public Class P6_49
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Margins are in hundredths of an inch (20 = 0.2 in). They and landscape are set again on
-        ' every click, because the 1014 x 732 client area is wider than tall.
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' Hidden so the print button does not show up on the printed capture of the form; it is
         ' shown again whether or not the user confirms the dialog.
         Me.btnPrint.Visible = False
@@ -50,11 +43,18 @@ Public Class P6_49
         Dim DialogResult As DialogResult = PrintDialog1.ShowDialog()
         If DialogResult = Windows.Forms.DialogResult.OK Then
             ' Only the printer name is taken from the dialog; margins and orientation still come
-            ' from the lines above.
+            ' from PrintForm_QueryPageSettings.
             Me.PrintForm.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
             Me.PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         Me.btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch (20 = 0.2 in). They and landscape are set on
+        ' every page, because the 1014 x 732 client area is wider than tall.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

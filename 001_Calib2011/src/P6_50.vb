@@ -58,15 +58,6 @@ End Sub
 
 Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-    'Set landscape :
-    PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-    ' Margins are in hundredths of an inch. They are written to the form's shared PrinterSettings,
-    ' so they stay set for later prints.
-    PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-    PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-    PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-    PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
     'FIRST remove the button : 
     btnPrint.Visible = False
 
@@ -79,7 +70,7 @@ Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.Even
     ' On Cancel nothing is printed, but the button is still shown again below.
     If DialogResponse = Windows.Forms.DialogResult.OK Then ' test for OK
         ' Only the printer choice is copied from the dialog; the margins and landscape setting
-        ' above are kept.
+        ' in PrintForm_QueryPageSettings are kept.
         PrintForm.PrinterSettings.PrinterName = LocalPrintDialog.PrinterSettings.PrinterName
         PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly) ' print the form
     End If
@@ -87,6 +78,13 @@ Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.Even
     'Then show the button again
     btnPrint.Visible = True
 
+End Sub
+
+Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+    'Set landscape :
+    ' Margins are in hundredths of an inch.
+    e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+    e.PageSettings.Landscape = True
 End Sub
 
 Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

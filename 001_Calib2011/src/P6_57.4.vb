@@ -111,13 +111,6 @@ Partial Public Class P6_57
         Dim PrintDialog1 As New PrintDialog
         Dim dlgresult As DialogResult
 
-        ' Margins are in hundredths of an inch, so 20 is 0.2 inch on the left and 40 is 0.4 inch
-        ' at the top. They are reset to these values on every print.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         btnPrint.Visible = False
         dlgresult = PrintDialog1.ShowDialog()
         If dlgresult = System.Windows.Forms.DialogResult.OK Then
@@ -130,6 +123,13 @@ Partial Public Class P6_57
 
         btnPrint.Visible = True
 
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 is 0.2 inch on the left and 40 is 0.4 inch
+        ' at the top. They are reset to these values on every print.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
 

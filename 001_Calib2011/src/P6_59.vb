@@ -55,15 +55,6 @@ Public Class P6_59
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
 
-        ' Margins are in hundredths of an inch, so 20 and 40 are 0.2 and 0.4 inch. They are reset
-        ' on every click before the dialog opens.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        ' Landscape matches the 1014 by 732 client area, which is wider than it is tall.
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         ' Hidden so the print button does not appear in the printed image of the form. It is shown
         ' again below whether the dialog is confirmed or cancelled.
         btnPrint.Visible = False
@@ -79,6 +70,13 @@ Public Class P6_59
         btnPrint.Visible = True
 
 
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 and 40 are 0.2 and 0.4 inch.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        ' Landscape matches the 1014 by 732 client area, which is wider than it is tall.
+        e.PageSettings.Landscape = True
     End Sub
   
     ' to close the Teltum

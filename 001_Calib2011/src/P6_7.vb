@@ -40,13 +40,6 @@ Public Class P6_7
 
     End Sub
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Margins are in hundredths of an inch, so Left = 20 is 0.2 inch and Top = 40 is 0.4 inch.
-        ' Landscape suits the 1014 x 732 client area, which is wider than tall.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The Print button is hidden while printing so it does not appear in the printed image,
         ' and it is shown again whether or not the dialog was cancelled.
         btnPrint.Visible = False
@@ -60,6 +53,12 @@ Public Class P6_7
             PrintForm.Print(Me, PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so Left = 20 is 0.2 inch and Top = 40 is 0.4 inch.
+        ' Landscape suits the 1014 x 732 client area, which is wider than tall.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         ' Both values are set before P6_E is shown, so they are already in place when that form

@@ -43,13 +43,6 @@ Public Class P6_8
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Margins are in hundredths of an inch, so 20 is 0.2 inch left and 40 is 0.4 inch top.
-        ' Landscape suits the 1014 by 732 form, which is wider than tall.
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' copy this form to the printer
         btnPrint.Visible = False
         ' The print button is hidden before the dialog opens so it does not appear in the printed
@@ -63,6 +56,13 @@ Public Class P6_8
         End If
         ' Restored whether the user printed or cancelled the dialog.
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 is 0.2 inch left and 40 is 0.4 inch top.
+        ' Landscape suits the 1014 by 732 form, which is wider than tall.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
 

@@ -59,14 +59,6 @@ Public Class P6_9
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
 
-        ' Margins and landscape are reapplied on every click, so earlier changes do not carry
-        ' over.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         ' Hides the Print button so it does not appear in the printed image of the screen.
         btnPrint.Visible = False
 
@@ -86,6 +78,13 @@ Public Class P6_9
         ' Restored whether the dialog was accepted or cancelled.
         btnPrint.Visible = True
         
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins and landscape are reapplied to every page, so earlier changes do not carry
+        ' over.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     ''' <summary>

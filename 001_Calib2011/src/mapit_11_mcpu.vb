@@ -69,14 +69,6 @@ Public Class mapit_11_mcpu
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        'Set print parameters
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        ' Margins are in hundredths of an inch, so left 20 is 0.2 in and top 40 is 0.4 in.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         'Turn off print button for print
         btnPrint.Visible = False
 
@@ -89,7 +81,7 @@ Public Class mapit_11_mcpu
 
         'Print form to selected printer
         If DialogOk = Windows.Forms.DialogResult.OK Then
-            ' Only the printer name comes from the dialog; the margins and landscape set above are
+            ' Only the printer name comes from the dialog; the margins and landscape set in PrintForm_QueryPageSettings are
             ' kept.
             PrintForm.PrinterSettings.PrinterName = MyPrintDialog.PrinterSettings.PrinterName
             ' Prints only the client area, leaving out the title bar and border.
@@ -100,6 +92,13 @@ Public Class mapit_11_mcpu
         btnPrint.Visible = True
 
 
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        'Set print parameters
+        ' Margins are in hundredths of an inch, so left 20 is 0.2 in and top 40 is 0.4 in.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
 

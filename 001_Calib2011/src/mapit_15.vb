@@ -53,13 +53,6 @@ Public Class mapit_15
                                 ByVal e As System.EventArgs) _
                                 Handles btnPrint.Click
         With PrintForm
-            ' Margins are in hundredths of an inch, so 20 is 0.2 in and 40 is 0.4 in. Landscape
-            ' suits the 1014 x 732 client area.
-            .PrinterSettings.DefaultPageSettings.Margins.Left = 20
-            .PrinterSettings.DefaultPageSettings.Margins.Right = 0
-            .PrinterSettings.DefaultPageSettings.Margins.Top = 40
-            .PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-            .PrinterSettings.DefaultPageSettings.Landscape = True
             ' Hidden so the button does not appear in the printed image of the form.
             btnPrint.Visible = False
             Dim dPrint As New PrintDialog
@@ -77,6 +70,12 @@ Public Class mapit_15
             btnPrint.Visible = True
         End With
 
+    End Sub
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 is 0.2 in and 40 is 0.4 in. Landscape
+        ' suits the 1014 x 732 client area.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
     Private Sub btnExit_Click(ByVal sender As System.Object, _
                               ByVal e As System.EventArgs) _

@@ -53,17 +53,6 @@ Public Class ColorTest
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        ' Margins are in hundredths of an inch, so 20 is 0.2 inch. These settings stay on
-        ' PrintForm for later clicks.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         ' Hidden so the button does not appear in the printed image of the form; it is shown again
         ' after the dialog, whether it was confirmed or cancelled.
         btnPrint.Visible = False
@@ -79,6 +68,12 @@ Public Class ColorTest
 
         btnPrint.Visible = True
 
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 is 0.2 inch.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

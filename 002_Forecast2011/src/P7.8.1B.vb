@@ -256,13 +256,6 @@ label_p7_8_1b:
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, _
                                ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Landscape with small left and top margins fits the 1014-pixel-wide client area on the
-        ' page.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
 
         'Set buttons invisible before printing
         btnPrint.Visible = False
@@ -281,6 +274,13 @@ label_p7_8_1b:
             'Sets buttons to visible after cancelling print
             btnPrint.Visible = True
         End If
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Landscape with small left and top margins fits the 1014-pixel-wide client area on the
+        ' page.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, _

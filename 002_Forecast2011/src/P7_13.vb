@@ -75,17 +75,6 @@ Public Class P7_13
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        'Set the margins for printing
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        ' Margins are in hundredths of an inch. Left 20 is 0.2 in and top 40 is 0.4 in; right and
-        ' bottom are zero.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-
-        'set the printing to landscape format for this screen
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         'Hide the print button before printing
         btnPrint.Visible = False
 
@@ -102,6 +91,15 @@ Public Class P7_13
         'Show the print button after printing
         btnPrint.Visible = True
 
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        'Set the margins for printing
+        ' Margins are in hundredths of an inch. Left 20 is 0.2 in and top 40 is 0.4 in; right and
+        ' bottom are zero.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        'set the printing to landscape format for this screen
+        e.PageSettings.Landscape = True
     End Sub
 
     ''' <summary>

@@ -52,12 +52,6 @@ Public Class P7_18_1
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' set left,right, top and bottom margins of page (unit 100 inch)
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' hide buttons while printing
         btnPrint.Visible = False
 
@@ -68,13 +62,19 @@ Public Class P7_18_1
 
         ' ensure print menu selection
         If dlgresult = Windows.Forms.DialogResult.OK Then
-            ' Only the printer name is taken from the dialog. The margins and landscape set above
+            ' Only the printer name is taken from the dialog. The margins and landscape set in PrintForm_QueryPageSettings
             ' are kept.
             PrintForm.PrinterSettings.PrinterName = printdlg.PrinterSettings.PrinterName
             PrintForm.Print(Me, PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
 
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' set left,right, top and bottom margins of page (unit 100 inch)
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
 

@@ -146,14 +146,6 @@ Public Class P7_19
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        'Set Page Setup margin
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20  'units in hundredth of an inch
-        ' Units are hundredths of an inch, as for the left margin.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        'Set landscape
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
 
         'Hide Buttons
         btnPrint.Visible = False
@@ -163,7 +155,7 @@ Public Class P7_19
         Dim DialogResult As DialogResult = PrintDialog.ShowDialog
         'Printing is done here
         If DialogResult = Windows.Forms.DialogResult.OK Then
-            ' Only the printer name is taken from the dialog. The margins and landscape set above
+            ' Only the printer name is taken from the dialog. The margins and landscape set in PrintForm_QueryPageSettings
             ' stay in effect.
             PrintForm.PrinterSettings.PrinterName = PrintDialog.PrinterSettings.PrinterName
             ' Prints only the client area of this form.
@@ -171,6 +163,13 @@ Public Class P7_19
         End If
         'Show Hide Buttons
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        'Set Page Setup margin
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0) 'units in hundredth of an inch
+        'Set landscape
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -43,12 +43,6 @@ Public Class P7_20
     End Sub
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        ' Margins are in hundredths of an inch, so 20 left is 0.2 inch and 40 top is 0.4 inch.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = (20)
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = (0)
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = (40)
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = (0)
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True 'Set orientation to landscape'
         ' The print button is hidden so it does not show in the printed screen image. It is shown
         ' again whether or not the dialog is confirmed.
         btnPrint.Visible = False
@@ -64,6 +58,11 @@ Public Class P7_20
             PrintForm.Print(Me, CType(0, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption))
         End If
         btnPrint.Visible = True
+    End Sub
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 left is 0.2 inch and 40 top is 0.4 inch.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True 'Set orientation to landscape'
     End Sub
     ''' <summary>
     ''' This also runs on Escape, since the form's CancelButton is btnExit.

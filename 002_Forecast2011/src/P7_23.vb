@@ -359,13 +359,6 @@ FileProcessEnd: 'end3
 
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0 'default margins
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        ' These page settings are applied before the printer dialog opens, so they hold whichever
-        ' printer is chosen.
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The Print button is hidden while the dialog and the captured print are shown, and
         ' restored afterwards whatever the dialog result.
         btnPrint.Visible = False
@@ -376,6 +369,13 @@ FileProcessEnd: 'end3
             PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0) 'default margins
+        ' These page settings are applied to each page as it prints, so they hold whichever
+        ' printer is chosen.
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

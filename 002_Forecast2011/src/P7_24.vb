@@ -53,12 +53,6 @@ Public Class P7_24
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        ' Margins are in hundredths of an inch, and landscape suits the wide form.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The print button is hidden so it is left out of the printed client area. It is shown
         ' again even when the dialog is cancelled.
         btnPrint.Visible = False
@@ -66,12 +60,18 @@ Public Class P7_24
         Dim DialogResult1 As Windows.Forms.DialogResult = PrintDialog1.ShowDialog
         If DialogResult1 = Windows.Forms.DialogResult.OK Then
             ' Only the chosen printer name is taken from the dialog, so the margins and
-            ' orientation set above still apply.
+            ' orientation set in PrintForm_QueryPageSettings still apply.
             PrintForm.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
             PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
 
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, and landscape suits the wide form.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

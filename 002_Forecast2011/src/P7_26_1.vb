@@ -45,16 +45,6 @@ Public Class P7_26_1
         Me.Close()
     End Sub
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        '-----------------------------------------------------------------------------------------
-        'Define Print settings
-        '-----------------------------------------------------------------------------------------
-        'Default file settings without the print dialog control
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        ' Landscape suits the 1014 by 732 client area.
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
 
         ' Hides the print button so it does not appear in the printed image.
         btnPrint.Visible = 0
@@ -66,12 +56,21 @@ Public Class P7_26_1
 
         If answer = Windows.Forms.DialogResult.OK Then
             ' Only the printer name is taken from the dialog. The margins and orientation set
-            ' above still apply.
+            ' in PrintForm_QueryPageSettings still apply.
             PrintForm.PrinterSettings.PrinterName = dlgprint.PrinterSettings.PrinterName
             ' Prints the client area only, without the title bar or border.
             PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = 1
+    End Sub
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        '-----------------------------------------------------------------------------------------
+        'Define Print settings
+        '-----------------------------------------------------------------------------------------
+        'Default file settings without the print dialog control
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        ' Landscape suits the 1014 by 732 client area.
+        e.PageSettings.Landscape = True
     End Sub
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         ' These values are set before P7_E is shown, so they are already in place when it loads.

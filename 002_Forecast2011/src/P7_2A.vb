@@ -64,14 +64,6 @@ Public Class P7_2A
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        'Set margin of form to print
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        'Page Orientation = Landscape
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         ' The button is hidden so it does not appear in the printed client area. It is shown again
         ' whether or not the dialog returns OK.
         btnPrint.Visible = False
@@ -82,13 +74,20 @@ Public Class P7_2A
         result = objPrintDialog.ShowDialog
         If result = Windows.Forms.DialogResult.OK Then
             ' Only the printer name is taken from the dialog; the margins and landscape setting
-            ' above still apply.
+            ' in PrintForm_QueryPageSettings still apply.
             PrintForm.PrinterSettings.PrinterName = objPrintDialog.PrinterSettings.PrinterName
             PrintForm.Print(Me, PowerPacks.Printing.PrintForm.PrintOption.ClientAreaOnly)
         End If
 
         btnPrint.Visible = True
 
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        'Set margin of form to print
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        'Page Orientation = Landscape
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

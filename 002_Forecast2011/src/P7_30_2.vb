@@ -41,11 +41,6 @@ Public Class P7_30_2
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The button is hidden while the form is captured so it does not appear on the page. It is
         ' shown again whether or not printing went ahead.
         btnPrint.Visible = False
@@ -54,12 +49,17 @@ Public Class P7_30_2
         dr = printDlg.ShowDialog()
         If dr = Windows.Forms.DialogResult.OK Then
             ' Only the printer name is taken from the dialog. The margins and landscape setting
-            ' above stay on PrintForm's own settings.
+            ' in PrintForm_QueryPageSettings apply to each page.
             Me.PrintForm.PrinterSettings.PrinterName = printDlg.PrinterSettings.PrinterName
             ' CompatibleModeClientAreaOnly prints the form's client area without the window frame.
             Me.PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

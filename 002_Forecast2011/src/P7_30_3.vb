@@ -44,11 +44,6 @@ Public Class P7_30_3
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The print button is hidden so it does not appear in the printed image. It is shown again
         ' whether or not the dialog is accepted.
         Me.btnPrint.Visible = False
@@ -56,11 +51,16 @@ Public Class P7_30_3
         Dim lngResult As DialogResult = dlgSettings.ShowDialog()
         If lngResult = System.Windows.Forms.DialogResult.OK Then
             ' Only the printer name is taken from the dialog. The margins and landscape setting
-            ' come from the lines above.
+            ' come from PrintForm_QueryPageSettings.
             Me.PrintForm.PrinterSettings.PrinterName = dlgSettings.PrinterSettings.PrinterName
             Me.PrintForm.Print(Me, PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         Me.btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -55,11 +55,6 @@ Public Class P7_5_1
         Me.Close()
     End Sub
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The print button is hidden while the dialog is open and shown again whether or not
         ' printing happens.
         btnPrint.Visible = False
@@ -67,11 +62,15 @@ Public Class P7_5_1
         Dim prtResult As DialogResult = prtDialog.ShowDialog
         If prtResult = DialogResult.OK Then
             ' Only the printer name is taken from the dialog. The margins and landscape setting
-            ' above stay on PrintForm's own settings.
+            ' in PrintForm_QueryPageSettings apply to each page.
             PrintForm.PrinterSettings.PrinterName = prtDialog.PrinterSettings.PrinterName
             PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         ' Records this screen and the one before it by name just before the exit screen opens.

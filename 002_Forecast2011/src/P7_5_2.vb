@@ -107,15 +107,6 @@ Public Class P7_5_2
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        'DEFINES THE PRINT CONFIGURATION: MARGINS, LANDSCAPE 
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        ' Margins are in hundredths of an inch, so this gives 0.2 inch left and 0.4 inch top with
-        ' no right or bottom margin.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         ' MAKE THE BUTTON PRINT INVISIBLE
         btnPrint.Visible = False
 
@@ -139,6 +130,14 @@ Public Class P7_5_2
 
         ' UNHIDE THE BUTTON
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        'DEFINES THE PRINT CONFIGURATION: MARGINS, LANDSCAPE
+        ' Margins are in hundredths of an inch, so this gives 0.2 inch left and 0.4 inch top with
+        ' no right or bottom margin.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

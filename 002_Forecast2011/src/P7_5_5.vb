@@ -87,12 +87,6 @@ Public Class P7_5_5
 #Region " Print "
 
     Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Margins are in hundredths of an inch.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
 
         ' Hidden so the button is not drawn into the printed image, and shown again whatever the
         ' dialog result.
@@ -104,13 +98,19 @@ Public Class P7_5_5
         result = new_prnDialog.ShowDialog()
 
         ' Cancelling the dialog prints nothing. Only the chosen printer name is carried over, so
-        ' the margins and landscape set above still apply.
+        ' the margins and landscape set in PrintForm_QueryPageSettings still apply.
         If result = DialogResult.OK Then
             PrintForm.PrinterSettings.PrinterName = new_prnDialog.PrinterSettings.PrinterName
             PrintForm.Print(Me, Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
 
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
 #End Region

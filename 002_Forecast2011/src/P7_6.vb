@@ -89,15 +89,6 @@ Public Class P7_6
     '-------------------Print-------------------------------------------------------
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        ' Margins are in hundredths of an inch, so 20 is 0.2 inch on the left and 40 is 0.4 inch
-        ' at the top.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         ' The print button is hidden so it does not appear in the printed client area. It is shown
         ' again whether or not the dialog is confirmed.
         btnPrint.Visible = False
@@ -106,13 +97,19 @@ Public Class P7_6
         tResult = PrintTelumForm.ShowDialog()
 
         If tResult = System.Windows.Forms.DialogResult.OK Then
-            ' Only the chosen printer name is copied, so the margins and landscape set above are
+            ' Only the chosen printer name is copied, so the margins and landscape set in PrintForm_QueryPageSettings are
             ' kept.
             PrintForm.PrinterSettings.PrinterName = PrintTelumForm.PrinterSettings.PrinterName
             PrintForm.Print(Me, PowerPacks.Printing.PrintForm.PrintOption.ClientAreaOnly)
         End If
         btnPrint.Visible = True
 
+    End Sub
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 is 0.2 inch on the left and 40 is 0.4 inch
+        ' at the top.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
     '-------------------Exit-------------------------------------------------------
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -442,13 +442,6 @@ done:
         'With print form change the setup so that it prints to the port, change the margins
         Dim printDlg As New PrintDialog
 
-        'Adjust margins...
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        ' PrintForm margins are in hundredths of an inch, so the left margin of 20 is 0.2 inch.
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The print button is hidden so it doesn't appear in the printed image. It is shown again
         ' whether or not the dialog was confirmed.
         Me.btnPrint.Visible = False
@@ -465,6 +458,13 @@ done:
         'unhide buttons
         Me.btnPrint.Visible = True
 
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        'Adjust margins...
+        ' PrintForm margins are in hundredths of an inch, so the left margin of 20 is 0.2 inch.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -120,13 +120,6 @@ Public Class P4_24E
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Margins are in hundredths of an inch: 20 is 0.2 inch on the left and 40 is 0.4 inch at
-        ' the top.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The button is hidden so it is left out of the printed image. It is shown again whether
         ' or not the dialog was confirmed.
         btnPrint.Visible = False
@@ -138,12 +131,19 @@ Public Class P4_24E
 
         If DialogResult = Windows.Forms.DialogResult.OK Then
             ' Only the printer name is taken from the dialog. The margins and landscape settings
-            ' above stay in force.
+            ' in PrintForm_QueryPageSettings stay in force.
             PrintForm.PrinterSettings.PrinterName = PrintFormDialog.PrinterSettings.PrinterName
             PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
 
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch: 20 is 0.2 inch on the left and 40 is 0.4 inch at
+        ' the top.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

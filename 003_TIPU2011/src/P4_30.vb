@@ -195,17 +195,6 @@ Public Class P4_30
     'Print the current screen
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        'Set margins for screen shot
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        ' Margins are in hundredths of an inch, so left 20 and top 40 give 0.2 and 0.4 inch, with
-        ' none on the right or bottom.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-
-        'Set the orientation to landscape
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         'Hide the print button
         btnPrint.Visible = False
 
@@ -219,7 +208,7 @@ Public Class P4_30
         'Call printform subroutine to print this form (as an image)
         If result = System.Windows.Forms.DialogResult.OK Then
             ' Only the printer name is taken from the dialog; the margins and landscape setting
-            ' made above are kept.
+            ' made in PrintForm_QueryPageSettings are kept.
             PrintForm.PrinterSettings.PrinterName = pDialog.PrinterSettings.PrinterName
             ' The print button was hidden before the dialog so it does not appear in the printed
             ' image. It is shown again whether the dialog was confirmed or cancelled.
@@ -228,6 +217,15 @@ Public Class P4_30
 
         'Show the print button again
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        'Set margins for screen shot
+        ' Margins are in hundredths of an inch, so left 20 and top 40 give 0.2 and 0.4 inch, with
+        ' none on the right or bottom.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        'Set the orientation to landscape
+        e.PageSettings.Landscape = True
     End Sub
 
     'Exit the application

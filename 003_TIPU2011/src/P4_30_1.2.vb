@@ -170,13 +170,6 @@ Partial Public Class P4_30_1
 	End Sub
 
 	Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-		' Margins are in hundredths of an inch, so 20 is 0.2 inch on the left and 40 is 0.4 inch
-		' at the top.
-		PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-		PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-		PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-		PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-		PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
 
 		' Hide the print button so it does not appear in the printed image. It is shown again
 		' below whether or not the dialog was cancelled.
@@ -191,6 +184,13 @@ Partial Public Class P4_30_1
 			PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
 		End If
 		btnPrint.Visible = True
+	End Sub
+
+	Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+		' Margins are in hundredths of an inch, so 20 is 0.2 inch on the left and 40 is 0.4 inch
+		' at the top.
+		e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+		e.PageSettings.Landscape = True
 	End Sub
 
 	Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

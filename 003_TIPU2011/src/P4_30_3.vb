@@ -138,13 +138,6 @@ Public Class P4_30_3
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        'Set up PageMargins for printing
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         ' The Print button is hidden so it doesn't appear in the printed image of the form. It is
         ' shown again whether the dialog is confirmed or cancelled.
         btnPrint.Visible = False
@@ -155,12 +148,18 @@ Public Class P4_30_3
 
         If nResult = System.Windows.Forms.DialogResult.OK Then
             ' Only the printer name is taken from the dialog. The margins and landscape setting
-            ' made above stay in force.
+            ' made in PrintForm_QueryPageSettings stay in force.
             PrintForm.PrinterSettings.PrinterName = objPrintDialog.PrinterSettings.PrinterName
             PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
 
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        'Set up PageMargins for printing
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -166,15 +166,6 @@ Public Class P4_30_E
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Margins are in hundredths of an inch: 20 gives 0.2 in at the left and 40 gives 0.4 in at
-        ' the top. These changes stay on PrintForm's settings after printing.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-
-        ' Landscape suits the 1014 by 732 client area, which is wider than it is tall.
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
 
         ' The button is hidden before capture so it does not appear on the printout. It is shown
         ' again afterwards whether or not the dialog was cancelled.
@@ -189,6 +180,14 @@ Public Class P4_30_E
             PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch: 20 gives 0.2 in at the left and 40 gives 0.4 in at
+        ' the top.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        ' Landscape suits the 1014 by 732 client area, which is wider than it is tall.
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -36,14 +36,6 @@ Public Class P5_2
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        ' Margins are in hundredths of an inch, so 20 is 0.2 inch on the left and 40 is 0.4 inch
-        ' at the top.
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        ' Landscape suits the 1014 by 732 client area, which is wider than it is tall.
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' Hidden so the button does not appear in the printed image of the form; it is shown again
         ' afterwards whether or not the dialog was confirmed.
         btnPrint.Visible = False
@@ -51,12 +43,20 @@ Public Class P5_2
         Dim result As DialogResult = Myprinter.ShowDialog
         If result = Windows.Forms.DialogResult.OK Then
             ' Only the chosen printer's name is carried over; the margins and orientation set
-            ' above stay in force.
+            ' in PrintForm_QueryPageSettings stay in force.
             Me.PrintForm.PrinterSettings.PrinterName = Myprinter.PrinterSettings.PrinterName
             ' Captures only the client area, leaving out the title bar and border.
             Me.PrintForm.Print(Me, PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        ' Margins are in hundredths of an inch, so 20 is 0.2 inch on the left and 40 is 0.4 inch
+        ' at the top.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        ' Landscape suits the 1014 by 732 client area, which is wider than it is tall.
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -95,25 +95,23 @@ Public Class P5_30_6
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        With PrintForm.PrinterSettings.DefaultPageSettings.Margins
-            .Left = 20   'set left margin to 20/100 of an inch
-            .Right = 0
-            .Top = 40    'set top margin to 40/100 of an inch
-            .Bottom = 0
-        End With
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' Hide the print button so it does not appear on the printed image. It is shown again
         ' whether or not the dialog was confirmed.
         btnPrint.Visible = False
         Dim pd As New PrintDialog
         Dim result As DialogResult = pd.ShowDialog()
         If result = DialogResult.OK Then
-            ' Only the printer name is taken from the dialog. The margins and landscape set above
+            ' Only the printer name is taken from the dialog. The margins and landscape set in PrintForm_QueryPageSettings
             ' are kept.
             PrintForm.PrinterSettings.PrinterName = pd.PrinterSettings.PrinterName
             PrintForm.Print(Me, CType(0, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption))
         End If
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0) 'set left margin to 20/100 and top margin to 40/100 of an inch
+        e.PageSettings.Landscape = True
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

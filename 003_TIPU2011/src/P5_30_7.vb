@@ -162,17 +162,6 @@ Public Class P5_30_7
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        'Printer Settings
-        With Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins
-
-            .Left = 20
-            .Right = 0
-            .Top = 40
-            .Bottom = 0
-        End With
-
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         ' The print button is hidden so it does not appear in the printed image. It is shown again
         ' whether or not the dialog was confirmed.
         btnPrint.Visible = False
@@ -188,6 +177,12 @@ Public Class P5_30_7
 
         btnPrint.Visible = True
 
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        'Printer Settings
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
 

@@ -50,11 +50,6 @@ Public Class P5_32
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        Me.PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
 
         'Prints the current form
         btnPrint.Visible = False
@@ -63,11 +58,16 @@ Public Class P5_32
         DialogResult = printDialog.ShowDialog
         If DialogResult = Windows.Forms.DialogResult.OK Then
             ' Only the chosen printer is taken from the dialog. The margins and landscape setting
-            ' above still apply, and other choices made in the dialog are not used.
+            ' in PrintForm_QueryPageSettings still apply, and other choices made in the dialog are not used.
             Me.PrintForm.PrinterSettings.PrinterName = printDialog.PrinterSettings.PrinterName
             Me.PrintForm.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
         End If
         btnPrint.Visible = True
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        e.PageSettings.Landscape = True
     End Sub
 
     ''' <summary>

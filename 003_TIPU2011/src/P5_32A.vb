@@ -298,12 +298,6 @@ Public Class P5_32A
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        ' The form is wider than it is tall (1014 by 732), so it is printed in landscape.
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
         ' The Print button is hidden so it does not appear on the printed client area. It is shown
         ' again whether or not the dialog is confirmed.
         btnPrint.Visible = False
@@ -316,6 +310,12 @@ Public Class P5_32A
         End If
         btnPrint.Visible = True
 
+    End Sub
+
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        ' The form is wider than it is tall (1014 by 732), so it is printed in landscape.
+        e.PageSettings.Landscape = True
     End Sub
 
     ''' <summary>

@@ -1,6 +1,7 @@
 ' Stand-in for PowerPacks' PrintForm (Microsoft.VisualBasic.PowerPacks.Printing), which is not to be had here.
-' Print draws the form onto one page of a System.Drawing.Printing document, with the margins and orientation of
-' PrinterSettings.DefaultPageSettings, and sends it to the printer that PrinterSettings names.
+' Print draws the form onto one page of a System.Drawing.Printing document and sends it to the printer that
+' PrinterSettings names. The page starts from the printer's own defaults (a fresh copy, as PrinterSettings gives
+' one on each read), and QueryPageSettings, raised before the page, sets the margins and orientation it prints with.
 
 Namespace Microsoft.VisualBasic.PowerPacks.Printing
 
@@ -24,6 +25,8 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
         Public Property PrintAction As PrintAction
         Public Property PrintFileName As String
 
+        Public Event QueryPageSettings As QueryPageSettingsEventHandler
+
         ' The designers set this from resources that hold none; the settings of the default printer then stay.
         Public Property PrinterSettings As PrinterSettings
             Get
@@ -36,9 +39,13 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
 
         Public Sub Print(printForm As Form, Optional printFormOption As PrintOption = PrintOption.ClientAreaOnly)
             Using image = Capture(printForm, printFormOption = PrintOption.FullWindow), document As New PrintDocument
+                ' Mono keeps what was set on DefaultPageSettings; a clone's are the printer's defaults.
+                Dim page As New QueryPageSettingsEventArgs(CType(settings.Clone(), PrinterSettings).DefaultPageSettings)
+                RaiseEvent QueryPageSettings(Me, page)
                 document.DocumentName = DocumentName
                 document.PrinterSettings = settings
-                document.DefaultPageSettings = settings.DefaultPageSettings
+                ' Mono takes the orientation of the whole job from here, not from the document's own QueryPageSettings.
+                document.DefaultPageSettings = page.PageSettings
                 document.PrintController = New StandardPrintController
                 AddHandler document.PrintPage,
                     Sub(sender, e)
