@@ -110,7 +110,7 @@ Public Class P6_51
             ' maximum the interval is 0.
             .ChartAreas(0).AxisY.Interval = est_range / 5
             Dim x As Integer
-            For x = 1 To 801
+            For x = 1 To Val(zone_number)
                 .Series(0).Points.AddXY(temp(x, 0), temp(x, 1))
             Next x
         End With
