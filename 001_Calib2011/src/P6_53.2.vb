@@ -80,7 +80,6 @@ Partial Public Class P6_53
 
     Private Sub P6_53_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
-        P6_42 = Nothing
         Me.Dispose()
 
     End Sub
