@@ -122,7 +122,7 @@ Public Class P6_43
                     k = estatsumm1.Fields("bw_likelihood").Value
                     ' A likelihood of 0.7 or more puts the category in the reliably forecast list;
                     ' anything lower puts it in the other list.
-                    If k >= 0.7 Then
+                    If k >= 0.7F Then
                         equals = equals & Space(5) & employment_category(i)
                     ElseIf k < 0.7 Then
                         notequals = notequals & Space(5) & employment_category(i)
@@ -135,7 +135,7 @@ Public Class P6_43
                     End If
                     estatsumm2.FindFirst("ID = 1")
                     k = estatsumm2.Fields("bw_likelihood").Value
-                    If k >= 0.7 Then
+                    If k >= 0.7F Then
                         equals = equals & Space(5) & employment_category(i)
                     ElseIf k < 0.7 Then
                         notequals = notequals & Space(5) & employment_category(i)
@@ -148,7 +148,7 @@ Public Class P6_43
                     End If
                     estatsumm3.FindFirst("ID = 1")
                     k = estatsumm3.Fields("bw_likelihood").Value
-                    If k >= 0.7 Then
+                    If k >= 0.7F Then
                         equals = equals & Space(5) & employment_category(i)
                     ElseIf k < 0.7 Then
                         notequals = notequals & Space(5) & employment_category(i)
@@ -161,7 +161,7 @@ Public Class P6_43
                     End If
                     estatsumm4.FindFirst("ID = 1")
                     k = estatsumm4.Fields("bw_likelihood").Value
-                    If k >= 0.7 Then
+                    If k >= 0.7F Then
                         equals = equals & Space(5) & employment_category(i)
                     ElseIf k < 0.7 Then
                         notequals = notequals & Space(5) & employment_category(i)
@@ -174,7 +174,7 @@ Public Class P6_43
                     End If
                     estatsumm5.FindFirst("ID = 1")
                     k = estatsumm5.Fields("bw_likelihood").Value
-                    If k >= 0.7 Then
+                    If k >= 0.7F Then
                         equals = equals & Space(5) & employment_category(i)
                     ElseIf k < 0.7 Then
                         notequals = notequals & Space(5) & employment_category(i)
@@ -187,7 +187,7 @@ Public Class P6_43
                     End If
                     estatsumm6.FindFirst("ID = 1")
                     k = estatsumm6.Fields("bw_likelihood").Value
-                    If k >= 0.7 Then
+                    If k >= 0.7F Then
                         equals = equals & Space(5) & employment_category(i)
                     ElseIf k < 0.7 Then
                         notequals = notequals & Space(5) & employment_category(i)
@@ -200,7 +200,7 @@ Public Class P6_43
                     End If
                     estatsumm7.FindFirst("ID = 1")
                     k = estatsumm7.Fields("bw_likelihood").Value
-                    If k >= 0.7 Then
+                    If k >= 0.7F Then
                         equals = equals & Space(5) & employment_category(i)
                     ElseIf k < 0.7 Then
                         notequals = notequals & Space(5) & employment_category(i)
@@ -213,7 +213,7 @@ Public Class P6_43
                     End If
                     estatsumm8.FindFirst("ID = 1")
                     k = estatsumm8.Fields("bw_likelihood").Value
-                    If k >= 0.7 Then
+                    If k >= 0.7F Then
                         equals = equals & Space(5) & employment_category(i)
                     ElseIf k < 0.7 Then
                         notequals = notequals & Space(5) & employment_category(i)

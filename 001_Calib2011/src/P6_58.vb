@@ -184,7 +184,7 @@ Public Class P6_58
                     ' and goes to lblBW2, and anything below goes to lblBW1. For example,
                     ' categories "Low" at 0.65 and "High" at 0.82 give lblBW1 = "  Low" and lblBW2
                     ' = "  High".
-                    If BW_L >= 0.7 Then
+                    If BW_L >= 0.7F Then
                         ' Every name gets two leading spaces, so a non-empty list always starts
                         ' with two spaces and names are separated by two spaces.
                         BWcatMap = BWcatMap & Space(2) & household_Category(i)
@@ -206,7 +206,7 @@ Public Class P6_58
                     'If BW records in the database are >= 0.7 then it pertains to the BW likely category because the likelihood of 
                     'moving is high. Otherwise, the likelihood for a move is low. 
                     BW_L = CSng(hstatsumm2.Fields("bw_likelihood").Value)
-                    If BW_L >= 0.7 Then
+                    If BW_L >= 0.7F Then
                         BWcatMap = BWcatMap & Space(2) & household_Category(i)
                     ElseIf BW_L < 0.7 Then
                         BWcatNotMap = BWcatNotMap & Space(2) & household_Category(i)
@@ -226,7 +226,7 @@ Public Class P6_58
                     'If BW records in the database are >= 0.7 then it pertains to the BW likely category because the likelihood of 
                     'moving is high. Otherwise, the likelihood for a move is low. 
                     BW_L = CSng(hstatsumm3.Fields("bw_likelihood").Value)
-                    If BW_L >= 0.7 Then
+                    If BW_L >= 0.7F Then
                         BWcatMap = BWcatMap & Space(2) & household_Category(i)
                     ElseIf BW_L < 0.7 Then
                         BWcatNotMap = BWcatNotMap & Space(2) & household_Category(i)
@@ -246,7 +246,7 @@ Public Class P6_58
                     'If BW records in the database are >= 0.7 then it pertains to the BW likely category because the likelihood of 
                     'moving is high. Otherwise, the likelihood for a move is low. 
                     BW_L = CSng(hstatsumm4.Fields("bw_likelihood").Value)
-                    If BW_L >= 0.7 Then
+                    If BW_L >= 0.7F Then
                         BWcatMap = BWcatMap & Space(2) & household_Category(i)
                     ElseIf BW_L < 0.7 Then
                         BWcatNotMap = BWcatNotMap & Space(2) & household_Category(i)
@@ -266,7 +266,7 @@ Public Class P6_58
                     'If BW records in the database are >= 0.7 then it pertains to the BW likely category because the likelihood of 
                     'moving is high. Otherwise, the likelihood for a move is low. 
                     BW_L = CSng(hstatsumm5.Fields("bw_likelihood").Value)
-                    If BW_L >= 0.7 Then
+                    If BW_L >= 0.7F Then
                         BWcatMap = BWcatMap & Space(2) & household_Category(i)
                     ElseIf BW_L < 0.7 Then
                         BWcatNotMap = BWcatNotMap & Space(2) & household_Category(i)
@@ -286,7 +286,7 @@ Public Class P6_58
                     'If BW records in the database are >= 0.7 then it pertains to the BW likely category because the likelihood of 
                     'moving is high. Otherwise, the likelihood for a move is low. 
                     BW_L = CSng(hstatsumm6.Fields("bw_likelihood").Value)
-                    If BW_L >= 0.7 Then
+                    If BW_L >= 0.7F Then
                         BWcatMap = BWcatMap & Space(2) & household_Category(i)
                     ElseIf BW_L < 0.7 Then
                         BWcatNotMap = BWcatNotMap & Space(2) & household_Category(i)
@@ -306,7 +306,7 @@ Public Class P6_58
                     'If BW records in the database are >= 0.7 then it pertains to the BW likely category because the likelihood of 
                     'moving is high. Otherwise, the likelihood for a move is low. 
                     BW_L = CSng(hstatsumm7.Fields("bw_likelihood").Value)
-                    If BW_L >= 0.7 Then
+                    If BW_L >= 0.7F Then
                         BWcatMap = BWcatMap & Space(2) & household_Category(i)
                     ElseIf BW_L < 0.7 Then
                         BWcatNotMap = BWcatNotMap & Space(2) & household_Category(i)
@@ -326,7 +326,7 @@ Public Class P6_58
                     'If BW records in the database are >= 0.7 then it pertains to the BW likely category because the likelihood of 
                     'moving is high. Otherwise, the likelihood for a move is low. 
                     BW_L = CSng(hstatsumm8.Fields("bw_likelihood").Value)
-                    If BW_L >= 0.7 Then
+                    If BW_L >= 0.7F Then
                         BWcatMap = BWcatMap & Space(2) & household_Category(i)
                     ElseIf BW_L < 0.7 Then
                         BWcatNotMap = BWcatNotMap & Space(2) & household_Category(i)
