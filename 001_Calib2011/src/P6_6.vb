@@ -303,9 +303,10 @@ Public Class P6_6
         ' ends.
         Process.WaitForExit()
         iExitCode = Process.ExitCode
+        Process.Dispose()
 
         ' Copy the output files from DataConvert process
-        If iExitCode <> 0 OrElse (Dir(app_path + "\TELUM_SYS\CALIB\DATA\CLBEMP.BIN") <> "" AndAlso Dir(app_path + "\TELUM_SYS\CALIB\DATA\CLBDAT.BIN") <> "" AndAlso Dir(app_path + "\TELUM_SYS\CALIB\DATA\CBEMPAL.BIN") <> "" AndAlso Dir(app_path + "\TELUM_SYS\CALIB\DATA\DRMDAT.BIN") <> "" AndAlso Dir(app_path + "\TELUM_SYS\CALIB\DATA\DRMEMP.BIN") <> "" AndAlso Dir(app_path + "\TELUM_SYS\CALIB\DATA\DATACONVERT.OUT") <> "" AndAlso (FileLen(app_path + "\TELUM_SYS\CALIB\DATA\CLBEMP.BIN") = 0 OrElse FileLen(app_path + "\TELUM_SYS\CALIB\DATA\CLBDAT.BIN") = 0 OrElse FileLen(app_path + "\TELUM_SYS\CALIB\DATA\CBEMPAL.BIN") = 0 OrElse FileLen(app_path + "\TELUM_SYS\CALIB\DATA\DRMDAT.BIN") = 0 OrElse FileLen(app_path + "\TELUM_SYS\CALIB\DATA\DRMEMP.BIN") = 0 OrElse FileLen(app_path + "\TELUM_SYS\CALIB\DATA\DATACONVERT.OUT") = 0)) Then
+        If iExitCode <> 0 OrElse Dir(app_path + "\TELUM_SYS\CALIB\DATA\CLBEMP.BIN") = "" OrElse Dir(app_path + "\TELUM_SYS\CALIB\DATA\CLBDAT.BIN") = "" OrElse Dir(app_path + "\TELUM_SYS\CALIB\DATA\CBEMPAL.BIN") = "" OrElse Dir(app_path + "\TELUM_SYS\CALIB\DATA\DRMDAT.BIN") = "" OrElse Dir(app_path + "\TELUM_SYS\CALIB\DATA\DRMEMP.BIN") = "" OrElse Dir(app_path + "\TELUM_SYS\CALIB\DATA\DATACONVERT.OUT") = "" OrElse FileLen(app_path + "\TELUM_SYS\CALIB\DATA\CLBEMP.BIN") = 0 OrElse FileLen(app_path + "\TELUM_SYS\CALIB\DATA\CLBDAT.BIN") = 0 OrElse FileLen(app_path + "\TELUM_SYS\CALIB\DATA\CBEMPAL.BIN") = 0 OrElse FileLen(app_path + "\TELUM_SYS\CALIB\DATA\DRMDAT.BIN") = 0 OrElse FileLen(app_path + "\TELUM_SYS\CALIB\DATA\DRMEMP.BIN") = 0 OrElse FileLen(app_path + "\TELUM_SYS\CALIB\DATA\DATACONVERT.OUT") = 0 Then
             GoTo error_nopermission2
         End If
 
@@ -334,6 +335,7 @@ Public Class P6_6
         '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         Exit Sub
 error_notexist:
+        FileClose(iFileNum_e)
         ' The shared found flag is cleared only by this handler and the next one. The system
         ' failure and bad data handlers leave it unchanged.
         found = False
