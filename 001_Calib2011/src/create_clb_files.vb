@@ -70,6 +70,7 @@ Module create_clb_files
             nFile = FreeFile()
             file_name = "clbh" & CStr(hh_type) & ".out"
             FileOpen(nFile, app_path + "\TELUM_SYS\CALIB\" & file_name, OpenMode.Output)
+            Try
             'print region name and zone number first
             PrintLine(nFile, "Region Name: " + region_name + " ; Number of zones: " + zone_number)
             PrintLine(nFile, "Household Type " & CStr(hh_type) & "- " & household_Category(hh_type))
@@ -149,7 +150,9 @@ Module create_clb_files
 
             PrintLine(nFile, PadRightString(d_lag_term, 8))
             PrintLine(nFile, Space(3) & d_reg_run & Space(3) & d_num_parm_examined)
-            Call FileClose(nFile)
+            Finally
+                Call FileClose(nFile)
+            End Try
         Next hh_type
     End Sub
 
