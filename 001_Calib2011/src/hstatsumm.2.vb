@@ -222,11 +222,11 @@ Partial Module hstatsumm
             ElseIf line_num = 18 Then
                 text_value(55) = VB.Trim(Mid$(lineoftext(line_num), 28, 7))
             ElseIf line_num = 21 Then
-                ' Rows 21 to 29 hold two fields each, starting at columns 18 and 29.
+                ' Rows 21 to 29 hold two fields each, starting at columns 18 (15 on row 21) and 29.
                 For j = 56 To 57
                     length = Len(lineoftext(line_num))
                     If j = 56 Then
-                        text_value(j) = VB.Trim(Mid$(lineoftext(line_num), 18, 14))
+                        text_value(j) = VB.Trim(Mid$(lineoftext(line_num), 15, 14))
                     ElseIf j = 57 Then
                         text_value(j) = VB.Trim(Mid$(lineoftext(line_num), 29, 11))
                     End If
@@ -235,7 +235,7 @@ Partial Module hstatsumm
                 For j = 58 To 59
                     length = Len(lineoftext(line_num))
                     If j = 58 Then
-                        text_value(j) = VB.Trim(Mid$(lineoftext(line_num), 18, 12))
+                        text_value(j) = VB.Trim(Mid$(lineoftext(line_num), 18, 11))
                     ElseIf j = 59 Then
                         text_value(j) = VB.Trim(Mid$(lineoftext(line_num), 29, 11))
                     End If
