@@ -195,7 +195,7 @@ Partial Module hstatsumm
                     length = Len(lineoftext(count))
 
                     If index = 56 Then
-                        text_value(index) = Trim(Mid(lineoftext(count), 18, 14))
+                        text_value(index) = Trim(Mid(lineoftext(count), 15, 14))
                     ElseIf index = 57 Then
                         text_value(index) = Trim(Mid(lineoftext(count), 29, 11))
                     End If
@@ -206,7 +206,7 @@ Partial Module hstatsumm
                     length = Len(lineoftext(count))
 
                     If index = 58 Then
-                        text_value(index) = Trim(Mid(lineoftext(count), 18, 12))
+                        text_value(index) = Trim(Mid(lineoftext(count), 18, 11))
                     ElseIf index = 59 Then
                         text_value(index) = Trim(Mid(lineoftext(count), 29, 11))
                     End If
