@@ -239,7 +239,7 @@ Partial Module hstatsumm
                 For j = 58 To 59
                     length = Len(lineoftext(i))
                     If (j = 58) Then
-                        text_value(j) = Trim(Mid(lineoftext(i), 18, 12))
+                        text_value(j) = Trim(Mid(lineoftext(i), 18, 11))
                     ElseIf (j = 59) Then
                         text_value(j) = Trim(Mid(lineoftext(i), 29, 11))
                     End If
