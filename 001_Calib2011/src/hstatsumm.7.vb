@@ -306,7 +306,7 @@ Partial Module hstatsumm
 
                         Select Case i
                             Case 58
-                                text_value(i) = Trim(Mid$(lineoftext(j), 18, 12))
+                                text_value(i) = Trim(Mid$(lineoftext(j), 18, 11))
                             Case 59
                                 text_value(i) = Trim(Mid$(lineoftext(j), 29, 11))
                             Case Else
