@@ -43,7 +43,7 @@ Partial Module hstatsumm
         Loop
 
         'Closes file
-        FileClose(1)
+        FileClose(file_num)
 
         ' j ends one past the last line read, so rec_num is the line count plus one. A 34-line
         ' file gives 35, so each Case pair covers a file of that line count or one more.
@@ -210,6 +210,7 @@ Partial Module hstatsumm
         Exit Function
 
 ErrHand:
+        If file_num > 0 Then FileClose(file_num)
         MsgBox("TELUM has experienced an error. Please exit and restart Calibration.", MsgBoxStyle.OkOnly, "TELUM")
         load_hstatsumm = False
     End Function
