@@ -153,7 +153,7 @@ ErrorHandler:
 
             ' Index is still the comma's position in M, so Index - 1 is the length of F when F has
             ' no surrounding spaces.
-            W = Mid(F, Index - 5, Index - 1)
+            W = Mid(F, Math.Max(1, Index - 4), Index - 1)
 
             If W = "E-02" Then
                 residential(i, 2) = Val(Trim(Mid(F, 1, Index - 5))) * (0.01)
@@ -208,9 +208,8 @@ ErrorHandler:
             M = Trim(Mid(F, 1, Index - 1))
 
             ' For example, M = "1.5E-03,20" gives Index 8 and W = "E-03", so 1.5 * 0.001 = 0.0015
-            ' is stored. A middle field under four characters makes the start below 1 and raises
-            ' an error.
-            W = Mid(M, Index - 4, Index - 1)
+            ' is stored. A middle field under four characters is read from its first character.
+            W = Mid(M, Math.Max(1, Index - 4), Index - 1)
 
             If W = "E-02" Then
                 commercial(i, 2) = Val(Trim(Mid(M, 1, Index - 5))) * (0.01)
@@ -267,7 +266,7 @@ ErrorHandler:
             M = Trim(Mid(F, 1, Index - 1))
 
 
-            W = Mid(M, Index - 5, Index - 1)
+            W = Mid(M, Math.Max(1, Index - 4), Index - 1)
 
             If W = "E-02" Then
                 industrial(i, 2) = Val(Trim(Mid(M, 1, Index - 5))) * (0.01)
