@@ -40,7 +40,8 @@ Partial Module load_parmfiles
         ' i ends one past the last line read. For example, a 3-line file leaves i = 4, so
         ' numrecords = 3. An empty file gives 0.
         i = i - 1
-        FileClose(1)
+        FileClose(lf)
+        lf = 0
         numrecords = i
 
         'clear temp table from previous records
@@ -282,6 +283,7 @@ Partial Module load_parmfiles
         Return True
 
 errhandler:
+        If lf > 0 Then FileClose(lf)
         MsgBox("TELUM has experienced an error. Please exit and restart Calibration.", , "TELUM")
         Return False
 

@@ -326,6 +326,7 @@ Partial Module load_parmfiles
         Exit Function
 
 error_trap:
+        If file_num > 0 Then FileClose(file_num)
         ' This path is taken for a missing file, a failed read, or any recordset error, and the
         ' caller only sees False. Tables may have been partly changed before the failure, as noted
         ' above.
