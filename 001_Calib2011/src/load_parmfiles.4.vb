@@ -35,7 +35,7 @@ Partial Module load_parmfiles
                 parmline = parmline + 1
             End If
         End While
-        FileClose(1)
+        FileClose(fIn)
         num_dels = parmline
 
         'clear parmsh_temp before adding values from parm file
@@ -482,6 +482,7 @@ Partial Module load_parmfiles
         load_parmsh = True
         Exit Function
 myparm_error:
+        If fIn > 0 Then FileClose(fIn)
         ' Every failure shows the same message and gives no detail about which step failed. The
         ' caller only sees the False return value.
         MsgBox("TELUM has experienced an error. Please exit and restart Calibration.", , "TELUM")
