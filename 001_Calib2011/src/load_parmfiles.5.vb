@@ -50,7 +50,7 @@ Partial Module load_parmfiles
             retstr(linect) = LineInput(inpparfile)
             linect = linect + 1
         Loop
-        FileClose(1)
+        FileClose(inpparfile)
         max_linect = linect
         ' The temp table is emptied first so that, after the AddNew below, it holds exactly one
         ' record. The copy loops rely on that single record.
@@ -183,9 +183,9 @@ Partial Module load_parmfiles
                 For numparms = 29 To 30
                     endptr = Len(retstr(linect))
                     If numparms = 29 Then
-                        ' Here the first field is 12 characters wide, characters 18 to 29.
-                        ' Character 29 is therefore read into both pvalue 29 and pvalue 30.
-                        pvalue(numparms) = Trim(Mid(retstr(linect), 18, 12))
+                        ' Here the first field is 11 characters wide, characters 18 to 28.
+                        ' Character 29 is therefore read only into pvalue 30.
+                        pvalue(numparms) = Trim(Mid(retstr(linect), 18, 11))
                     ElseIf numparms = 30 Then
                         pvalue(numparms) = Trim(Mid(retstr(linect), 29, 11))
                     End If
@@ -721,6 +721,7 @@ Partial Module load_parmfiles
 ' Reached from any failing statement after On Error. Work done before the failure, such as deleted
 ' records, is not undone.
 errhand:
+        If inpparfile > 0 Then FileClose(inpparfile)
         MsgBox("TELUM has experienced an error. Please exit and restart Calibration.", , "TELUM")
         Return False
     End Function
