@@ -138,7 +138,7 @@ ErrorHandler:
 
         ' Row i comes from line i. The loop stops at the first empty line, so rows past it keep
         ' their earlier values.
-        For i = 1 To e
+        For i = 1 To e - 1
             Length = Len(X(i))
             If Length = 0 Then Exit Sub
             ' Each line holds a zone, a middle value and a third value, separated by commas. A
@@ -197,7 +197,7 @@ ErrorHandler:
 
         FileClose(ff)
 
-        For i = 1 To e
+        For i = 1 To e - 1
             Length = Len(X(i))
             If Length = 0 Then Exit Sub
             Index = InStr(X(i), ",")
@@ -255,7 +255,7 @@ ErrorHandler:
 
         FileClose(ff)
 
-        For i = 1 To e
+        For i = 1 To e - 1
             Length = Len(X(i))
             If Length = 0 Then Exit Sub
             Index = InStr(X(i), ",")

@@ -51,7 +51,7 @@ Partial Module load_parmfiles
             linect = linect + 1
         Loop
         FileClose(inpparfile)
-        max_linect = linect
+        max_linect = linect - 1
         ' The temp table is emptied first so that, after the AddNew below, it holds exactly one
         ' record. The copy loops rely on that single record.
         If estatsumm_temp.RecordCount > 0 Then

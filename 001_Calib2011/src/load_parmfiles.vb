@@ -31,9 +31,9 @@ Partial Module load_parmfiles
             temp_array(last_line) = LineInput(file_num)
             last_line = last_line + 1
         End While
-        FileClose(1)
-        ' last_line ends one past the last line read, so slot total_temp was never filled.
-        total_temp = last_line
+        FileClose(file_num)
+        ' last_line ends one past the last line read, so total_temp is the last slot filled.
+        total_temp = last_line - 1
         If emprese_temp.RecordCount = 0 Then
             z = 0
         ElseIf emprese_temp.RecordCount > 0 Then
@@ -273,6 +273,7 @@ Partial Module load_parmfiles
 ' Any runtime error lands here, including a missing file or a failed field assignment. Nothing is
 ' rolled back, so emprese_temp and the target table may be left partly rewritten.
 errorhandler:
+        If file_num > 0 Then FileClose(file_num)
         MsgBox("TELUM has experienced an error. Please exit and restart Calibration.", MsgBoxStyle.OkOnly, "TELUM")
 
         Return False
