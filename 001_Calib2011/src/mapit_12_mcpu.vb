@@ -38,16 +38,6 @@ Public Class mapit_12_mcpu
     End Sub
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
-        'PRINT PREFERENCES
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 20
-        ' Margins are in hundredths of an inch, so left 20 is 0.2 in and top 40 is 0.4 in. Right
-        ' and bottom are zero.
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 40
-        PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
-        ' Landscape suits the 1014 x 732 client area, which is wider than it is tall.
-        PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-
         ' Hidden so the print button does not appear in the printed image. It is shown again after
         ' printing, or after the dialog is cancelled.
         btnPrint.Visible = False
@@ -56,14 +46,22 @@ Public Class mapit_12_mcpu
         Dim result As DialogResult = prntDlg.ShowDialog()
 
         If result = DialogResult.OK Then
-            ' Only the printer name is taken from the dialog. Margins and orientation stay as set
-            ' above.
+            ' Only the printer name is taken from the dialog. Margins and orientation are applied
+            ' to each page in PrintForm_QueryPageSettings.
             PrintForm.PrinterSettings.PrinterName = prntDlg.PrinterSettings.PrinterName
             ' ClientAreaOnly leaves out the title bar and border.
             PrintForm.Print(Me, PowerPacks.Printing.PrintForm.PrintOption.ClientAreaOnly)
         End If
 
         btnPrint.Visible = True
+    End Sub
+    Private Sub PrintForm_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintForm.QueryPageSettings
+        'PRINT PREFERENCES
+        ' Margins are in hundredths of an inch, so left 20 is 0.2 in and top 40 is 0.4 in. Right
+        ' and bottom are zero.
+        e.PageSettings.Margins = New System.Drawing.Printing.Margins(20, 0, 40, 0)
+        ' Landscape suits the 1014 x 732 client area, which is wider than it is tall.
+        e.PageSettings.Landscape = True
     End Sub
     ''' <summary>
     ''' Escape also lands here, because btnExit is the form's CancelButton.
