@@ -50,8 +50,7 @@ Public Class mapit_13
         ' Errors raised by the three lines above are not routed to L0.
         On Error GoTo L0
 
-        ' The error path below restores the window but leaves these buttons disabled;
-        ' AppRemovedResetUI re-enables them.
+        ' AppRemovedResetUI re-enables these buttons, on the error path below too.
         Me.cmdMapIt.Enabled = False
         Me.btnExit.Enabled = False
         Me.btnPrint.Enabled = False
@@ -65,11 +64,12 @@ Public Class mapit_13
 
         Exit Sub
 L0:
-        ' Error 514 skips the message, but the window is still restored.
+        ' Error 514 skips the message, but the screen is still reset.
         If Err.Number <> 514 Then
             strTmp = "Check Zones Click: Error " & Str$(Err.Number) & " - " & Err.Description
             MsgBox(strTmp, , "Error")
         End If
+        AppRemovedResetUI(Nothing)
         Me.WindowState = FormWindowState.Normal
         Me.Cursor = Cursors.Default
 

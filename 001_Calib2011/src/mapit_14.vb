@@ -68,8 +68,8 @@ Public Class mapit_14
         Exit Sub
 
 L0:
-        ' In both branches the window is restored and the cursor reset below, but the buttons
-        ' disabled above are left as they are.
+        ' In both branches the Loading window, the buttons and the window state are reset and the
+        ' cursor reset below.
         If Err.Number = 514 Then
             'Error 514 is ignored.
         Else
@@ -78,6 +78,7 @@ L0:
             MsgBox(message, vbOKOnly + vbCritical, "Error")
         End If
 
+        AppRemovedResetUI(Nothing)
         Me.WindowState = FormWindowState.Normal
         Cursor = Cursors.Default
 
