@@ -600,12 +600,12 @@ For i = 1 To j
             q_mark = 1
             temp_line = formatted_line(10)
             ' Splits a comma list into slots 1 to 8. Slots 1 to 7 take the text before each comma,
-            ' and slot 8 takes whatever is left. With fewer than eight items, the last item still
-            ' lands in slot 8. For example, "A,B,C" gives 1 = "A", 2 = "B" and 8 = "C", and slots
-            ' 3 to 7 keep their earlier values. With more than eight items, slot 8 holds the rest,
+            ' and slot 8 takes whatever is left. With fewer than eight items, the last item lands
+            ' in its own slot. For example, "A,B,C" gives 1 = "A", 2 = "B" and 3 = "C", and slots
+            ' 4 to 8 keep their earlier values. With more than eight items, slot 8 holds the rest,
             ' commas included.
             For addr = 1 To 8
-                If addr = 8 Then
+                If addr = 8 Or InStr(temp_line, ",") = 0 Then
                     lin_len = Len(temp_line)
                     If lin_len = 0 Then
 
@@ -639,7 +639,7 @@ For i = 1 To j
             temp_line = formatted_line(14)
             ' Same list parsing as the employment categories, into household_Category.
             For addr = 1 To 8
-                If addr = 8 Then
+                If addr = 8 Or InStr(temp_line, ",") = 0 Then
                     lin_len = Len(temp_line)
                     If lin_len = 0 Then
 
@@ -664,7 +664,7 @@ For i = 1 To j
             temp_line = formatted_line(16)
             ' Same list parsing as the employment categories, into land_use_type.
             For addr = 1 To 8
-                If addr = 8 Then
+                If addr = 8 Or InStr(temp_line, ",") = 0 Then
                     lin_len = Len(temp_line)
                     If lin_len = 0 Then
 
@@ -746,7 +746,7 @@ FileClose(cur)
 ' CStr(True) stores the text "True". It is set after FileOpen, so a missing file leaves
 ' yn_imped_data unchanged too.
 yn_imped_data = CStr(True)
-For i = 2 To j
+For i = 1 To j
     lin_len = Len(line(i))
     q_mark = InStr(line(i), ":")
     formatted_line(i) = Trim(Mid(line(i), q_mark + 1, lin_len))
@@ -772,7 +772,7 @@ For i = 1 To j
             ' Same list parsing as read_settings, but into 16 slots, 0 to 15. Slots 0 to 14 take
             ' the text before each comma and slot 15 takes the rest.
             For addr = 0 To 15
-                If addr = 15 Then
+                If addr = 15 Or InStr(temp_line, ",") = 0 Then
                     lin_len = Len(temp_line)
                     If lin_len = 0 Then
                     Else
@@ -792,7 +792,7 @@ For i = 1 To j
             q_mark = 1
             temp_line = formatted_line(i)
             For addr = 0 To 15
-                If addr = 15 Then
+                If addr = 15 Or InStr(temp_line, ",") = 0 Then
                     lin_len = Len(temp_line)
                     If lin_len = 0 Then
                     Else

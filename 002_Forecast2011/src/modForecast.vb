@@ -817,9 +817,9 @@ ErrorHandler:
                         ' before the next comma, and slot 8 takes whatever is left.
                         ' create_settings always writes seven commas, so "A,B,C,,,,," fills slots
                         ' 1 to 3, sets 4 to 7 to empty and leaves 8 unchanged. "A,B,C" with no
-                        ' trailing commas puts C into slot 8 rather than slot 3.
+                        ' trailing commas puts C into slot 3 and leaves 4 to 8 unchanged.
                         For k = 1 To 8
-                            If k = 8 Then
+                            If k = 8 Or InStr(empList, ",") = 0 Then
                                 charCount = CShort(Len(empList))
                                 If charCount <> 0 Then
                                     employment_category(k) = Trim(Mid(empList, pos, charCount))
@@ -843,7 +843,7 @@ ErrorHandler:
                         pos = 1
                         hhList = values(14)
                         For k = 1 To 8
-                            If k = 8 Then
+                            If k = 8 Or InStr(hhList, ",") = 0 Then
                                 charCount = CShort(Len(hhList))
                                 If charCount <> 0 Then
                                     household_Category(k) = Trim(Mid(hhList, pos, charCount))
@@ -863,7 +863,7 @@ ErrorHandler:
                         pos = 1
                         luList = values(16)
                         For k = 1 To 8
-                            If k = 8 Then
+                            If k = 8 Or InStr(luList, ",") = 0 Then
                                 charCount = CShort(Len(luList))
                                 If charCount <> 0 Then
                                     land_use_type(k) = Trim(Mid(luList, pos, charCount))
@@ -982,7 +982,7 @@ ErrorHandler:
                         ' Sixteen comma-separated values fill indices 0 to 15. The last slot takes
                         ' the text after the fifteenth comma.
                         For k = 0 To 15
-                            If k = 15 Then
+                            If k = 15 Or InStr(impedList, ",") = 0 Then
                                 charCount = CShort(Len(impedList))
                                 If charCount <> 0 Then
                                     top4x4_imped(k) = Trim(Mid(impedList, pos, charCount))
@@ -1000,7 +1000,7 @@ ErrorHandler:
                         pos = 1
                         impedList = values(j)
                         For k = 0 To 15
-                            If k = 15 Then
+                            If k = 15 Or InStr(impedList, ",") = 0 Then
                                 charCount = CShort(Len(impedList))
                                 If charCount <> 0 Then
                                     bottom4x4_imped(k) = Trim(Mid(impedList, pos, charCount))

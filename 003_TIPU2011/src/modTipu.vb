@@ -385,11 +385,11 @@ Module ModTipu
                         mystr2 = vals2(j)
                         k = 0
                         Do While k <= 15
-                            If k <> 15 Then
+                            If k <> 15 And InStr(mystr2, ",") <> 0 Then
                                 ' The first 15 values are cut at each comma, and the 16th takes
                                 ' whatever remains. For "1,2,...,16", entry 0 is "1" and entry 15
-                                ' is "16". With fewer commas, the later entries keep their
-                                ' previous values.
+                                ' is "16". With fewer commas, the last value fills the entry after
+                                ' them and the later entries keep their previous values.
                                 length = InStr(mystr2, ",")
                                 If length <> 0 Then
                                     top4x4_imped(k) = Trim(Mid(mystr2, pos, length - 1))
@@ -410,7 +410,7 @@ Module ModTipu
                         mystr2 = vals2(j)
                         k = 0
                         Do While k <= 15
-                            If k <> 15 Then
+                            If k <> 15 And InStr(mystr2, ",") <> 0 Then
                                 length = InStr(mystr2, ",")
                                 If length <> 0 Then
                                     bottom4x4_imped(k) = Trim(Mid(mystr2, pos, length - 1))
