@@ -69,7 +69,7 @@ Module ConvertPrnFilesAndDBs
                 Next
             Case Else
                 MsgBox("Error in Convert Telum Files to CSV: Unknown spart " & sPart & ".")
-                cmdConvertTelumFilesToCSV = False
+                Return False
 
         End Select 'sPart
 
@@ -96,6 +96,8 @@ ERROR_HANDLER:
 
         baseFilename = Trim(baseFilename)
         inputFileExtension = Trim(inputFileExtension)
+        Dim inputFile_FileNumber As Integer
+        Dim outputFile_FileNumber As Integer
         ' The text is converted only when the CSV is missing or older than the source, so
         ' unchanged files are not rewritten.
         Dim fileUpToDate As String = fileOutOfDate(baseFilename, inputFileExtension)
@@ -109,13 +111,11 @@ ERROR_HANDLER:
             Case "CSV out of date"
                 'Convert the prn filename to a csv filename
                 Dim inputFilename As String = baseFilename & "." & inputFileExtension
-                Dim inputFile_FileNumber As Integer
                 ' FreeFile is called after the input is opened so the output gets a different file
                 ' number.
                 inputFile_FileNumber = FreeFile()
                 FileOpen(inputFile_FileNumber, inputFilename, OpenMode.Input)
                 Dim outputFilename As String = baseFilename & ".csv"
-                Dim outputFile_FileNumber As Integer
                 outputFile_FileNumber = FreeFile()
                 FileOpen(outputFile_FileNumber, outputFilename, OpenMode.Output)
                 Dim f As Boolean
@@ -187,6 +187,8 @@ ERROR_HANDLER:
         End Select
 
 ERROR_HANDLER:
+        If outputFile_FileNumber <> 0 Then FileClose(outputFile_FileNumber)
+        If inputFile_FileNumber <> 0 Then FileClose(inputFile_FileNumber)
         If Err.Number <> 514 Then
             Dim s As String
             s = "Convert File To CSV: Error " & Str(Err.Number) & " - " & Err.Description
@@ -206,6 +208,8 @@ ERROR_HANDLER:
 
         baseFilename = Trim(baseFilename)
         inputFileExtension = Trim(inputFileExtension)
+        Dim inputFile_FileNumber As Integer
+        Dim outputFile_FileNumber As Integer
 
         Dim fileUpToDate As String = fileOutOfDate(baseFilename, inputFileExtension)
 
@@ -218,11 +222,9 @@ ERROR_HANDLER:
             Case "CSV out of date"
                 'Convert the prn filename to a csv filename
                 Dim inputFilename As String = baseFilename & "." & inputFileExtension
-                Dim inputFile_FileNumber As Integer
                 inputFile_FileNumber = FreeFile()
                 FileOpen(inputFile_FileNumber, inputFilename, OpenMode.Input)
                 Dim outputFilename As String = baseFilename & ".csv"
-                Dim outputFile_FileNumber As Integer
                 outputFile_FileNumber = FreeFile()
                 FileOpen(outputFile_FileNumber, outputFilename, OpenMode.Output)
                 Dim f As Boolean
@@ -287,6 +289,8 @@ ERROR_HANDLER:
         End Select
 
 ERROR_HANDLER:
+        If outputFile_FileNumber <> 0 Then FileClose(outputFile_FileNumber)
+        If inputFile_FileNumber <> 0 Then FileClose(inputFile_FileNumber)
         If Err.Number <> 514 Then
             Dim s As String
             s = "Convert Residual File To CSV: Error " & Str(Err.Number) & " - " & Err.Description
@@ -359,7 +363,7 @@ ERROR_HANDLER:
 
     ''' <summary>
     ''' Writes into TELUM2011.gdb under TELUM_SYS. Errors from either tool are shown from the
-    ''' geoprocessor messages and are not passed on, so the caller cannot detect them.
+    ''' geoprocessor messages, the CSV is removed and the error is passed on to the caller.
     ''' </summary>
     Private Sub ConvertCSVToGDB(ByVal objInput As Object, ByVal strOutputTable As String)
         Dim msgs As Object
@@ -375,6 +379,8 @@ ERROR_HANDLER:
                 gp.Execute(DelOut, Nothing)
             Catch ex As Exception
                 MessageBox.Show(gp.GetMessages(Nothing))
+                File.Delete(CStr(objInput))
+                Throw
             End Try
         End If
 
@@ -388,6 +394,8 @@ ERROR_HANDLER:
             gp.Execute(TableToTable, Nothing)
         Catch ex As Exception
             MessageBox.Show(gp.GetMessages(Nothing))
+            File.Delete(CStr(objInput))
+            Throw
         End Try
     End Sub
 
