@@ -14,7 +14,7 @@ Module LoadDBs
     Function ReadDBs() As Boolean
         On Error GoTo PROC_ERR
 
-        Dim ret As Boolean = False
+        Dim ret As Boolean = True
         Dim iPol As Short
         Dim PolicyName As String   'table name in db0 database
 
@@ -38,7 +38,7 @@ Module LoadDBs
             End If
         Next iPol
 
-        Return True
+        Return ret
 
 PROC_ERR:
         ' The table readers raise error 514 after showing their own message, so it is not reported
