@@ -69,6 +69,7 @@ Module LoadGISFiles
                 ' read.
                 var_name = GetFieldName(str_EMP_HH_LU_Type, var_value, mCurrentDataYear, "BL")
                 If var_name = "" Then
+                    FileClose(hFile)
                     Return False
                 Else
                     ' The zone must be numeric and fit in a Short.
@@ -76,7 +77,10 @@ Module LoadGISFiles
                     iColumn = Array.IndexOf(astrHeader, astrCats(iCat))
                     If iColumn < 1 Then iColumn = iCat + 1
                     dblValue = CDbl(astrSplit(iColumn))
-                    If Not (AddVariableToContainer(intZone, var_name, dblValue)) Then Return False
+                    If Not (AddVariableToContainer(intZone, var_name, dblValue)) Then
+                        FileClose(hFile)
+                        Return False
+                    End If
                 End If
 
             Next iCat
@@ -88,6 +92,7 @@ Module LoadGISFiles
 PROC_ERR:
         Dim mymessage As String = "ReadGIS_File: Error " & Str$(Err.Number) & " - " & Err.Description
         MsgBox(mymessage, vbOKOnly, "Error")
+        If hFile <> 0 Then FileClose(hFile)
         Return False
     End Function
 End Module
