@@ -64,8 +64,8 @@ PROC_ERR:
         DB = DBDE.OpenDatabase(app_path & "\TELUM_SYS\" & strPolicy & "_FORCST_OUT.mdb")
         aYears = mPolicyYears.Item(strPolicy)
         For i = 1 To UBound(aYears)
-            If Not ReadTable(DB, "EMP", aYears(i), strPolicy) Then Return False
-            If Not ReadTable(DB, "HH", aYears(i), strPolicy) Then Return False
+            If Not ReadTable(DB, "EMP", aYears(i), strPolicy) Then DB.Close() : Return False
+            If Not ReadTable(DB, "HH", aYears(i), strPolicy) Then DB.Close() : Return False
         Next i
         DB.Close()
 
@@ -77,6 +77,7 @@ PROC_ERR:
             Dim mymessage As String = "Load DB: Error " & Str$(Err.Number) & " - " & Err.Description
             MsgBox(mymessage, vbOKOnly, "Error")
         End If
+        If DB IsNot Nothing Then DB.Close()
         Return False
     End Function
 

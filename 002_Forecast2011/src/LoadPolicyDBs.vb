@@ -103,6 +103,7 @@ Module LoadPolicyDBs
                     End If
 
                     PolicyDB.Close()
+                    PolicyDB = Nothing
                 End If
             End If
             Policies.MoveNext()
@@ -118,6 +119,10 @@ PROC_ERR:
             Dim mymessage As String = "Load Policies From DB: Error " & Str$(Err.Number) & " - " & Err.Description
             MsgBox(mymessage, vbOKOnly, "Error")
         End If
+        If PolicyDB IsNot Nothing Then PolicyDB.Close()
+        If Policies IsNot Nothing Then Policies.Close()
+        If AllYears IsNot Nothing Then AllYears.Close()
+        If InputDB IsNot Nothing Then InputDB.Close()
         Return False
     End Function
 
@@ -204,10 +209,10 @@ PROC_ERR:
                         dblCell = CDbl(rsEMP_HH.Fields(strCategory).Value)
                         strFieldName = GetFieldName("Employment", strCategory, intForecastYear, strPolicy)
                         If strFieldName = "" Then                             ' if fieldname not found
-                            Return False
+                            rsEMP_HH.Close() : Return False
                         End If
                         If Not AddVariableToContainer(iZone, strFieldName, dblCell) Then
-                            Return False
+                            rsEMP_HH.Close() : Return False
                         End If
                     Next iCategory
                 Case "HH"
@@ -216,10 +221,10 @@ PROC_ERR:
                         dblCell = CDbl(rsEMP_HH.Fields(strCategory).Value)
                         strFieldName = GetFieldName("Households", strCategory, intForecastYear, strPolicy)
                         If strFieldName = "" Then                             ' if fieldname not found
-                            Return False
+                            rsEMP_HH.Close() : Return False
                         End If
                         If Not AddVariableToContainer(iZone, strFieldName, dblCell) Then
-                            Return False
+                            rsEMP_HH.Close() : Return False
                         End If
                     Next iCategory
                     '  handle special case of usable land
@@ -228,24 +233,26 @@ PROC_ERR:
                     ' so forecast land use is loaded only with households.
                     strFieldName = GetFieldName("Land Use", "Usable", intForecastYear, strPolicy)
                     If strFieldName = "" Then
-                        Return False 'if fieldname not found
+                        rsEMP_HH.Close() : Return False 'if fieldname not found
                     End If
                     If Not AddVariableToContainer(iZone, strFieldName, dblCell) Then
-                        Return False
+                        rsEMP_HH.Close() : Return False
                     End If
                 Case Else
                     MsgBox("Error in Read Table: Unknown EMP/HH Type : " & str_EMP_HH_Type & ".")
-                    Return False
+                    rsEMP_HH.Close() : Return False
             End Select
 
             rsEMP_HH.MoveNext()
         End While
 
+        rsEMP_HH.Close()
         Return True
 
 PROC_ERR:
         Dim mymessage As String = "ReadTable: Error " & Str$(Err.Number) & " - " & Err.Description
         MsgBox(mymessage, vbOKOnly, "Error")
+        If rsEMP_HH IsNot Nothing Then rsEMP_HH.Close()
         Err.Raise(514)
 
     End Function
