@@ -124,9 +124,9 @@ ErrorHandler:
             ReDim Preserve arrCategories(categoryCount - 1)
             ParseCategoriesLine = VB6.CopyArray(arrCategories)
         Else
-            ' With a count of 0 or 1 this returns the first code as a single String rather than an
-            ' array.
-            ParseCategoriesLine = arrCategories(0)
+            ' With a count of 0 or 1 this returns an array holding only the first code.
+            ReDim Preserve arrCategories(0)
+            ParseCategoriesLine = VB6.CopyArray(arrCategories)
         End If
 
         Exit Function
@@ -156,6 +156,7 @@ ErrorHandler:
             MessageBox.Show("Error in Read Settings File: " & settingsFileName & " does not exist.", strAppTitle, MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Return False
         End If
+        On Error GoTo ErrorHandler
         hReadFile = New StreamReader(settingsFileName)
         While Not hReadFile.EndOfStream
             If bFirstLine Then
@@ -198,6 +199,7 @@ ErrorHandler:
                                 j = j + 1
                             Case Else
                                 MessageBox.Show("Error in Read Settings File: Too many items in first line of settings.txt.", strAppTitle, MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                                hReadFile.Close()
                                 Return False
                         End Select
                     End If
@@ -212,6 +214,7 @@ ErrorHandler:
                     ' ":" is rejected.
                     If UBound(arrLine) <> 1 Then
                         MessageBox.Show("Error in Read Settings File: Error reading from settings.txt. Read line: " & sReadLine & ".", strAppTitle, MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                        hReadFile.Close()
                         Return False
                     End If
                     sKey = arrLine(0)
@@ -226,8 +229,6 @@ ErrorHandler:
         End While
 
         hReadFile.Close()
-        ' The handler is set only after the loop, so an error while reading the file reaches the
-        ' caller's handler.
         On Error GoTo ErrorHandler
         ReadSettingsFile = True
         Exit Function
@@ -235,6 +236,7 @@ ErrorHandler:
 ErrorHandler:
         msg = "Read Settings File: Error #" & Str(Err.Number) & " - " & Err.Description & vbNewLine & "Map It is shutting down."
         MsgBox(msg, MsgBoxStyle.OkOnly, "Error")
+        If hReadFile IsNot Nothing Then hReadFile.Close()
         ReadSettingsFile = False
 
     End Function

@@ -90,7 +90,7 @@ Partial Public Class MAPIT_7_1
         Else
             lineNumber = 1
             ' This must come after LoadSettingsVars, because hSettingsFile is filled there.
-            mCurrentDataYear = LoadSettingsFile.ParseCategoriesLine(strCurrentDataYear, lineNumber)
+            mCurrentDataYear = LoadSettingsFile.ParseCategoriesLine(strCurrentDataYear, lineNumber)(0)
         End If
 
         'Load the following db tables into a collection of variables before policy zones & change parcels are made.
