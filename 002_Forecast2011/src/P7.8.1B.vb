@@ -62,11 +62,16 @@ Public Class P7_8_1B
 
         'Check runtype name doesn't already exist in database
         For iRecord = 1 To 100
-            If run_type(iRecord) = txtLabel.Text Then
+            If String.Equals(run_type(iRecord), txtLabel.Text, StringComparison.OrdinalIgnoreCase) Then
                 MsgBox("You have already used this name for another forecast run. Please rename your forecast run.", , "TELUM")
                 Me.btnNext.Enabled = (False)
                 Exit Sub
             End If
+        Next
+
+        ' A zero-length source file stops this step before the runtype table is changed.
+        For Each srcFile As String In New String() {app_path & "\TELUM_SYS\CALIB\DATA\DRMEMP.BIN", app_path & "\TELUM_SYS\CALIB\DATA\DRMDAT.BIN", app_path & "\TELUM_SYS\FORECASTING\ATRMOD\DKFAC.BIN", app_path & "\TELUM_SYS\FORECASTING\ATRMOD\EKFAC.BIN"}
+            If Dir(srcFile) <> "" AndAlso FileLen(srcFile) = 0 Then GoTo label_p7_8_1b
         Next
 
         ' For a DAO dynaset, RecordCount is exact only after MoveLast. MoveFirst raises an error
@@ -116,9 +121,12 @@ Public Class P7_8_1B
         ' Access is started late-bound, so it must be installed. A failure here leaves the runtype
         ' rows already written.
         a_access = CreateObject("Access.Application")
-        a_access.OpenCurrentDatabase(FilePath:=app_path & "\TELUM_SYS\BL_FORCST_IN2.mdb")
-        a_access.RefreshDatabaseWindow()
-        a_access.Quit()
+        Try
+            a_access.OpenCurrentDatabase(FilePath:=app_path & "\TELUM_SYS\BL_FORCST_IN2.mdb")
+            a_access.RefreshDatabaseWindow()
+        Finally
+            a_access.Quit()
+        End Try
         ' The new run is taken to be the last row read back, so its name and years come from slot
         ' tot_num_runs. If the dynaset returned the new row anywhere else, the files below would
         ' be named after another run.
@@ -128,8 +136,8 @@ Public Class P7_8_1B
         Dim numberoffiles As Integer
         Dim i As Integer
 
-        ' A missing source file is skipped silently. A zero-length one jumps to the error message,
-        ' leaving the database rows and any files already copied in place.
+        ' A missing source file is skipped silently. A zero-length one is caught before the
+        ' runtype table is changed; one found here jumps to the error message.
         If Dir(app_path & "\TELUM_SYS\CALIB\DATA\DRMEMP.BIN") <> "" Then
             If FileLen(app_path & "\TELUM_SYS\CALIB\DATA\DRMEMP.BIN") = 0 Then
                 GoTo label_p7_8_1b
@@ -305,6 +313,11 @@ label_p7_8_1b:
         Help.ShowHelp(Me, "TelumHelp.chm", HelpNavigator.AssociateIndex)
     End Sub
 
+    Private Sub txtLabel_TextChanged(ByVal sender As Object, _
+                                     ByVal e As System.EventArgs) Handles txtLabel.TextChanged
+        btnNext.Enabled = True
+    End Sub
+
     Private Sub txtLabel_KeyPress(ByVal sender As Object, _
                                   ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLabel.KeyPress
         ' A rejected key is replaced with Chr(0) and marked handled, so the box never receives it.
@@ -315,7 +328,7 @@ label_p7_8_1b:
             Case "\", _
                  "?", "<", ">", ".", ",", "+", "=", "~", "`", _
                  "[", "]", "{", "}", "|", ";", ":", "'", "!", _
-                 "@", "#", "$", "%", "^", "'&", "(", "*&", ")", _
+                 "@", "#", "$", "%", "^", "&", "(", "*", ")", _
                  "'&"
 
                 MsgBox("This character is not valid in the forecast name. Please enter another character", , "TELUM")
