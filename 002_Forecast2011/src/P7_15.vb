@@ -39,9 +39,8 @@ Public Class P7_15
         Next i
 
         If IsNumeric(txtFileNum.Text) Then
-            ' Only the upper bound is checked. A count of zero or less skips the year loop and
-            ' opens P7_16 directly.
-            If Val(txtFileNum.Text) > 6 Then
+            ' The count must lie between 1 and 6.
+            If Val(txtFileNum.Text) > 6 Or Val(txtFileNum.Text) < 1 Then
                 MsgBox("Please enter a valid number of new forecast time periods. This must be 6 or fewer periods.", vbOKOnly, "TELUM")
                 txtFileNum.Focus()
                 txtFileNum.SelectAll()
@@ -65,7 +64,7 @@ Public Class P7_15
                 txtImpFiles(i).SelectAll()
                 Exit Sub
             End If
-            ' A non-numeric year gets no message. Its slot stays at zero and the loop moves on.
+            ' A non-numeric year gets a message and focus returns to its box.
             If IsNumeric(txtImpFiles(i).Text) Then
                 ' Each year must differ from curr_year by a multiple of 5. With curr_year 2010,
                 ' 2025 gives 15 Mod 5 = 0 and is kept, while 2023 gives 3 and goes to the
@@ -80,6 +79,11 @@ Public Class P7_15
                     ' with i - 1.
                     new_array_Forecast_Years(iFcst_run, i + 1) = txtImpFiles(i).Text
                 End If
+            Else
+                MsgBox("Please enter valid years based on number of new forecast time periods.", vbOKOnly, "TELUM")
+                txtImpFiles(i).Focus()
+                txtImpFiles(i).SelectAll()
+                Exit Sub
             End If
         Next i
 
