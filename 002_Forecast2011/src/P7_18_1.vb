@@ -38,6 +38,7 @@ Public Class P7_18_1
         ElseIf radNo.Checked = True Then
             P7_17_2.Show()
             yn_TIPU_input = 1
+            Me.Close()
         End If
 
     End Sub
