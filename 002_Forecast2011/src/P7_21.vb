@@ -75,9 +75,9 @@ Public Class P7_21
 
         tofile = app_path & "\DATA\IMPD" & Mid(new_array_Forecast_Years(iFcst_run, loop_num), 3, 2) & ".TXT"
         fromfile = app_path & "\DATA\IMPD.TXT"
-        ' The existing IMPD.TXT is deleted before the copy. If the year file is missing, IMPD.TXT
-        ' has already been removed when FileCopy fails.
-        If Dir(fromfile) <> "" Then '//  If file exists
+        ' The existing IMPD.TXT is deleted before the copy only when the year file exists, so a
+        ' missing year file leaves IMPD.TXT in place when FileCopy fails.
+        If Dir(fromfile) <> "" AndAlso Dir(tofile) <> "" Then '//  If both files exist
             Kill(fromfile)          '//  Delete file
         End If
         FileCopy(tofile, fromfile)  '//  Copy file
@@ -90,13 +90,13 @@ Public Class P7_21
 L1:
         'Display error message
         found = False
-        MsgBox("Error! I'm Sorry, but TIPU II is unable to locate your" & new_array_Forecast_Years(iFcst_run, loop_num) & " file.", vbOKOnly And vbCritical, "Troubleshoot")
+        MsgBox("Error! I'm Sorry, but TIPU II is unable to locate your" & new_array_Forecast_Years(iFcst_run, loop_num) & " file.", vbOKOnly Or vbCritical, "Troubleshoot")
         P7_22.Show() 'Turn on for the previous form
         Me.Close()   'Turn off for this form
         Exit Sub
 L2:
         'Display error message
-        MsgBox("Error! I'm Sorry, but TIPU II is unable to locate your" & new_array_Forecast_Years(iFcst_run, loop_num) & " file.", vbOKOnly And vbCritical, "Troubleshoot")
+        MsgBox("Error! I'm Sorry, but TIPU II is unable to locate your" & new_array_Forecast_Years(iFcst_run, loop_num) & " file.", vbOKOnly Or vbCritical, "Troubleshoot")
         Exit Sub
 
     End Sub
