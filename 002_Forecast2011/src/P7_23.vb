@@ -69,6 +69,7 @@ Public Class P7_23
         'PURPOSE: Obtain forecast impedance data
         Me.btnGO.Enabled = False
         'Check to see that there are no values less than one in IMPD.txt
+        On Error GoTo NoImd
         If Not CheckIMPD() Then
             Me.lblError.Text = "TELUM encountered impedance values less than ""1"" in the impd.txt file. "
             Me.lblError.Text = Me.lblError.Text & "This is a very serious problem: impedances MUST be entered as "
@@ -122,6 +123,7 @@ Public Class P7_23
         ' The summary file is read only after the process has finished writing it.
         proc.WaitForExit()
         int_ret = proc.ExitCode
+        proc.Dispose()
 
         ' A non-zero exit code or an empty impsetout.txt is treated as a failed run of IMPD.EXE.
         If int_ret <> 0 _
@@ -335,6 +337,7 @@ ExitSub: 'end2
         Exit Sub
 
 FileProcessEnd: 'end3
+        If proc IsNot Nothing Then proc.Dispose()
         Me.btnGO.Enabled = True
         MsgBox("end3", MsgBoxStyle.OkOnly, "telum")
         Exit Sub
@@ -418,6 +421,7 @@ FileProcessEnd: 'end3
         Dim blnError As Boolean = False
 
         ' Reading stops at the first value below 1. An empty file passes the check.
+        Try
         Do Until sr.EndOfStream
             sline = sr.ReadLine()
             ' Each line of IMPD.TXT must be at least 10 characters long with a number after the
@@ -429,7 +433,9 @@ FileProcessEnd: 'end3
                 Exit Do
             End If
         Loop
-        sr.Close()
+        Finally
+            sr.Close()
+        End Try
         If blnError Then
             Return False
         Else
