@@ -224,17 +224,15 @@ Public Class P7_3
 
             Dim status As Integer
             status = s.ExitCode
+            s.Close()
 
-            ' AndAlso binds tighter than OrElse, so a pass fails here only on a nonzero exit code,
-            ' or when both the factor file and ATRMOD.OUT exist and either one is empty. A missing
-            ' factor file or ATRMOD.OUT does not fail here.
-            If status <> 0 OrElse Dir(app_path & "\TELUM_SYS\FORECASTING\ATRMOD\" & ekfac_name) <> "" AndAlso Dir(app_path & "\TELUM_SYS\FORECASTING\ATRMOD\" & "ATRMOD.OUT") <> "" AndAlso (FileLen(app_path & "\TELUM_SYS\FORECASTING\ATRMOD\" & ekfac_name) = 0 OrElse FileLen(app_path & "\TELUM_SYS\FORECASTING\ATRMOD\ATRMOD.OUT") = 0) Then
+            ' A pass fails here on a nonzero exit code, or when the factor file or ATRMOD.OUT is
+            ' missing or empty.
+            If status <> 0 OrElse Dir(app_path & "\TELUM_SYS\FORECASTING\ATRMOD\" & ekfac_name) = "" OrElse Dir(app_path & "\TELUM_SYS\FORECASTING\ATRMOD\" & "ATRMOD.OUT") = "" OrElse FileLen(app_path & "\TELUM_SYS\FORECASTING\ATRMOD\" & ekfac_name) = 0 OrElse FileLen(app_path & "\TELUM_SYS\FORECASTING\ATRMOD\ATRMOD.OUT") = 0 Then
                 GoTo No_System_Found
             End If
 
             If j = 2 Then
-                ' If the factor file is missing, nothing is copied and no error is raised. If it
-                ' exists but is empty, the step aborts.
                 If (Dir(app_path & "\TELUM_SYS\FORECASTING\ATRMOD\DKFAC.BIN")) <> "" Then
                     If FileLen(app_path & "\TELUM_SYS\FORECASTING\ATRMOD\DKFAC.BIN") = 0 Then
                         GoTo No_Imp_File
@@ -281,8 +279,8 @@ No_Imp_File:
         Me.btnGO.Enabled = False
         Exit Sub
 
-' This handler is reached on a nonzero exit code, on a failed start, or on any runtime error after
-' the second On Error. Unlike the other handlers, it does not clear found.
+' This handler is reached on a nonzero exit code, a missing or empty output, a failed start, or on
+' any runtime error after the second On Error. Unlike the other handlers, it does not clear found.
 No_System_Found:
         'If status is not equal to zero, then the process could not start.
         MsgBox("SYSTEM FAILURE. Please exit the TELUM System.", MsgBoxStyle.OkOnly, "Troubleshoot")

@@ -641,6 +641,7 @@ time_pds_error:
             ' respond to clicks meanwhile.
             Call oProc.WaitForExit()
             iExitCode = oProc.ExitCode
+            oProc.Close()
             'Change image if needed
             If iExitCode = 0 Then
                 ' fnum is the 1-based period. The tick for period fnum is Image1(fnum - 1).
@@ -731,6 +732,7 @@ time_pds_error:
             Call oProc.WaitForExit()
 
             iExitCode = oProc.ExitCode
+            oProc.Close()
 
             'Change image if needed
             If iExitCode = 0 Then
@@ -824,6 +826,7 @@ time_pds_error:
             ' Unlike the two calls above, this function's result rests on the exit code alone. No
             ' output file is checked here.
             iExitCode = oProc.ExitCode
+            oProc.Close()
             'Change image if needed
             If iExitCode = 0 Then
                 Image1(fnum - 1).Visible = True

@@ -48,7 +48,9 @@ Public Class P5_31
         End With
         proc.Start()
         proc.WaitForExit()
-        If proc.ExitCode <> 0 OrElse Dir(app_path & "\DATA\impsetout.txt") = "" OrElse FileLen(app_path & "\DATA\impsetout.txt") = 0 Then Return False
+        Dim exitCode As Integer = proc.ExitCode
+        proc.Dispose()
+        If exitCode <> 0 OrElse Dir(app_path & "\DATA\impsetout.txt") = "" OrElse FileLen(app_path & "\DATA\impsetout.txt") = 0 Then Return False
 
         FileOpen(2, app_path & "\DATA\impsetout.txt", OpenMode.Input)
         x = 1
