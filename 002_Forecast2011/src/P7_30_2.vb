@@ -123,13 +123,13 @@ Public Class P7_30_2
             txtReport(0).Text = 100 * (drmfcst_tothh_2nd - drmfcst_tothh_1st) / drmfcst_tothh_1st
             txtReport(1).Text = 100 * (empfcst_totemp_2nd - empfcst_totemp_1st) / empfcst_totemp_1st
             txtReport(2).Text = 100 * (drmfcst_totpop_2nd - drmfcst_totpop_1st) / drmfcst_totpop_1st
-            If devtot = 0 Then
+            If drmfcst_developed_1st = 0 Then
                 txtReport(3).Text = 0
             Else
                 txtReport(3).Text = 100 * (drmfcst_developed_2nd - drmfcst_developed_1st) / drmfcst_developed_1st
                 txtReport(3).Visible = True
             End If
-            If vactot = 0 Then
+            If drmfcst_vacant_1st = 0 Then
                 txtReport(4).Text = 0
             Else
                 txtReport(4).Text = 100 * (drmfcst_vacant_2nd - drmfcst_vacant_1st) / drmfcst_vacant_1st
