@@ -232,9 +232,10 @@ Public Class P7_8
             success = empaltexe(Y)
 
             If Not success Then
-                ' Stepping Y back makes the Next return to this period, so it runs again. Until
-                ' then, the steps below in this pass see the lowered Y.
+                ' Stepping Y back makes the Next return to this period, so it runs again. The
+                ' rest of this pass is skipped.
                 Y = Y - 1
+                Continue For
             Else
 
                 empfcst_bin = app_path & "\TELUM_SYS\FORECASTING\EMPFCST" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".bin"
@@ -256,7 +257,7 @@ Public Class P7_8
                     End If
 
                 Else
-                    FileCopy(empfcst_bin_drm, empfcst_bin)
+                    GoTo eco_failed
                 End If
 
                 empal_eco_crd = app_path & "\TELUM_SYS\FORECASTING\EMPAL" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".out"
@@ -287,6 +288,7 @@ Public Class P7_8
 
             If Not success Then
                 Y = Y - 1
+                Continue For
             Else
 
                 drmfcst_bin = app_path & "\TELUM_SYS\FORECASTING\DRMFCST" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".bin"
@@ -304,7 +306,7 @@ Public Class P7_8
                         FileCopy(drm_memory_bin, drmfcst_bin)
                     End If
                 Else
-                    FileCopy(drm_memory_bin, drmfcst_bin)
+                    GoTo eco_failed
                 End If
 
                 dram_eco_crd = app_path & "\TELUM_SYS\FORECASTING\DRAM" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".out"
@@ -330,6 +332,11 @@ Public Class P7_8
             End If
 
             success = fcstcnvtexe(Y)
+
+            If Not success Then
+                Y = Y - 1
+                Continue For
+            End If
 
             'fcstcnvtexe
             drmfcst_gis = app_path & "\TELUM_SYS\FORECASTING\DRMFCST" & Mid(array_Forecast_Years(iFcst_run, Y), 3, 2) & run_type(iFcst_run) & ".TXT"
@@ -398,7 +405,7 @@ Public Class P7_8
         End If
         Exit Sub
 
-' Reached when an output file is empty. Ticks are cleared so no period looks finished, GO is
+' Reached when an output file is empty or missing. Ticks are cleared so no period looks finished, GO is
 ' re-enabled, and the form is closed after the message.
 eco_failed:
         Me.WindowState = FormWindowState.Normal
@@ -650,12 +657,13 @@ time_pds_error:
             Else
                 MessageBox.Show("There was an error in processing. " & _
                     "Once you click OK, Forecasting will rerun. " & _
-                    "Forecast year: " & array_Forecast_Years(iFcst_run, iloop), _
+                    "Forecast year: " & array_Forecast_Years(iFcst_run, fnum), _
                         "Troubleshoot", _
                         MessageBoxButtons.OK, _
                         MessageBoxIcon.Error)
 
                 empaltexe = False
+                Exit Function
             End If
 
         Catch ex As Exception
@@ -669,7 +677,8 @@ time_pds_error:
         'If blank then failed so run again
         '*********************************************************************************************
         ls_file = app_path & "\TELUM_SYS\FORECASTING\EMPAL.OUT"
-        ' The result comes from this check, not from the exit code or exception above. A missing
+        ' A nonzero exit code returns False above. Otherwise the result comes from this check,
+        ' not from the exception above. A missing
         ' or empty EMPAL.OUT returns False even after a clean exit. OrElse keeps FileLen from
         ' running on a missing file.
         If Dir(ls_file, FileAttribute.Normal) = "" OrElse FileLen(ls_file) = 0 Then
@@ -741,12 +750,13 @@ time_pds_error:
             Else
                 MessageBox.Show("There was an error in processing. " & _
                     "Once you click OK, Forecasting will rerun. " & _
-                    "Forecast year: " & array_Forecast_Years(iFcst_run, iloop), _
+                    "Forecast year: " & array_Forecast_Years(iFcst_run, fnum), _
                         "Troubleshoot", _
                         MessageBoxButtons.OK, _
                         MessageBoxIcon.Error)
 
                 dramtexe = False
+                Exit Function
             End If
 
         Catch ex As Exception
@@ -760,8 +770,8 @@ time_pds_error:
         'If blank then failed so run again
         '*********************************************************************************************
         ls_file = app_path & "\TELUM_SYS\FORECASTING\DRAM.OUT"
-        ' The result comes from this check, not from the exit code above. Only a present,
-        ' non-empty DRAM.OUT returns True.
+        ' A nonzero exit code returns False above. Otherwise only a present, non-empty DRAM.OUT
+        ' returns True.
         If Dir(ls_file, FileAttribute.Normal) = "" OrElse FileLen(ls_file) = 0 Then
             MessageBox.Show("An error occurred while running Forecasting. " & _
                             "Please exit TELUM and please seek assistance from a TELUM representative.", _
@@ -835,7 +845,7 @@ time_pds_error:
             Else
                 MessageBox.Show("There was an error in processing. " & _
                     "Once you click OK, Forecasting will rerun. " & _
-                    "Forecast year: " & array_Forecast_Years(iFcst_run, iloop), _
+                    "Forecast year: " & array_Forecast_Years(iFcst_run, fnum), _
                         "Troubleshoot", _
                         MessageBoxButtons.OK, _
                         MessageBoxIcon.Error)
