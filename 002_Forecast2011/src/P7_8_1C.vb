@@ -49,8 +49,13 @@ Public Class P7_8_1C
             MsgBox("Please enter a name for the directory folder to contain your old Forecast files.", , "TELUM")
             Exit Sub
         Else
-            ' Any error raised from here on, not only an existing folder, jumps to SameName. It
-            ' shows the duplicate-name message and clears the box.
+            ' An existing folder is reported as a duplicate name. Any other error raised from here
+            ' on jumps to SameName, which shows the actual error text.
+            If System.IO.Directory.Exists(modForecast.app_path & "\" & txtDir.Text) Then
+                MsgBox("You have already used this name for a folder. Please choose another name.", , "TELUM")
+                txtDir.Text = ""
+                Exit Sub
+            End If
             On Error GoTo SameName
             Dim oldDir As String
 
@@ -72,8 +77,7 @@ Public Class P7_8_1C
         End If
         Exit Sub
 SameName:
-        MsgBox("You have already used this name for a folder. Please choose another name.", , "TELUM")
-        txtDir.Text = ""
+        MsgBox("The folder could not be created or the next step could not be opened:" & vbCrLf & Err.Description, , "TELUM")
     End Sub
 
     Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.Click
