@@ -308,9 +308,14 @@ Err_TableExists:
                 PrintLine(FileNum, "Calib Flag: Rerun")
                 FileClose(FileNum)
 
-                xl = CreateObject("excel.application")
-                xl.Visible = True
-                xl.Workbooks.Open(app_path & "\TELUM_SYS\1230-2_DATAPREP_v.2.xls")
+                Try
+                    xl = CreateObject("excel.application")
+                    xl.Visible = True
+                    xl.Workbooks.Open(app_path & "\TELUM_SYS\1230-2_DATAPREP_v.2.xls")
+                Catch
+                    If xl IsNot Nothing Then xl.Quit()
+                    xl = Nothing
+                End Try
                 If xl Is Nothing Then
                     'the Excel file is not avaialble
                     MsgBox("Dataprep.xls is not available at this time.", , "TELUM")
