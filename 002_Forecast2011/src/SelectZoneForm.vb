@@ -35,7 +35,11 @@ Friend Class SelectZoneForm
 
         If mZoneFieldInShapefile = "" Then
             MsgBox("cmdOkayButton_Click: You must specify the shapefile field that contains zone names.")
+            cmdOkayButton.Enabled = True
+            Me.WindowState = System.Windows.Forms.FormWindowState.Normal
+            Me.Cursor = System.Windows.Forms.Cursors.Default
             Me.Show()
+            Exit Sub
         Else
             Dim fso As Scripting.FileSystemObject
             Dim myTextFile As Scripting.TextStream
@@ -51,8 +55,8 @@ Friend Class SelectZoneForm
             myTextFile.Close()
         End If
 
-        ' Runs on both branches, so an empty choice still closes the form and still goes on to the
-        ' database refresh.
+        ' Runs only after a field name was saved; an empty choice returns above and leaves the
+        ' form open.
         Me.Close()
         'Update weigthed density DBs
         If UpdateMappingOptionDBs() = False Then Exit Sub
