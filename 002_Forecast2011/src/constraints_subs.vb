@@ -24,6 +24,7 @@ Module constraints_subs
         P7_5_BoxC.ShowDialog()
         ' The dialog leaves its result in the shared TELUMFORMReturnValue.
         EditConstraint = TELUMFORMReturnValue
+        P7_5_BoxC.Dispose()
     End Function
 
     Public Function TELUM_FORM(ByVal ConstraintType As Short, ByVal emphh As String, ByVal Period As Short, ByVal buttons As Short) As Short
@@ -67,6 +68,7 @@ Module constraints_subs
 
         If CInt(aYear) > CurrYr Then
             theConn.Open("Provider=Microsoft.Jet.OLEDB.4.0; Data Source= " & app_path & "\TELUM_SYS\BL_FORCST_IN2.mdb")
+            Try
             ' The subtraction binds tighter than "&", so the source year is aYear minus BYear.
             ' With curr_year 2010 and lag_year 2005, BYear is 5 and aYear 2020 copies the 2015
             ' rows.
@@ -78,8 +80,10 @@ Module constraints_subs
                 theConn.Execute("insert into const([year], [conType], [EMPHH], [zone], [type], [typename], [value]) values (" & CInt(aYear) & "," & rs.Fields("conType").Value & ",'" & Replace(rs.Fields("emphh").Value & "", "'", "''") & "'," & rs.Fields("zone").Value & "," & rs.Fields("type").Value & ",'" & Replace(rs.Fields("typename").Value & "", "'", "''") & "'," & rs.Fields("value").Value & ")")
                 rs.MoveNext()
             Loop
-            rs.Close()
-            theConn.Close()
+            Finally
+                If (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
+                theConn.Close()
+            End Try
         End If
     End Function
 
@@ -152,6 +156,7 @@ Module constraints_subs
         theConstraintSummaryForm.Form_LoadData()
         theConstraintSummaryForm.ShowDialog()
         x = TELUMFORMReturnValue
+        theConstraintSummaryForm.Dispose()
         theConstraintSummaryForm = Nothing
         ConstraintSummaryForm = x
     End Function

@@ -49,7 +49,18 @@ Namespace ADODB
         Public Sub Close()
             rows = Nothing
         End Sub
+
+        Public ReadOnly Property State As Integer
+            Get
+                Return If(rows Is Nothing, ObjectStateEnum.adStateClosed, ObjectStateEnum.adStateOpen)
+            End Get
+        End Property
     End Class
+
+    Public Enum ObjectStateEnum
+        adStateClosed = 0
+        adStateOpen = 1
+    End Enum
 
     Public Class Fields
         Private ReadOnly rs As Recordset
