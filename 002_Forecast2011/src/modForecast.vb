@@ -665,8 +665,11 @@ ErrorHandler:
             accessApp.Quit()
             accessApp = Nothing
         Catch ex As Exception
+            If accessApp IsNot Nothing Then accessApp.Quit()
+            accessApp = Nothing
             MessageBox.Show("Macros are not enabled in MS Access. Click OK to exit the application and enable macros in MS Access before returning to TELUM. Consult the TELUM installation instructions for details.", "TELUM", MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Application.Exit()
+            Exit Sub
         End Try
         ' Projections is copied to Projections_BL on every start, and that copy supplies the years
         ' for run 1 below.
@@ -960,7 +963,7 @@ ErrorHandler:
             lineCount = lineCount + 1
         Loop
         FileClose(fileNum)
-        For i = 2 To lineCount
+        For i = 1 To lineCount
             charCount = CShort(Len(lines(i)))
             pos = CShort(InStr(lines(i), ":"))
             values(i) = Trim(Mid(lines(i), pos + 1, charCount))
@@ -1333,7 +1336,9 @@ ErrorHandler:
             Case "P7_30_1a"
                 My.Forms.P7_30_1A.Show()
             Case "P7_30_1b"
+                My.Forms.P7_1.Show()
             Case "P7_30_1c"
+                My.Forms.P7_1.Show()
             Case "P7_30_1d"
                 My.Forms.P7_30_1D.Show()
             Case "P7_30_1e"
@@ -1533,6 +1538,7 @@ ErrorHandler:
             recCount = projections.RecordCount
         End If
         projections.MoveFirst()
+        ReDim projYears(recCount - 1)
         For q = 1 To CShort(recCount - 1)
             projYears(q) = CStr(projections.Fields("F1").Value)
             projections.MoveNext()
