@@ -229,7 +229,7 @@ Module read_prn_files
         ustot = 0
         areatot = 0
         file_no = FreeFile()
-        ' Unlike the other two readers, this one always reads exactly eight columns, whatever the
+        ' Unlike the other two readers, this one always reads exactly nine columns, whatever the
         ' category settings.
         FileOpen(file_no, app_path & "\TELUM_SYS\GIS_lu.prn", OpenMode.Input)
         Do Until EOF(file_no)
@@ -252,6 +252,7 @@ Module read_prn_files
             lusa(x - 1, 6) = Val(Trim(Mid(lines(x), 51, 10)))
             lusa(x - 1, 7) = Val(Trim(Mid(lines(x), 61, 10)))
             lusa(x - 1, 8) = Val(Trim(Mid(lines(x), 71, 10)))
+            lusa(x - 1, 9) = Val(Trim(Mid(lines(x), 81, 10)))
 
         Next
         For y = 1 To i
