@@ -69,21 +69,11 @@ Public Class P4_30_3
 
         If IsNumeric(txtReport_1.Text) = True Then
 
-            If CDbl(txtReport_1.Text) > 3 Then
-                List1.Items.Add(Label3_5.Text + " Warning! Population per Household may be too high.")
-                txtReport_1.ForeColor = System.Drawing.ColorTranslator.FromOle(&HC0)
-                lnk_flag = True
-            End If
-
-            If CDbl(txtReport_1.Text) < 1 Then
-                List1.Items.Add(Label3_5.Text + " Population per Household may be too low.")
-                lnk_flag = True
-            End If
-
             ' The employee ratio range must match the "1.00 - 2.00" caption in _Label3_9. For
             ' example, 2.5 is over 2, so it is flagged and kept in value2 as a Single.
             If CDbl(txtReport_1.Text) > 2 Then
                 List1.Items.Add(Label3_5.Text + " Warning! Population per Employee may be too high.")
+                txtReport_1.ForeColor = System.Drawing.ColorTranslator.FromOle(&HC0)
                 lnk_flag = True
                 high2_flag = True
                 value2 = CSng(txtReport_1.Text)
@@ -91,7 +81,6 @@ Public Class P4_30_3
 
             If CDbl(txtReport_1.Text) < 1 Then
                 List1.Items.Add(Label3_5.Text + " Population per Employee may be too low.")
-                low1_flag = True
                 low2_flag = True
                 value2 = CSng(txtReport_1.Text)
                 lnk_flag = True
