@@ -108,28 +108,19 @@ Public Class P4_30_E
 
         skippedPlaces = 0
 
-        ' k runs 0 to 3, so Comment(k + 1) covers slots 1 to 4. The inner loop starts at the
-        ' number of comments already placed and ends at KnownComments - 1. Later passes overwrite
-        ' labels set by earlier ones.
+        ' k runs 0 to 3, so Comment(k + 1) covers slots 1 to 4. Each comment fills the next free
+        ' label, at the number of comments already placed.
         For k As Integer = 0 To 3
             If Comment(k + 1) <> "" Then
-                For j As Integer = skippedPlaces To KnownComments - 1
-                    If j = 0 Then
-                        lblComm_0.Text = Comment(k + 1)
-                    ElseIf j = 1 Then
-                        lblComm_0.Text = Comment(k)
-                        lblComm_1.Text = Comment(k + 1)
-                    ElseIf j = 2 Then
-                        lblComm_0.Text = Comment(k)
-                        lblComm_1.Text = Comment(k)
-                        lblComm_2.Text = Comment(k + 1)
-                    ElseIf j = 3 Then
-                        lblComm_1.Text = Comment(k)
-                        lblComm_2.Text = Comment(k)
-                        lblComm_3.Text = Comment(k)
-                        lblComm_4.Text = Comment(k + 1)
-                    End If
-                Next
+                If skippedPlaces = 0 Then
+                    lblComm_0.Text = Comment(k + 1)
+                ElseIf skippedPlaces = 1 Then
+                    lblComm_1.Text = Comment(k + 1)
+                ElseIf skippedPlaces = 2 Then
+                    lblComm_2.Text = Comment(k + 1)
+                ElseIf skippedPlaces = 3 Then
+                    lblComm_4.Text = Comment(k + 1)
+                End If
                 ' This grows only for a non-empty comment, so it always equals the number of
                 ' comments handled so far.
                 skippedPlaces = skippedPlaces + 1
