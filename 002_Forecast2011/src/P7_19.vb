@@ -42,6 +42,7 @@ Public Class P7_19
         ' txtImp(0) is the average, txtImp(1) the smallest and txtImp(2) the largest zone-to-zone
         ' value, matching the labels on the same rows.
         For j = 0 To 2
+            txtImp(j).Text = DoubleToInteger(txtImp(j).Text)
             If IsNumeric(txtImp(j).Text) Then
                 ' The text is compared with numbers directly, so VB converts it at run time.
                 ' IsNumeric above keeps that conversion from failing. Anything below 1 is
@@ -74,6 +75,7 @@ Public Class P7_19
         ' Index j maps row by row onto the 4x4 grid: index = row * 4 + column. For example, index
         ' 6 is row 1, column 2, counting from 0.
         For j = 0 To 15
+            txtTopImp(j).Text = DoubleToInteger(txtTopImp(j).Text)
             If IsNumeric(txtTopImp(j).Text) Then
                 If txtTopImp(j).Text <= 0 Or txtTopImp(j).Text < 1 Then
                     MessageBox.Show("The impedance value MUST be an integer greater than 'zero'", strAppTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -95,6 +97,7 @@ Public Class P7_19
                 txtTopImp(j).SelectAll()
                 Exit Sub
             End If
+            txtBottomImp(j).Text = DoubleToInteger(txtBottomImp(j).Text)
             If IsNumeric(txtBottomImp(j).Text) Then
                 If txtBottomImp(j).Text <= 0 Or txtBottomImp(j).Text < 1 Then
                     MessageBox.Show("The impedance value MUST be an integer greater than 'zero'", strAppTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -21,6 +21,7 @@ Public Class P5_30_5
         Dim box As TextBox
 
         For Each box In New TextBox() {txtAverage, txtSmallest, txtLargest}
+            box.Text = ModTipu.DoubleToInteger(box.Text)
             If IsNumeric(box.Text) = False Then
                 MessageBox.Show("Please enter a number", strAppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 box.Focus()

@@ -45,6 +45,7 @@ Public Class P5_30_6
         ' Indexes run down each column, so index = column * 4 + row. For example, index 6 is
         ' column 1, row 2. The tab order instead runs across each row.
         For intIndex = 0 To 15
+            txtTop4x4(intIndex).Text = ModTipu.DoubleToInteger(txtTop4x4(intIndex).Text)
             'Check whether the text box content is a number
             If IsNumeric(txtTop4x4(intIndex).Text) = False Then
                 MessageBox.Show("Please enter a integer value", ModGlobal.strAppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -132,8 +133,8 @@ Public Class P5_30_6
 
     ''' <summary>
     ''' This runs whenever focus leaves any of the 16 boxes. Pressing Enter fires btnNext through
-    ''' AcceptButton without focus leaving the box, so this may not have run for that box before
-    ''' validation.
+    ''' AcceptButton without focus leaving the box, so btnNext_Click applies the same conversion
+    ''' before checking.
     ''' </summary>
     Private Sub txtTop4x4_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTop4x4.Leave
         Dim Index As Short = txtTop4x4.GetIndex(eventSender)
