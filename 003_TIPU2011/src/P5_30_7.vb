@@ -87,6 +87,7 @@ Public Class P5_30_7
 
             ' Empty text is not numeric, so all 16 cells must be filled before Next can proceed.
             If IsNumeric(txtBottom4x4(i).Text) Then
+                txtBottom4x4(i).Text = DoubleToInteger(txtBottom4x4(i).Text)
                 ' Anything below 1 is rejected here, not only zero and negatives, so a value such
                 ' as 0.5 gets the error message too. Exactly 1 falls to the warning branch below.
                 If CDbl(txtBottom4x4(i).Text) <= 0 Or CDbl(txtBottom4x4(i).Text) < 1 Then
@@ -214,8 +215,8 @@ Public Class P5_30_7
         Dim Index As Short = Me.txtBottom4x4.GetIndex(eventSender)
 
         ' Clicking Next moves focus and so runs this before the click is checked. Pressing Enter
-        ' (btnNext is the AcceptButton) does not leave the current cell, so that cell is checked
-        ' without this conversion.
+        ' (btnNext is the AcceptButton) does not leave the current cell, so btnNext_Click applies
+        ' the same conversion before checking.
         txtBottom4x4(Index).Text = DoubleToInteger(txtBottom4x4(Index).Text)
 
     End Sub
