@@ -102,14 +102,13 @@ Public Class P5_32A
 
             ' The width is converted from Single to Integer, so it is rounded, not truncated. For
             ' example, min 5 and max 80 give a range of 75 and a width of 5. A range of 100 gives
-            ' 6.67, which becomes 7. A range of 7 or less gives a width of 0; then values equal to
-            ' min land in bin 10 and all others land in bin 15.
+            ' 6.67, which becomes 7. A range of 7 or less gives a width of 0; then all values land in
+            ' bin 15.
             difference_int = difference / bins
 
-            ' The first test that matches wins. Bins 1 to 9 exclude their upper bound, but bins 10
-            ' to 14 include it, so from bin 10 on a value exactly on a boundary goes to the lower
-            ' bin. Bin 15 runs from min + 14 widths up to max, so it absorbs whatever the rounded
-            ' widths leave over.
+            ' The first test that matches wins. Bins 1 to 14 exclude their upper bound, so a value
+            ' exactly on a boundary goes to the higher bin. Bin 15 runs from min + 14 widths up to
+            ' max, so it absorbs whatever the rounded widths leave over.
             For i = 1 To total_pairs
                 ' sort the values into bins
                 If number_of_impedance_values(i) >= min_x And number_of_impedance_values(i) < (min_x + difference_int) Then
@@ -130,15 +129,15 @@ Public Class P5_32A
                     bin8 = bin8 + 1
                 ElseIf (number_of_impedance_values(i) >= (min_x + (8 * difference_int)) And number_of_impedance_values(i) < min_x + (9 * difference_int)) Then
                     bin9 = bin9 + 1
-                ElseIf (number_of_impedance_values(i) >= (min_x + (9 * difference_int)) And number_of_impedance_values(i) <= min_x + (10 * difference_int)) Then
+                ElseIf (number_of_impedance_values(i) >= (min_x + (9 * difference_int)) And number_of_impedance_values(i) < min_x + (10 * difference_int)) Then
                     bin10 = bin10 + 1
-                ElseIf (number_of_impedance_values(i) >= (min_x + (10 * difference_int)) And number_of_impedance_values(i) <= min_x + (11 * difference_int)) Then
+                ElseIf (number_of_impedance_values(i) >= (min_x + (10 * difference_int)) And number_of_impedance_values(i) < min_x + (11 * difference_int)) Then
                     bin11 = bin11 + 1
-                ElseIf (number_of_impedance_values(i) >= (min_x + (11 * difference_int)) And number_of_impedance_values(i) <= min_x + (12 * difference_int)) Then
+                ElseIf (number_of_impedance_values(i) >= (min_x + (11 * difference_int)) And number_of_impedance_values(i) < min_x + (12 * difference_int)) Then
                     bin12 = bin12 + 1
-                ElseIf (number_of_impedance_values(i) >= (min_x + (12 * difference_int)) And number_of_impedance_values(i) <= min_x + (13 * difference_int)) Then
+                ElseIf (number_of_impedance_values(i) >= (min_x + (12 * difference_int)) And number_of_impedance_values(i) < min_x + (13 * difference_int)) Then
                     bin13 = bin13 + 1
-                ElseIf (number_of_impedance_values(i) >= (min_x + (13 * difference_int)) And number_of_impedance_values(i) <= min_x + (14 * difference_int)) Then
+                ElseIf (number_of_impedance_values(i) >= (min_x + (13 * difference_int)) And number_of_impedance_values(i) < min_x + (14 * difference_int)) Then
                     bin14 = bin14 + 1
                 ElseIf (number_of_impedance_values(i) >= (min_x + (14 * difference_int)) And number_of_impedance_values(i) <= max_x) Then
                     bin15 = bin15 + 1

@@ -128,8 +128,8 @@ Namespace Tipu
                              Assert.Equal("2- 3", points(0).AxisLabel)
                              Assert.Equal("16- 20", points(14).AxisLabel)
                              Assert.Equal(values.Count(Function(v) v = 2), CInt(points(0).YValues(0)))
-                             ' From bin 10 on the upper bound is included, so a 16 falls in bin 14.
-                             Assert.Equal(values.Count(Function(v) v > 16), CInt(points(14).YValues(0)))
+                             ' Every bin but the last excludes its upper bound, so a 16 falls in bin 15.
+                             Assert.Equal(values.Count(Function(v) v >= 16), CInt(points(14).YValues(0)))
                          End Sub)
         End Sub
     End Class
