@@ -575,13 +575,11 @@ read_settings2_error:
                             HH_pop = "-"
                         End If
                     Case 6 To 13
-                        For i = 1 To 8
-                            If temp_string(j) <> "#DIV/0!" Then
-                                HCat_HH(i) = temp_string(j)
-                            Else
-                                HCat_HH(i) = "-"
-                            End If
-                        Next
+                        If temp_string(j) <> "#DIV/0!" Then
+                            HCat_HH(j - 5) = temp_string(j)
+                        Else
+                            HCat_HH(j - 5) = "-"
+                        End If
 
                     Case 16
                         totCPop_HH = temp_string(j)
