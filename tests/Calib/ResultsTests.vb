@@ -19,6 +19,10 @@ Namespace Calib
                              Dim screen = CalibApp.Show(Of Calib2011.P6_43)("P6_43")
                              Assert.Equal("     Manuf     Service", screen.lblBW2.Text)
                              Assert.Equal("     Retail     Office", screen.lblBW1.Text)
+                             ' A ratio of exactly 0.7 is at the cut-off, so reliably forecast.
+                             CalibApp.SetResult(Calib2011.modCalib.estatsumm2, "bw_likelihood", "0.7")
+                             screen = CalibApp.Show(Of Calib2011.P6_43)("P6_43")
+                             Assert.Equal("     Manuf     Retail     Service", screen.lblBW2.Text)
                              Screens.Click(screen.cmdReport)
                              Assert.Equal({"P6_40"}, CalibApp.OpenScreens())
                          End Sub)
@@ -73,6 +77,9 @@ Namespace Calib
                              Dim screen = CalibApp.Show(Of Calib2011.P6_58)("P6_58")
                              Assert.Equal("LowInc", screen.lblBW1.Text.Trim())
                              Assert.Equal({"LowMid", "UpMid", "HighInc"}, screen.lblBW2.Text.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries))
+                             ' A ratio of exactly 0.7 is at the cut-off, so likely.
+                             CalibApp.SetResult(Calib2011.modCalib.hstatsumm1, "bw_likelihood", "0.7")
+                             Assert.Equal("LowInc  LowMid  UpMid  HighInc", CalibApp.Show(Of Calib2011.P6_58)("P6_58").lblBW2.Text.Trim())
                              ' usingMapit(1) is line 1 of mapit.txt; the highlight answers are lines 3, 5 and 7.
                              For Each route In {({True, True, "mapit_14"}), ({True, False, "mapit_13"}), ({False, True, "P6_10"})}
                                  Calib2011.modCalib.usingMapit(1) = CBool(route(0))
