@@ -61,6 +61,7 @@ Namespace Calib
                                  Dim points = screen.Chart1.Series(0).Points
                                  Assert.Equal(CDbl(CSng(rows(7)("Observed"))), points(7).XValue)
                                  Assert.Equal(CDbl(CSng(rows(7)("Estimated"))), points(7).YValues(0))
+                                 Assert.Equal(rows.Length, points.Count)
                              Next
                          End Sub)
         End Sub
