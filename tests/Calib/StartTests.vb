@@ -35,6 +35,20 @@ Namespace Calib
                          End Sub)
         End Sub
 
+        ' A category list without its empty slots puts its last category in that category's own slot.
+        <Fact>
+        Public Sub ACategoryListWithoutEmptySlotsFillsItsOwnSlots()
+            UiThread.Run(Sub()
+                             Dim folder = CalibApp.Start(Sub(f)
+                                                             CalibApp.At("P6_6")(f)
+                                                             Dim settings = File.ReadAllLines(CalibApp.TelumSys(f, "settings.txt"))
+                                                             settings(9) = "The employment categories:Manuf,Retail,Service,Clerical"
+                                                             File.WriteAllLines(CalibApp.TelumSys(f, "settings.txt"), settings)
+                                                         End Sub)
+                             Assert.Equal("Employment Type 4 - Clerical", File.ReadAllLines(CalibApp.TelumSys(folder, "CALIB", "clbe4.out"))(1))
+                         End Sub)
+        End Sub
+
         <Fact>
         Public Sub AFailedCalibrationOpensP6_18A()
             UiThread.Run(Sub()
