@@ -73,6 +73,22 @@ Namespace MapIt
         End Sub
 
         <Fact>
+        Public Sub CalibShowResidualsWithoutTheResidualFilesRestoresTheScreen()
+            Dim folder = AppFolder.Fresh()
+            File.Delete(Path.Combine(folder, "TELUM_SYS", "CALIB", "emprese1.txt"))
+            UiThread.Run(Sub()
+                             Dialogs.Reset()
+                             Calib2011.modCalib.app_path = folder
+                             Dim screen As New Calib2011.mapit_14()
+                             screen.Show()
+                             screen.cmdMapIt.PerformClick()
+                             Assert.True(screen.cmdMapIt.Enabled AndAlso screen.btnExit.Enabled AndAlso screen.btnBack.Enabled AndAlso screen.btnNext.Enabled)
+                             Assert.False(screen.btnShutdown.Visible)
+                             screen.Close()
+                         End Sub)
+        End Sub
+
+        <Fact>
         Public Sub ForecastMappingOptionsComputesTheDensitiesOfEveryYear()
             Dim folder = ForecastFolder()
             UiThread.Run(Sub()
