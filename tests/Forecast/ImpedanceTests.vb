@@ -77,5 +77,23 @@ Namespace Forecast
                              Screens.CloseAll()
                          End Sub)
         End Sub
+
+        ' GO on P7_21 for a year without its impedance file reports it and leaves IMPD.TXT as it was.
+        <Fact>
+        Public Sub AMissingYearFileKeepsTheImpedanceFile()
+            UiThread.Run(Sub()
+                             Dialogs.Reset()
+                             Dim dir = ForecastApp.Start("P7_21")
+                             Dim impd = Path.Combine(dir, "DATA", "IMPD.TXT")
+                             Dim original = File.ReadAllText(impd)
+                             modForecast.loop_num = 1
+                             modForecast.flag_impd_orig = False
+                             modForecast.new_array_Forecast_Years(modForecast.iFcst_run, 1) = 2025
+                             CType(Shown("P7_21"), P7_21).btnGO.PerformClick()
+                             Assert.Contains("unable to locate", Dialogs.Messages.Last())
+                             Assert.Equal(original, File.ReadAllText(impd))
+                             Screens.CloseAll()
+                         End Sub)
+        End Sub
     End Class
 End Namespace
