@@ -19,6 +19,10 @@ Namespace Forecast
                              newRun.txtDesc.Text = "Alternative"
                              newRun.btnNext.PerformClick()
                              Assert.Contains("too long", Dialogs.Messages.Last())
+                             ' A name that an existing run has in other letter case is refused; a new name may follow.
+                             newRun.txtLabel.Text = "bl"
+                             newRun.btnNext.PerformClick()
+                             Assert.Contains("already used", Dialogs.Messages.Last())
                              newRun.txtLabel.Text = "ALT"
                              newRun.btnNext.PerformClick()
 
