@@ -95,5 +95,20 @@ Namespace Forecast
                              Screens.CloseAll()
                          End Sub)
         End Sub
+
+        ' GO on P7_23 with a blank line closing IMPD.TXT reports the file and leaves GO usable.
+        <Fact>
+        Public Sub ABlankLineInTheImpedanceFileIsReported()
+            UiThread.Run(Sub()
+                             Dialogs.Reset()
+                             Dim dir = ForecastApp.Start("P7_23")
+                             File.AppendAllText(Path.Combine(dir, "DATA", "IMPD.TXT"), vbCrLf)
+                             Dim check = CType(Shown("P7_23"), P7_23)
+                             check.btnGO.PerformClick()
+                             Assert.Contains("cannot be read", Dialogs.Messages.Last())
+                             Assert.True(check.btnGO.Enabled)
+                             Screens.CloseAll()
+                         End Sub)
+        End Sub
     End Class
 End Namespace
