@@ -3,15 +3,15 @@ Namespace Forecast
     ' J7 models, J8 results database, J9 review.
     Public Class ModelTests
         ' Drives P7_3 GO (File Check and K-factors) from the program's start.
-        Private Shared Function FileCheck() As String
-            Dim dir = ForecastApp.Start("P7_3")
+        Private Shared Function FileCheck(Optional dir As String = Nothing) As String
+            dir = ForecastApp.Start("P7_3", dir)
             CType(Shown("P7_3"), P7_3).btnGO.PerformClick()
             Return dir
         End Function
 
         ' Drives P7_4 GO and P7_7 GO (the model cards of each period) after the File Check.
-        Private Shared Function Cards() As String
-            Dim dir = FileCheck()
+        Private Shared Function Cards(Optional dir As String = Nothing) As String
+            dir = FileCheck(dir)
             CType(Shown("P7_4"), P7_4).btnGO.PerformClick()
             CType(Shown("P7_7"), P7_7).btnGO.PerformClick()
             Return dir
@@ -45,6 +45,29 @@ Namespace Forecast
                              Assert.Equal("    8    4    4    0", empal(0).Substring(0, 20))
                              Dim dram = File.ReadAllLines(Path.Combine(forecasting, "DRAM15BL.CRD"))
                              Assert.Equal("BL 2010-2015", dram(2))
+                             Assert.NotNull(Shown("P7_8"))
+                             Screens.CloseAll()
+                         End Sub)
+        End Sub
+
+        ' The projections table may run on past the run's periods: twelve rows (2005 to 2060) still give
+        ' the cards of 2015 and 2020.
+        <Fact>
+        Public Sub CardsFromALongProjectionsTable()
+            UiThread.Run(Sub()
+                             Dialogs.Reset()
+                             Dim dir = AppFolder.Fresh()
+                             Dim db = AppFolder.Database(dir, "BL_FORCST_IN2.mdb")
+                             Dim projections = db.Tables("Projections")
+                             For y = 2025 To 2060 Step 5
+                                 Dim row = projections.Rows(projections.Rows.Count - 1).ItemArray
+                                 row(0) = y
+                                 projections.Rows.Add(row)
+                             Next
+                             db.WriteXml(Path.Combine(dir, "TELUM_SYS", "BL_FORCST_IN2.mdb"), XmlWriteMode.WriteSchema)
+                             Cards(dir)
+                             Assert.Empty(Dialogs.Messages)
+                             Assert.Equal("BL 2015-2020", File.ReadAllLines(Path.Combine(dir, "TELUM_SYS", "FORECASTING", "EMPAL20BL.CRD"))(2))
                              Assert.NotNull(Shown("P7_8"))
                              Screens.CloseAll()
                          End Sub)
