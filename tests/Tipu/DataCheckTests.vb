@@ -90,12 +90,24 @@ Namespace Tipu
                              TipuApp.Start(At("p4_30_3", 16, "3.5", 17, "2.5"))
                              Dim s = TipuApp.Screen(Of TIPU2011.P4_30_3)()
                              Assert.Equal(2, s.List1.Items.Count)
+                             Assert.Equal(Red, s.txtReport_1.ForeColor)
                              Screens.Click(s.lnkComments)
                              Dim comments = TipuApp.Screen(Of TIPU2011.P4_30_D)()
                              Assert.StartsWith("Population per Household: A regional population to household ratio greater than 3.00", comments.lblComm_0.Text)
                              Assert.Contains("there are 2.5 persons per job", comments.lblComm_1.Text)
                              comments.btnNext.PerformClick()
                              Assert.True(Screens.IsOpen(Of TIPU2011.P5_31_B)())
+                         End Sub)
+        End Sub
+
+        <Fact>
+        Public Sub ALowEmployeeRatioIsCommentedAsEmployeeOnly()
+            UiThread.Run(Sub()
+                             TipuApp.Start(At("p4_30_3", 16, "2.4", 17, "0.8"))
+                             Dim s = TipuApp.Screen(Of TIPU2011.P4_30_3)()
+                             Assert.Equal({s.Label3_5.Text & " Population per Employee may be too low."}, s.List1.Items.Cast(Of String)())
+                             Screens.Click(s.lnkComments)
+                             Assert.StartsWith("Population per Employee: Your DOPU numbers imply that there is less than 1 person", TipuApp.Screen(Of TIPU2011.P4_30_D)().lblComm_0.Text)
                          End Sub)
         End Sub
 
@@ -111,6 +123,19 @@ Namespace Tipu
                              Dim comments = TipuApp.Screen(Of TIPU2011.P4_30_E)()
                              Assert.Contains("increase at a rate of 25%", comments.lblComm_0.Text)
                              Assert.Contains("decrease at a rate of 12%", comments.lblComm_1.Text)
+                         End Sub)
+        End Sub
+
+        <Fact>
+        Public Sub FourPercentChangesEachGetTheirOwnComment()
+            UiThread.Run(Sub()
+                             TipuApp.Start(At("p4_30_2", 25, "25", 26, "-12", 27, "30", 28, "40"))
+                             Screens.Click(TipuApp.Screen(Of TIPU2011.P4_30_2)().lnkComments)
+                             Dim comments = TipuApp.Screen(Of TIPU2011.P4_30_E)()
+                             Assert.Contains("households in your region increase at a rate of 25%", comments.lblComm_0.Text)
+                             Assert.Contains("employment in your region decrease at a rate of 12%", comments.lblComm_1.Text)
+                             Assert.Contains("population to increase at a rate of 30%", comments.lblComm_2.Text)
+                             Assert.Contains("employment to increase at a rate of 40%", comments.lblComm_4.Text)
                          End Sub)
         End Sub
     End Class
