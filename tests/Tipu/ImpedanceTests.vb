@@ -28,6 +28,8 @@ Namespace Tipu
                              Assert.Equal("Please enter a number", Dialogs.Messages.Last())
                              summary.txtSmallest.Text = "3.6"
                              Leave(summary.txtSmallest)
+                             ' Next (Enter) takes the whole part of the cell that was not left, too.
+                             summary.txtLargest.Text = "20.7"
                              summary.btnNext.PerformClick()
 
                              ' The top 4x4 comes from settings2.txt; a bad cell stops Next, a 1 asks first.
@@ -46,6 +48,7 @@ Namespace Tipu
                              Assert.StartsWith("Warning: The entered impedance value is equal to 1.", Dialogs.Messages.Last())
                              Assert.True(Screens.IsOpen(Of TIPU2011.P5_30_6)())
                              Dialogs.Answer(DialogResult.No)
+                             top.txtTop4x4(12).Text = "16.5"
                              top.btnNext.PerformClick()
 
                              Dim bottom = TipuApp.Screen(Of TIPU2011.P5_30_7)()
@@ -54,11 +57,13 @@ Namespace Tipu
                              bottom.btnNext.PerformClick()
                              Assert.Equal("Please enter a integer value", Dialogs.Messages.Last())
                              bottom.txtBottom4x4(15).Text = "3"
+                             bottom.txtBottom4x4(14).Text = "6.9"
                              bottom.btnNext.PerformClick()
                              TipuApp.Screen(Of TIPU2011.P5_30_8)().btnNext.PerformClick()
 
                              Dim saved = File.ReadAllLines(Path.Combine(folder, "TELUM_SYS", "settings2.txt"))
                              Assert.Equal("The smallest zone-to-zone impedance: 3", saved(2))
+                             Assert.Equal("The largest zone-to-zone impedance: 20", saved(3))
                              Assert.Equal("The top 4x4 from the impedance table: 5,9,12,16,9,4,7,11,12,7,1,6,16,11,6,2", saved(4))
                              Assert.EndsWith(",15,10,6,3", saved(5))
                              Assert.True(Screens.IsOpen(Of TIPU2011.P5_32A)())
