@@ -89,8 +89,8 @@ Partial Public Class P6_14
 
         Dim x_normdist() As Single
         Dim y_normdist() As Single
-        ReDim x_normdist(801)
-        ReDim y_normdist(801)
+        ReDim x_normdist(MAXZONES)
+        ReDim y_normdist(MAXZONES)
         Dim xObj As Microsoft.Office.Interop.Excel.Application = UpgradeSupport.ExcelGlobal_definst.Application
 
         xObj.Visible = False
@@ -194,7 +194,7 @@ Partial Public Class P6_14
         lblProjectName.Text = region_name
         pnlBackground.BackColor = Color.FromArgb(100, 34, 69, 138)
         ButtonVisible()
-        ReDim norm_data(801, 1)
+        ReDim norm_data(MAXZONES, 1)
         LoadForm()
     End Sub
 

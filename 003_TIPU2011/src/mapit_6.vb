@@ -35,7 +35,7 @@ Public Class mapit_6
         Exit Sub
 L0:
         ' Error 514: the conversion has already shown its message.
-        If Err.Number <> 514 Then
+        If Err.Number <> ignoreErrorNumber Then
             strTmp = "Check Zones Click: Error " & Str$(Err.Number) & " - " & Err.Description
             MsgBox(strTmp, , "Error")
         End If
@@ -60,7 +60,7 @@ L0:
     ''' offers Shutdown. A failed conversion has already shown its message, so it raises error 514.
     ''' </summary>
     Public Sub StartTelum(ByVal sPart As String)
-        If Not cmdConvertTelumFilesToCSV(sPart) Then Err.Raise(514)
+        If Not cmdConvertTelumFilesToCSV(sPart) Then Err.Raise(ignoreErrorNumber)
         m_application = New ESRI.ArcGIS.ArcMap.ApplicationClass
         m_appROTEvent = New ESRI.ArcGIS.Framework.AppROT
         AddHandler m_appROTEvent.AppRemoved, AddressOf AppRemovedResetUI
