@@ -255,8 +255,6 @@ ErrorHandler:
         Loop
         file.Close()
 
-        On Error GoTo ErrorHandler
-
         Return True
 
 ErrorHandler:

@@ -70,7 +70,6 @@ L0:
             MsgBox(strTmp, , "Error")
         End If
         AppRemovedResetUI(Nothing)
-        Me.WindowState = FormWindowState.Normal
         Me.Cursor = Cursors.Default
 
     End Sub

@@ -68,8 +68,8 @@ Public Class mapit_14
         Exit Sub
 
 L0:
-        ' In both branches the Loading window, the buttons and the window state are reset and the
-        ' cursor reset below.
+        ' In both branches the Loading window, the buttons, the window state and the cursor are
+        ' reset below.
         If Err.Number = 514 Then
             'Error 514 is ignored.
         Else
@@ -79,7 +79,6 @@ L0:
         End If
 
         AppRemovedResetUI(Nothing)
-        Me.WindowState = FormWindowState.Normal
         Cursor = Cursors.Default
 
         Exit Sub

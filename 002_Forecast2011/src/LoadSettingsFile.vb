@@ -229,7 +229,6 @@ ErrorHandler:
         End While
 
         hReadFile.Close()
-        On Error GoTo ErrorHandler
         ReadSettingsFile = True
         Exit Function
 
